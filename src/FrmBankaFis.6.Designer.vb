@@ -1,0 +1,54 @@
+Partial Public Class FrmBankaFis
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnListe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDetayBilgi As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnKapat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnOnceki As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents BarHeaderItem1 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents BarButtonItem10 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem11 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem12 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKaydetYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKayitBilgisi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnIlk As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents BarHeaderItem2 As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents btnYeniBankaKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSeciliBankaBilgileri As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCariHeader As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents btnYeniMusteriKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSeciliMusteriBilgileri As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKasaHeader As DevExpress.XtraBars.BarHeaderItem
+    Friend WithEvents btnYeniKasaKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSeciliKasaKartiBilgileri As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSeciliKarsiBankaBilgileri As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSeciliMusteriEkstresi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewBankaBakiye As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GridControl3 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewBankaAltToplam As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarButtonItem24 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+End Class

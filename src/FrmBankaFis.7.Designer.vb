@@ -1,0 +1,53 @@
+Partial Class FrmBankaFis
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents Bar5 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar6 As DevExpress.XtraBars.Bar
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btnOtomatikGenislik As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKolonSec As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDetay As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnYapisdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGridFocus As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BehaviorManager1 As DevExpress.Utils.Behaviors.BehaviorManager
+    Friend WithEvents btnSatirKopyala As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem25 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem26 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDisaVer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabFisBilgileri As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents lblFisKarAd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFisKarKod As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBankaAdi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBankaKodu As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbanfisevrakno3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbanfisevrakno2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbanfisevrakno1 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtbanfisozkod3 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbanfisozkod2 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbanfisozkod1 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbanfiskarkod As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabEkBilgiler As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDuzenleme As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDovizBilgileri As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabBaglantiBilgileri As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents txtbanfismasmer As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtbanfisisyeri As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtbanfisaciklama2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbanfisaciklama1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbanfisaciklama3 As DevExpress.XtraEditors.TextEdit
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmTanimBankaSube
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKaydetYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKapat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSubeAdi As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtadres1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtadres2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtadres3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtpostakodu As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtulke As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtil As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtilce As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txttelefon1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txttelefon2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txttelefon3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtfaks1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtfaks2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtfaks3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txteposta1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txteposta2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txteposta3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtyetkili As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtyetkili2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtyetkili3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod1 As DevExpress.XtraEditors.ButtonEdit
+End Class
