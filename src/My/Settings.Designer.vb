@@ -12,6 +12,66 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=DRAVALIN01;User ID=sa;Password=drava;Persist Security Info=True;Pooling=True")>  _
+        Public Property BaglantiCumlesi() As String
+            Get
+                Return CType(Me("BaglantiCumlesi"),String)
+            End Get
+            Set
+                Me("BaglantiCumlesi") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("DRAVALIN")>  _
+        Public Property MasterName() As String
+            Get
+                Return CType(Me("MasterName"),String)
+            End Get
+            Set
+                Me("MasterName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("DRAVALIN01")>  _
+        Public Property SirketName() As String
+            Get
+                Return CType(Me("SirketName"),String)
+            End Get
+            Set
+                Me("SirketName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ADMIN")>  _
+        Public Property KulKod() As String
+            Get
+                Return CType(Me("KulKod"),String)
+            End Get
+            Set
+                Me("KulKod") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Layout")>  _
+        Public Property LayoutPath() As String
+            Get
+                Return CType(Me("LayoutPath"),String)
+            End Get
+            Set
+                Me("LayoutPath") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
