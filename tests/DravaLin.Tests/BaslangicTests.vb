@@ -1,0 +1,20 @@
+Imports ObredexCommon
+
+''' <summary>J0: the start reads the settings, sets up the vendor context and shows the main menu.</summary>
+Public Class BaslangicTests
+
+    <Fact>
+    Public Sub J0_Baslangic_AyarlardanOrtamiKurarVeMenuyuGosterir()
+        Ortam.Kur()
+        Assert.Equal(DravaLin.My.Settings.MasterName, Islemler.MasterName)
+        Assert.Equal(DravaLin.My.Settings.SirketName, Islemler.SirketName)
+        Assert.Equal(DravaLin.My.Settings.KulKod, Islemler.KulKod)
+        Assert.Contains("127.0.0.1", Islemler.Command.Connection.ConnectionString)
+        Using menu As New DravaLin.FrmAnaMenu
+            menu.Show()
+            Ortam.Bekle()
+            Assert.True(menu.Visible)
+        End Using
+    End Sub
+
+End Class
