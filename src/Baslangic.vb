@@ -22,6 +22,7 @@ Public Module Baslangic
         Islemler.KulKod = My.Settings.KulKod
         Islemler.LayoutPath = IO.Path.Combine(Application.StartupPath, My.Settings.LayoutPath)
         Islemler.ApplicationName = "DravaLin Banka"
+        Islemler.KullaniciYukle()
     End Sub
 
 End Module

@@ -12,6 +12,8 @@ Public Class FrmAnaMenu
         ClientSize = New Size(320, 360)
         StartPosition = FormStartPosition.CenterScreen
         Controls.Add(Liste)
+        Ekle("Bankalar", Sub() Call New FrmTanimBanka().Show())
+        Ekle("Banka Şubeleri", Sub() Call New FrmTanimBankaSube().Show())
     End Sub
 
     Private Sub Ekle(baslik As String, ac As Action)

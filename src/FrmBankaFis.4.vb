@@ -31,14 +31,14 @@ Partial Public Class FrmBankaFis
             ' voucher needs the edit permission, plus a further permission when its source module
             ' is not Banka. A False from Yetki.Banka aborts without a message from this method.
             If txtbanfisrefno.Text = "" Then
-                If Yetki.Banka(Yetki.Banka.BankaFisEklemeYetkisi, True) = True Then
+                If Yetki.Banka(ObredexCommon.Obredex.Yetki.Banka.BankaFisEklemeYetkisi, True) = True Then
                 Else
                     Exit Sub
                 End If
             Else
-                If Yetki.Banka(Yetki.Banka.BankaFisDuzeltmeYetkisi, True) = True Then
+                If Yetki.Banka(ObredexCommon.Obredex.Yetki.Banka.BankaFisDuzeltmeYetkisi, True) = True Then
                     If CInt(txtbanfiskaynak.EditValue) <> Enums.Moduller.Banka Then
-                        If Yetki.Banka(Yetki.Banka.BankaFisDuzeltmeYetkisiVirmanDisi, True) = True Then
+                        If Yetki.Banka(ObredexCommon.Obredex.Yetki.Banka.BankaFisDuzeltmeYetkisiVirmanDisi, True) = True Then
                         Else
                             Exit Sub
                         End If

@@ -124,7 +124,7 @@ Public Class FrmTanimBanka
         Try
             Dim sonuc As Boolean = False
             If txtBankaKodu.Text.Trim = "" Then
-                Msg.Mesaj("Lütfen Banka Kodu Giriniz ...", True)
+                Msg.Mesaj("Lütfen Banka Kodu Giriniz ...", True) : Exit Sub
             End If
 
             ' Nothing is written unless the user confirms the save prompt.

@@ -147,7 +147,7 @@ Partial Public Class FrmTanimBankaSube
             If txtSubeAdi.Text.Trim = "" Then
                 errorprovider.SetError(txtSubeAdi, "Lütfen Banka Şube Adı Giriniz ...") : Hata = True
             Else
-                errorprovider.ClearErrors()
+                errorprovider.SetError(txtSubeAdi, "")
             End If
 
             If Hata Then Exit Sub
@@ -254,7 +254,7 @@ Partial Public Class FrmTanimBankaSube
             Catch ex As Exception
                 tran.Rollback()
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                Msg.Hata(ex)
+                Throw ' the outer Catch closes the wait form and shows the error once
             End Try
             tran.Commit()
             ' Clearing the flag stops the close and navigation prompts from warning about changes
@@ -267,12 +267,12 @@ Partial Public Class FrmTanimBankaSube
             Catch ex As Exception
 
             End Try
-            ' Both save buttons share this handler; only Save-and-New clears the form afterwards.
+            ' Both save buttons share this handler; Save-and-New clears the form, plain Save reloads the card.
             If e.Item.Name = btnKaydetYeni.Name Then
                 Yeni()
             End If
             Msg.Mesaj(Msg.Saved)
-            Eski(txtbanhesbankod.GetSelectedDataRow("BANKNO").ToString, txtsubekod.Text.Trim)
+            If e.Item.Name <> btnKaydetYeni.Name Then Eski(txtbanhesbankod.GetSelectedDataRow("BANKNO").ToString, txtsubekod.Text.Trim)
         Catch ex As Exception
             Try
                 SplashScreenManager.CloseDefaultWaitForm()

@@ -14,6 +14,14 @@ Public Class BaslangicTests
             menu.Show()
             Ortam.Bekle()
             Assert.True(menu.Visible)
+            For Each giris In menu.Girisler.ToList()
+                Dim once = Application.OpenForms.Cast(Of Form)().ToList()
+                giris.PerformClick()
+                Ortam.Bekle()
+                Dim yeni = Application.OpenForms.Cast(Of Form)().Except(once).ToList()
+                Assert.True(yeni.Count > 0, giris.Text & " acmadi")
+                yeni.ForEach(Sub(f) f.Dispose())
+            Next
         End Using
     End Sub
 

@@ -1,0 +1,85 @@
+-- Master database DRAVALIN: tables the bank module reads from the master database, with the reference rows a job needs.
+CREATE DATABASE DRAVALIN
+GO
+USE DRAVALIN
+GO
+CREATE TABLE ISLEMTIP (
+    ISLEMNO int NOT NULL,
+    ISLEMKOD varchar(20) NOT NULL DEFAULT '',
+    ISLEMKONU int NOT NULL DEFAULT 0,
+    PRIMARY KEY (ISLEMKONU, ISLEMNO)
+);
+CREATE TABLE BANGENFISTIP (
+    BANGENFTNO int NOT NULL PRIMARY KEY,
+    BANGENFTKOD varchar(20) NOT NULL DEFAULT '',
+    BANGENFTACIKLAMA varchar(80) NOT NULL DEFAULT '',
+    BANGENFTKARSI int NOT NULL DEFAULT 0,
+    BANGENFTKAYONC int NOT NULL DEFAULT 0,
+    BANGENFTCAR int NOT NULL DEFAULT 0,
+    BANGENFTKAS int NOT NULL DEFAULT 0,
+    BANGENFTMUH int NOT NULL DEFAULT 0,
+    BANGENFTOZELFIS int NOT NULL DEFAULT 0,
+    BANGENFTTIP int NOT NULL DEFAULT 0
+);
+CREATE TABLE BANKTAN (
+    BANKNO varchar(40) NOT NULL PRIMARY KEY,
+    BANKADI varchar(40) NOT NULL DEFAULT '',
+    BANKACIKLAMA1 varchar(80) NOT NULL DEFAULT '',
+    BANKACIKLAMA2 varchar(80) NOT NULL DEFAULT '',
+    BANKACIKLAMA3 varchar(80) NOT NULL DEFAULT ''
+);
+CREATE TABLE BANKSUBETAN (
+    BANSUBNO varchar(40) NOT NULL,
+    BANSUBADI varchar(80) NOT NULL DEFAULT '',
+    BANSUBBANKANO varchar(40) NOT NULL,
+    BANSUBBANKAADI varchar(40) NOT NULL DEFAULT '',
+    BANSUBYETKILI varchar(80) NOT NULL DEFAULT '',
+    BANSUBYETKILI2 varchar(80) NOT NULL DEFAULT '',
+    BANSUBYETKILI3 varchar(80) NOT NULL DEFAULT '',
+    BANSUBADRES1 varchar(100) NOT NULL DEFAULT '',
+    BANSUBADRES2 varchar(100) NOT NULL DEFAULT '',
+    BANSUBADRES3 varchar(100) NOT NULL DEFAULT '',
+    BANSUBPOSTAKOD varchar(5) NOT NULL DEFAULT '',
+    BANSUBULKE varchar(40) NOT NULL DEFAULT '',
+    BANSUBIL varchar(40) NOT NULL DEFAULT '',
+    BANSUBILCE varchar(40) NOT NULL DEFAULT '',
+    BANSUBTEL1 varchar(30) NOT NULL DEFAULT '',
+    BANSUBTEL2 varchar(30) NOT NULL DEFAULT '',
+    BANSUBTEL3 varchar(30) NOT NULL DEFAULT '',
+    BANSUBFAX1 varchar(30) NOT NULL DEFAULT '',
+    BANSUBFAX2 varchar(30) NOT NULL DEFAULT '',
+    BANSUBFAX3 varchar(30) NOT NULL DEFAULT '',
+    BANSUBEMAIL1 varchar(80) NOT NULL DEFAULT '',
+    BANSUBEMAIL2 varchar(80) NOT NULL DEFAULT '',
+    BANSUBEMAIL3 varchar(80) NOT NULL DEFAULT '',
+    BANSUBOZKOD1 varchar(10) NOT NULL DEFAULT '',
+    BANSUBOZKOD2 varchar(10) NOT NULL DEFAULT '',
+    BANSUBOZKOD3 varchar(10) NOT NULL DEFAULT '',
+    BANSUBOZKOD4 varchar(10) NOT NULL DEFAULT '',
+    BANSUBOZKOD5 varchar(10) NOT NULL DEFAULT '',
+    BANSUBACIK1 varchar(80) NOT NULL DEFAULT '',
+    BANSUBACIK2 varchar(80) NOT NULL DEFAULT '',
+    BANSUBACIK3 varchar(80) NOT NULL DEFAULT '',
+    BANSUBACIK4 varchar(80) NOT NULL DEFAULT '',
+    BANSUBACIK5 varchar(80) NOT NULL DEFAULT '',
+    PRIMARY KEY (BANSUBBANKANO, BANSUBNO)
+);
+-- Chart of accounts as the (uncalled) master-database check reads it.
+CREATE TABLE MUHHESAP (
+    MUHKOD varchar(40) NOT NULL PRIMARY KEY,
+    MUHADI1 varchar(80) NOT NULL DEFAULT ''
+);
+
+-- General bank voucher types. KARSI=1: counter party is a bank account (transfer);
+-- CAR=1 / KAS=1: lines go to customer / cash cards; MUH=1: ledger codes; NO=1 with KAYONC=1: opening (carried-forward) voucher.
+INSERT INTO BANGENFISTIP (BANGENFTNO, BANGENFTKOD, BANGENFTACIKLAMA, BANGENFTKARSI, BANGENFTKAYONC, BANGENFTCAR, BANGENFTKAS, BANGENFTMUH, BANGENFTOZELFIS, BANGENFTTIP) VALUES
+ (1, 'DEVIR', 'Banka Açılış (Devir) Fişi', 0, 1, 0, 0, 1, 0, 0),
+ (2, 'YATAN', 'Bankaya Para Yatırma', 0, 2, 0, 1, 1, 0, 1),
+ (3, 'CEKILEN', 'Bankadan Para Çekme', 0, 2, 0, 1, 1, 0, 2),
+ (4, 'VIRMAN', 'Bankalar Arası Virman', 1, 2, 0, 0, 1, 0, 0),
+ (5, 'GELENHAV', 'Cariden Gelen Havale', 0, 2, 1, 0, 1, 0, 1),
+ (6, 'GIDENHAV', 'Cariye Giden Havale', 0, 2, 1, 0, 1, 0, 2);
+
+-- Bank transaction types (ISLEMKONU 1 = bank module).
+INSERT INTO ISLEMTIP (ISLEMNO, ISLEMKOD, ISLEMKONU) VALUES
+ (1, 'DEV', 1), (2, 'YAT', 1), (3, 'HAV', 1), (4, 'EFT', 1), (5, 'CEK', 1), (6, 'VIR', 1), (7, 'MSR', 1);

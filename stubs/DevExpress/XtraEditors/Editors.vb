@@ -1,0 +1,388 @@
+' Stand-in for DevExpress: DevExpress.XtraEditors editors (TextEdit, ButtonEdit, DateEdit, LookUpEdit, CheckEdit, PictureEdit),
+' built on the WinForms TextBox, CheckBox and PictureBox.
+Imports System.ComponentModel
+Imports System.Globalization
+Imports DevExpress.Utils
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraEditors.Repository
+
+Namespace DevExpress.XtraEditors
+    ''' <summary>An editor box: a TextBox (MaskBox) inside, whose text and EditValue stay in sync; Properties (a RepositoryItemTextEdit)
+    ''' carries its settings. Key events of the box are raised by the editor itself.</summary>
+    Public Class TextEdit
+        Inherits Control
+        Private ReadOnly _props As RepositoryItemTextEdit
+        Private _editValue As Object
+        Private _settingText As Boolean
+        Public ReadOnly Property MaskBox As New TextBox With {.Dock = DockStyle.Fill}
+        Public Event EditValueChanged As EventHandler
+        Public Property EnterMoveNextControl As Boolean
+        Public Property MenuManager As IDXMenuManager
+        Public Property ToolTipTitle As String = ""
+        Public Property ToolTipIconType As ToolTipIconType
+
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+            _props = CreateProperties()
+            AddHandler _props.PropertiesChanged, Sub(s, e) ApplyProperties()
+            Controls.Add(MaskBox)
+            AddHandler MaskBox.TextChanged, AddressOf MaskBoxTextChanged
+            AddHandler MaskBox.KeyDown, Sub(s, e) OnKeyDown(e)
+            AddHandler MaskBox.KeyPress, Sub(s, e) OnKeyPress(e)
+            AddHandler MaskBox.KeyUp, Sub(s, e) OnKeyUp(e)
+            AddHandler MaskBox.MouseDown, Sub(s, e) OnMouseDown(e)
+            Size = New Size(100, 20)
+        End Sub
+        Protected Overridable Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemTextEdit
+        End Function
+        Public ReadOnly Property Properties As RepositoryItemTextEdit
+            Get
+                Return _props
+            End Get
+        End Property
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return _props.ReadOnly
+            End Get
+            Set(value As Boolean)
+                _props.ReadOnly = value
+            End Set
+        End Property
+        Public Overrides Property Text As String
+            Get
+                Return MaskBox.Text
+            End Get
+            Set(value As String)
+                MaskBox.Text = value
+            End Set
+        End Property
+        Public Shadows Property BackColor As Color
+            Get
+                Return MaskBox.BackColor
+            End Get
+            Set(value As Color)
+                MaskBox.BackColor = value
+            End Set
+        End Property
+        Public Shadows Property ForeColor As Color
+            Get
+                Return MaskBox.ForeColor
+            End Get
+            Set(value As Color)
+                MaskBox.ForeColor = value
+            End Set
+        End Property
+        Public Shadows Function Focus() As Boolean
+            Return MaskBox.Focus()
+        End Function
+        Public Shadows ReadOnly Property Focused As Boolean
+            Get
+                Return MaskBox.Focused
+            End Get
+        End Property
+
+        ''' <summary>The edited value: Nothing until assigned, then the assigned object or the typed text.</summary>
+        <Browsable(False)>
+        Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                SetEditValue(NormalizeValue(value), True)
+            End Set
+        End Property
+        Protected Overridable Function NormalizeValue(value As Object) As Object
+            Return value
+        End Function
+        Protected Sub SetEditValue(value As Object, updateText As Boolean)
+            Dim changed = Not Object.Equals(_editValue, value)
+            _editValue = value
+            If updateText Then ShowValue()
+            If changed Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+        End Sub
+        ''' <summary>Puts the display text of EditValue into the box (raising TextChanged when it differs).</summary>
+        Protected Sub ShowValue()
+            Dim t = ValueToText(_editValue)
+            If t = MaskBox.Text Then Return
+            _settingText = True
+            Try
+                MaskBox.Text = t
+            Finally
+                _settingText = False
+            End Try
+        End Sub
+        Protected Overridable Function ValueToText(value As Object) As String
+            If TypeOf value Is String Then Return CStr(value)
+            Return _props.GetDisplayText(value)
+        End Function
+        ''' <summary>The value typed text stands for.</summary>
+        Protected Overridable Function TextToValue(text As String) As Object
+            Return text
+        End Function
+        Private Sub MaskBoxTextChanged(sender As Object, e As EventArgs)
+            If Not _settingText Then SetEditValue(TextToValue(MaskBox.Text), False)
+            OnTextChanged(e)
+        End Sub
+
+        ''' <summary>Re-applies Properties (read-only state, length, colours, alignment, buttons) to the control.</summary>
+        Protected Overridable Sub ApplyProperties()
+            MaskBox.ReadOnly = _props.ReadOnly
+            MaskBox.MaxLength = If(_props.MaxLength > 0, _props.MaxLength, 32767)
+            Dim a = _props.Appearance
+            If a.Options.UseBackColor AndAlso Not a.BackColor.IsEmpty Then MaskBox.BackColor = a.BackColor
+            If a.Options.UseForeColor AndAlso Not a.ForeColor.IsEmpty Then MaskBox.ForeColor = a.ForeColor
+            If a.Options.UseFont AndAlso a.Font IsNot Nothing Then MaskBox.Font = a.Font
+            Dim h = a.HorizontalAlignment()
+            If h.HasValue Then MaskBox.TextAlign = h.Value
+            If _props.BorderStyle = BorderStyles.NoBorder Then MaskBox.BorderStyle = Windows.Forms.BorderStyle.None
+            If _editValue IsNot Nothing Then ShowValue()
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If Not e.Handled AndAlso e.KeyCode = Keys.Enter AndAlso EnterMoveNextControl AndAlso e.Modifiers = Keys.None Then
+                Dim f = FindForm()
+                If f IsNot Nothing Then f.SelectNextControl(Me, True, True, True, True)
+                e.Handled = True : e.SuppressKeyPress = True
+            End If
+        End Sub
+    End Class
+
+    ''' <summary>A TextEdit with side buttons (Properties.Buttons); a click raises ButtonClick with the button, also when read-only.</summary>
+    Public Class ButtonEdit
+        Inherits TextEdit
+        Private ReadOnly _buttonControls As New List(Of Button)
+        Public Event ButtonClick(sender As Object, e As ButtonPressedEventArgs)
+
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemButtonEdit
+        End Function
+        Public Shadows ReadOnly Property Properties As RepositoryItemButtonEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemButtonEdit)
+            End Get
+        End Property
+
+        ''' <summary>Clicks a button as the user would: raises ButtonClick (and the Properties' ButtonClick).</summary>
+        Public Overridable Sub PerformClick(button As EditorButton)
+            If button Is Nothing Then Return
+            Dim e As New ButtonPressedEventArgs(button)
+            RaiseEvent ButtonClick(Me, e)
+            Properties.RaiseButtonClick(Me, e)
+        End Sub
+
+        Protected Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            For Each c In _buttonControls
+                Controls.Remove(c)
+                c.Dispose()
+            Next
+            _buttonControls.Clear()
+            Dim bs = Properties.Buttons
+            For i = bs.Count - 1 To 0 Step -1
+                Dim b = bs(i)
+                Dim img = b.ImageOptions?.Image
+                Dim c As New SideButton With {.Text = b.GlyphText(), .Image = img, .Enabled = b.Enabled, .Visible = b.Visible, .BackColor = SystemColors.Control,
+                                              .Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right),
+                                              .Width = If(b.Width > 0, b.Width, If(img IsNot Nothing, img.Width + 6, 20)), .Cursor = Cursors.Default}
+                AddHandler c.Click, Sub(s, e) PerformClick(b)
+                _buttonControls.Add(c)
+                Controls.Add(c)
+            Next
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            For Each b In Properties.Buttons
+                If b.Enabled AndAlso b.Shortcut IsNot Nothing AndAlso b.Shortcut.Key <> Keys.None AndAlso b.Shortcut.Key = e.KeyData Then
+                    PerformClick(b)
+                    e.Handled = True
+                    Return
+                End If
+            Next
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        ''' <summary>A side button that never takes the focus from the text.</summary>
+        Private Class SideButton
+            Inherits Button
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+                TabStop = False
+                Padding = Padding.Empty
+                Margin = Padding.Empty
+                Font = New Font(SystemFonts.DefaultFont.FontFamily, 7)
+            End Sub
+        End Class
+
+        ''' <summary>Shows a drop-down control under the editor.</summary>
+        Protected Sub ShowDropDown(content As Control)
+            Dim host As New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
+            Dim dd As New ToolStripDropDown With {.Padding = Padding.Empty, .AutoClose = True}
+            dd.Items.Add(host)
+            AddHandler dd.Closed, Sub(s, e) dd.Dispose()
+            dd.Show(Me, New Point(0, Height))
+            content.Focus()
+        End Sub
+    End Class
+
+    ''' <summary>A date box: EditValue is a Date or Nothing, Text the date in the current culture's short format; the combo button opens a calendar.</summary>
+    Public Class DateEdit
+        Inherits ButtonEdit
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemDateEdit
+        End Function
+        Public Shadows ReadOnly Property Properties As RepositoryItemDateEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemDateEdit)
+            End Get
+        End Property
+        Public Property DateTime As Date
+            Get
+                Return If(TypeOf EditValue Is Date, CDate(EditValue), Date.MinValue)
+            End Get
+            Set(value As Date)
+                EditValue = value
+            End Set
+        End Property
+        Protected Overrides Function NormalizeValue(value As Object) As Object
+            If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
+            If TypeOf value Is String Then Return TextToValue(CStr(value))
+            Return value
+        End Function
+        Protected Overrides Function ValueToText(value As Object) As String
+            Return Properties.GetDisplayText(value)
+        End Function
+        Protected Overrides Function TextToValue(text As String) As Object
+            Dim d As Date
+            If text.Trim() <> "" AndAlso Date.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Return d
+            Return Nothing
+        End Function
+        Public Overrides Sub PerformClick(button As EditorButton)
+            If button IsNot Nothing AndAlso IsDropDownKind(button.Kind) Then ShowPopup() Else MyBase.PerformClick(button)
+        End Sub
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
+            MyBase.OnKeyDown(e)
+        End Sub
+        Public Sub ShowPopup()
+            If Properties.ReadOnly Then Return
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+            If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
+            cal.Size = cal.PreferredSize
+            AddHandler cal.DateSelected, Sub(s, e)
+                                             EditValue = e.Start.Date
+                                             CType(cal.Parent, ToolStripDropDown)?.Close()
+                                         End Sub
+            ShowDropDown(cal)
+        End Sub
+        Friend Shared Function IsDropDownKind(k As ButtonPredefines) As Boolean
+            Return k = ButtonPredefines.Combo OrElse k = ButtonPredefines.DropDown
+        End Function
+    End Class
+
+    ''' <summary>A lookup box: EditValue holds the key (ValueMember) of a DataSource row, the text shows its DisplayMember.</summary>
+    Public Class LookUpEdit
+        Inherits ButtonEdit
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemLookUpEdit
+        End Function
+        Public Shadows ReadOnly Property Properties As RepositoryItemLookUpEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemLookUpEdit)
+            End Get
+        End Property
+        ''' <summary>The data-source row of the current EditValue (a DataRowView for a DataTable), or Nothing.</summary>
+        Public Function GetSelectedDataRow() As Object
+            Return Properties.FindRow(EditValue)
+        End Function
+        Protected Overrides Function ValueToText(value As Object) As String
+            Return Properties.GetDisplayText(value)
+        End Function
+        ''' <summary>Assigned text selects the row showing that text.</summary>
+        Protected Overrides Function TextToValue(text As String) As Object
+            For Each r In Properties.GetRows()
+                If String.Equals(Properties.GetRowDisplayText(r), text, StringComparison.CurrentCultureIgnoreCase) Then Return Properties.GetKeyValue(r)
+            Next
+            Return Nothing
+        End Function
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            e.Handled = True
+        End Sub
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
+            If e.KeyCode = Keys.Delete AndAlso e.Control AndAlso Not Properties.ReadOnly Then EditValue = Nothing : e.Handled = True : Return
+            MyBase.OnKeyDown(e)
+        End Sub
+        Public Overrides Sub PerformClick(button As EditorButton)
+            If button IsNot Nothing AndAlso DateEdit.IsDropDownKind(button.Kind) Then ShowPopup() Else MyBase.PerformClick(button)
+        End Sub
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If e.Button = MouseButtons.Left Then ShowPopup()
+        End Sub
+        ''' <summary>Opens the list of DataSource rows; a click or Enter picks one.</summary>
+        Public Sub ShowPopup()
+            If Properties.ReadOnly OrElse Not Enabled Then Return
+            Dim cols = Properties.DropDownColumns()
+            Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False,
+                                         .HeaderStyle = If(cols.Count > 1, ColumnHeaderStyle.Nonclickable, ColumnHeaderStyle.None)}
+            For Each c In cols
+                lv.Columns.Add(If(c.Caption = "", c.FieldName, c.Caption), Math.Max(Width \ cols.Count - 4, 60))
+            Next
+            For Each r In Properties.GetRows()
+                Dim texts = cols.Select(Function(c)
+                                            Dim v = RepositoryItemLookUpEdit.GetFieldValue(r, c.FieldName)
+                                            Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
+                                        End Function).ToArray()
+                Dim it As New ListViewItem(texts) With {.Tag = r}
+                lv.Items.Add(it)
+                If RepositoryItemLookUpEdit.ValuesEqual(Properties.GetKeyValue(r), EditValue) Then it.Selected = True : it.Focused = True
+            Next
+            lv.Size = New Size(Math.Max(Width, 150), Math.Min(20 + 18 * Math.Max(lv.Items.Count, 1), 300))
+            Dim pick = Sub()
+                           If lv.SelectedItems.Count = 0 Then Return
+                           Dim row = lv.SelectedItems(0).Tag
+                           CType(lv.Parent, ToolStripDropDown)?.Close()
+                           EditValue = Properties.GetKeyValue(row)
+                       End Sub
+            AddHandler lv.MouseClick, Sub(s, e) pick()
+            AddHandler lv.KeyDown, Sub(s, e)
+                                       If e.KeyCode = Keys.Enter Then pick()
+                                   End Sub
+            ShowDropDown(lv)
+        End Sub
+    End Class
+
+    ''' <summary>A check box with Properties (Caption, ReadOnly).</summary>
+    Public Class CheckEdit
+        Inherits CheckBox
+        Public ReadOnly Property Properties As New RepositoryItemCheckEdit
+        Public Property MenuManager As IDXMenuManager
+        Public Sub New()
+            AddHandler Properties.PropertiesChanged, Sub(s, e)
+                                                         Text = Properties.Caption
+                                                         AutoCheck = Not Properties.ReadOnly
+                                                     End Sub
+        End Sub
+    End Class
+
+    ''' <summary>A picture box with Properties (SizeMode, colours).</summary>
+    Public Class PictureEdit
+        Inherits PictureBox
+        Public ReadOnly Property Properties As New RepositoryItemPictureEdit
+        Public Property MenuManager As IDXMenuManager
+        Public Sub New()
+            AddHandler Properties.PropertiesChanged, Sub(s, e)
+                                                         Select Case Properties.SizeMode
+                                                             Case PictureSizeMode.Clip : SizeMode = PictureBoxSizeMode.Normal
+                                                             Case PictureSizeMode.Zoom, PictureSizeMode.Squeeze : SizeMode = PictureBoxSizeMode.Zoom
+                                                             Case Else : SizeMode = PictureBoxSizeMode.StretchImage
+                                                         End Select
+                                                         If Properties.Appearance.Options.UseBackColor Then BackColor = Properties.Appearance.BackColor
+                                                     End Sub
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,256 @@
+Imports System.Reflection
+Imports ObredexCommon
+Imports ObredexCommon.Obredex.Editors
+Imports DravaLin
+
+''' <summary>Steps shared by the bank and branch tests: menu, answers to questions, events, test rows.</summary>
+Friend Module BankaAdim
+
+    Public ReadOnly Property M As String
+        Get
+            Ortam.Kur()
+            Return Islemler.MasterName
+        End Get
+    End Property
+
+    ''' <summary>Queues the answers to the next questions (True = Yes) and forgets the texts shown so far.</summary>
+    Public Sub Yanitla(ParamArray evet() As Boolean)
+        Messages.Yanitlar = New Queue(Of DialogResult)(evet.Select(Function(b) If(b, DialogResult.Yes, DialogResult.No)))
+        Messages.Gecmis.Clear()
+    End Sub
+
+    ''' <summary>Clicks the main menu entry with this caption and returns the form it shows.</summary>
+    Public Function MenudenAc(Of T As Form)(baslik As String) As T
+        Ortam.Kur()
+        Using menu As New FrmAnaMenu
+            menu.Show()
+            menu.Girisler.First(Function(b) b.Text = baslik).PerformClick()
+            Ortam.Bekle()
+        End Using
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Closes every open form of the program, answering Yes to any question.</summary>
+    Public Sub HepsiniKapat()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(FrmAnaMenu).Assembly).ToList()
+            Yanitla(True, True, True)
+            f.Close()
+            f.Dispose()
+        Next
+        Yanitla()
+    End Sub
+
+    ''' <summary>Raises a control's protected On... method, as the user's key, focus change or double-click does.</summary>
+    Public Sub Olay(c As Control, ad As String, e As EventArgs)
+        GetType(Control).GetMethod(ad, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Ortam.Bekle(20)
+    End Sub
+
+    Public Sub Tus(c As Control, k As Keys)
+        Olay(c, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    Public Sub BankaEkle(kod As String, ad As String)
+        Ortam.Calistir("INSERT INTO " & M & "..BANKTAN (BANKNO, BANKADI, BANKACIKLAMA1, BANKACIKLAMA2, BANKACIKLAMA3) VALUES (@K, @A, '', '', '')", "@K", kod, "@A", ad)
+    End Sub
+
+    Public Function Banka(kod As String) As DataTable
+        Return Ortam.Sorgu("SELECT * FROM " & M & "..BANKTAN WHERE BANKNO=@K", "@K", kod)
+    End Function
+
+    ''' <summary>Deletes the test rows: banks and branches whose code starts with the prefix.</summary>
+    Public Sub Temizle(onek As String)
+        Ortam.Calistir("DELETE FROM " & M & "..BANKSUBETAN WHERE BANSUBNO LIKE @K OR BANSUBBANKANO LIKE @K", "@K", onek & "%")
+        Ortam.Calistir("DELETE FROM " & M & "..BANKTAN WHERE BANKNO LIKE @K", "@K", onek & "%")
+    End Sub
+
+End Module
+
+''' <summary>J1 (bank card) and J2 (bank picker).</summary>
+Public Class BankaTests
+    Implements IDisposable
+
+    Const Onek As String = "ZZJB"
+    Private ReadOnly Msg As New Messages()
+
+    Public Sub New()
+        Ortam.Kur()
+        Yanitla()
+        Temizle(Onek)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        HepsiniKapat()
+        Temizle(Onek)
+    End Sub
+
+    <Fact>
+    Public Sub J1_YeniBanka_MenudenAcilipKaydedilir()
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.txtBankaKodu.Text = Onek & "1"
+        f.txtBankaAdi.Text = "Jbtest Bankası"
+        f.txtaciklama1.Text = "Açıklama 1"
+        Yanitla(True)
+        f.btnKaydet.PerformClick()
+        Dim r = Banka(Onek & "1")
+        Assert.Equal(1, r.Rows.Count)
+        Assert.Equal("Jbtest Bankası", r.Rows(0)("BANKADI").ToString.Trim)
+        Assert.Equal("Açıklama 1", r.Rows(0)("BANKACIKLAMA1").ToString.Trim)
+        Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
+        Assert.Equal("Eski Kart", f.durum.Text)
+        Assert.True(f.txtBankaKodu.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub J2_BankaListesi_YildizliSuzgecVeEnterIleSecilir()
+        BankaEkle(Onek & "1", "Jbtest Alfa")
+        BankaEkle(Onek & "2", "Jbtest Beta")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        Dim satir = -1
+        Ortam.Acilinca(Of FrmListBanka)(Sub(l)
+                                            l.txtAra.Text = "jbt*beta"
+                                            satir = l.GridViewBankaListesi.DataRowCount
+                                            l.GridViewBankaListesi.FocusedRowHandle = 0
+                                            Tus(l.GridControl1, Keys.Enter)
+                                        End Sub)
+        f.btnListe.PerformClick()
+        Assert.Equal(1, satir)
+        Assert.Equal(Onek & "2", f.txtBankaKodu.Text)
+        Assert.Equal("Jbtest Beta", f.txtBankaAdi.Text)
+        Assert.Equal("Eski Kart", f.durum.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Kaydet_VarOlanKartiGunceller_KaydetYeniBosKartAcar()
+        BankaEkle(Onek & "1", "Eski Ad")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.Eski(Onek & "1")
+        f.txtBankaAdi.Text = "Yeni Ad"
+        Yanitla(True)
+        f.btnKaydetYeni.PerformClick()
+        Dim r = Banka(Onek & "1")
+        Assert.Equal(1, r.Rows.Count)
+        Assert.Equal("Yeni Ad", r.Rows(0)("BANKADI").ToString.Trim)
+        Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
+        Assert.Equal("Yeni Kart", f.durum.Text)
+        Assert.Equal("", f.txtBankaKodu.Text)
+        Assert.False(f.txtBankaKodu.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub Kaydet_BosKodUyarirVeKaydetmez()
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.txtBankaAdi.Text = "Jbtest Kodsuz"
+        Yanitla(True)
+        f.btnKaydet.PerformClick()
+        Assert.Equal({"Lütfen Banka Kodu Giriniz ..."}, Messages.Gecmis)
+        Assert.Equal(0, Ortam.Sorgu("SELECT * FROM " & M & "..BANKTAN WHERE BANKADI=@A", "@A", "Jbtest Kodsuz").Rows.Count)
+        Assert.Equal("Yeni Kart", f.durum.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Sil_IkiSoruylaSiler()
+        BankaEkle(Onek & "1", "Jbtest Silinecek")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.Eski(Onek & "1")
+        Yanitla(False)
+        f.btnSil.PerformClick()
+        Assert.Equal(1, Banka(Onek & "1").Rows.Count)
+        Yanitla(True, True)
+        f.btnSil.PerformClick()
+        Assert.Equal(1, Banka(Onek & "1").Rows.Count)
+        Assert.Equal("Eski Kart", f.durum.Text)
+        Yanitla(True, False)
+        f.btnSil.PerformClick()
+        Assert.Equal(0, Banka(Onek & "1").Rows.Count)
+        Assert.Equal({Msg.AskDelete, "İşlemi Kesmek İster Misiniz ...", Msg.Deleted}, Messages.Gecmis)
+        Assert.Equal("Yeni Kart", f.durum.Text)
+        Assert.Equal("", f.txtBankaKodu.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Gezinme_SonrakiVeSonKenardaDurur()
+        BankaEkle(Onek & "1", "Jbtest Alfa")
+        BankaEkle(Onek & "2", "Jbtest Beta")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.Eski(Onek & "1")
+        f.btnSonraki.PerformClick()
+        Assert.Equal(Onek & "2", f.txtBankaKodu.Text)
+        Yanitla()
+        f.btnSonraki.PerformClick()
+        Assert.Equal({"Banka Kartı Bulunamadı ..."}, Messages.Gecmis)
+        Assert.Equal(Onek & "2", f.txtBankaKodu.Text)
+        f.btnIlk.PerformClick()
+        Dim ilk = f.txtBankaKodu.Text
+        Assert.NotEqual(Onek & "2", ilk)
+        Yanitla()
+        f.btnOnceki.PerformClick()
+        Assert.Equal({"Banka Kartı Bulunamadı ..."}, Messages.Gecmis)
+        Assert.Equal(ilk, f.txtBankaKodu.Text)
+        f.btnSon.PerformClick()
+        Assert.Equal(Onek & "2", f.txtBankaKodu.Text)
+        f.btnOnceki.PerformClick()
+        Assert.Equal(Onek & "1", f.txtBankaKodu.Text)
+    End Sub
+
+    <Fact>
+    Public Sub KodArama_TekEslesmeAcar_CokVeyaSifirEslesmeListeyeGider()
+        BankaEkle(Onek & "1", "Jbtest Alfa")
+        BankaEkle(Onek & "2", "Jbtest Beta")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.txtBankaKodu.Text = Onek & "1"
+        Tus(f.txtBankaKodu, Keys.Enter)
+        Assert.Equal("Jbtest Alfa", f.txtBankaAdi.Text)
+        Assert.Equal("Eski Kart", f.durum.Text)
+
+        For Each aranan In {"jbtest", Onek & "YOK"}
+            f.btnYeni.PerformClick()
+            f.txtBankaKodu.Text = aranan
+            Dim ara = "", satir = -1
+            Ortam.Acilinca(Of FrmListBanka)(Sub(l)
+                                                ara = l.txtAra.Text
+                                                satir = l.GridViewBankaListesi.DataRowCount
+                                                Tus(l.GridControl1, Keys.Escape)
+                                            End Sub)
+            Tus(f.txtBankaKodu, Keys.Enter)
+            Assert.Equal(aranan, ara)
+            Assert.Equal(If(aranan = "jbtest", 2, 0), satir)
+            Assert.Equal("Yeni Kart", f.durum.Text)
+            Assert.Equal("", f.txtBankaAdi.Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub BankaListesi_CiftTiklamaSecer_OklarBastanSonaDoner()
+        BankaEkle(Onek & "1", "Jbtest Alfa")
+        BankaEkle(Onek & "2", "Jbtest Beta")
+        Using l As New FrmListBanka
+            l.Show()
+            l.txtAra.Text = "jbtest"
+            Dim g = l.GridViewBankaListesi
+            Assert.Equal(2, g.DataRowCount)
+            g.FocusedRowHandle = 0
+            Tus(l.GridControl1, Keys.Up)
+            Assert.Equal(1, g.FocusedRowHandle)
+            Tus(l.GridControl1, Keys.Down)
+            Assert.Equal(0, g.FocusedRowHandle)
+            Olay(l.GridControl1, "OnDoubleClick", EventArgs.Empty)
+            Assert.Equal(DialogResult.OK, l.DialogResult)
+            Assert.Equal(g.GetDataRow(0)("BANKNO").ToString, l.Result.Single().BankaNo)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Kapat_KaydedilmemisDegisiklikteSorar()
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.txtBankaAdi.Text = "Jbtest Yarım"
+        Yanitla(False)
+        f.Close()
+        Assert.Equal({Msg.AskClose}, Messages.Gecmis)
+        Assert.True(f.Visible)
+        Yanitla(True)
+        f.Close()
+        Assert.False(f.Visible)
+    End Sub
+
+End Class
