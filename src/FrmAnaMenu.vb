@@ -14,6 +14,17 @@ Public Class FrmAnaMenu
         Controls.Add(Liste)
         Ekle("Bankalar", Sub() Call New FrmTanimBanka().Show())
         Ekle("Banka Şubeleri", Sub() Call New FrmTanimBankaSube().Show())
+        Ekle("Yeni Banka Fişi", Sub()
+                                    Dim frm As New FrmBankaFisTipList()
+                                    If frm.ShowDialog() = DialogResult.OK Then
+                                        Dim fis As New FrmBankaFis
+                                        fis.Yeni_banka_fisi(frm.Result(0).FisTipNo)
+                                        fis.Show()
+                                    End If
+                                End Sub)
+        Ekle("Banka Fişleri", Sub() Call New FrmListBankaFis(False).Show())
+        Ekle("Banka Hareketleri", Sub() Call New FrmListBankaHar(False).Show())
+        Ekle("Banka Ekstresi", Sub() Call New FrmBankaEkstre().Show())
     End Sub
 
     Private Sub Ekle(baslik As String, ac As Action)

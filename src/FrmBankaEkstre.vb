@@ -166,6 +166,7 @@ order by SIRATAR,BANHARKAYONC,BANHARREFNO"
                 Msg.Mesaj("Yazdırılacak Veri Bulunamadı ...", True)
                 Exit Sub
             End If
+            GridControl1.ShowPrintPreview()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -4,7 +4,7 @@ Imports ObredexCommon.Islemler
 Imports ObredexCommon.Obredex
 Imports System.Data.SqlClient
 Public Class FrmListBankaFis
-    Dim Msg As Obredex.Editors.Messages
+    Dim Msg As New Obredex.Editors.Messages
     Public Result As New List(Of IResult)
     Dim FormDialog As Boolean = False
     Private Yetki As New Obredex.Yetki.Controls(KulInfo.KULYETKIKOD, Command)

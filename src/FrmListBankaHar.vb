@@ -138,7 +138,7 @@ Public Class FrmListBankaHar
             If GridViewBankaFisKalemListesi.FocusedRowHandle < 0 Then Exit Sub
             ' Read from the SELECT * row, not from a grid column; a DBNull code becomes an empty
             ' string, so the next line stops there.
-            Dim Bcod As String = GridViewBankaFisKalemListesi.GetFocusedRowCellValue("BANHARKASKOD").ToString
+            Dim Bcod As String = GridViewBankaFisKalemListesi.GetFocusedRowCellValue("BANHARHESKOD").ToString
             If Bcod = "" Then Exit Sub
             Dim FrmTip As New FrmBankaFisTipList
             If FrmTip.ShowDialog() = DialogResult.OK Then

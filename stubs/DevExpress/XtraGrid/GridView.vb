@@ -428,7 +428,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 dc.Visible = c.Visible
                 StyleFrom(c.AppearanceHeader, dc.HeaderCell.Style)
                 Dim t = FieldType(c.FieldName)
-                If t IsNot Nothing AndAlso t IsNot GetType(String) AndAlso t IsNot GetType(Boolean) AndAlso (t.IsPrimitive OrElse t Is GetType(Decimal)) Then dc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                If t IsNot Nothing AndAlso t IsNot GetType(Boolean) AndAlso (t.IsPrimitive OrElse t Is GetType(Decimal)) AndAlso Not TypeOf c.ColumnEdit Is RepositoryItemLookUpEdit Then dc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 dc.DefaultCellStyle.Padding = New Padding(0, 0, CellButtons(c).Count * BW, 0)
                 Dim vis = VisibleColumns.Where(Function(x) x.Col IsNot Nothing).ToList()
                 For i = 0 To vis.Count - 1   ' visible columns first, in VisibleIndex order (the grid's own DisplayIndex is unreliable on Mono)
