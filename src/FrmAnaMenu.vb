@@ -14,6 +14,8 @@ Public Class FrmAnaMenu
         Controls.Add(Liste)
         Ekle("Bankalar", Sub() Call New FrmTanimBanka().Show())
         Ekle("Banka Şubeleri", Sub() Call New FrmTanimBankaSube().Show())
+        Ekle("Banka Hesap Tipleri", Sub() Call New FrmTanimBankaHesapTip(FrmTanimBankaHesapTip.Tip.Tanim).Show())
+        Ekle("Banka Hesapları", Sub() Call New FrmListBankHesap(False).Show())
         Ekle("Yeni Banka Fişi", Sub()
                                     Dim frm As New FrmBankaFisTipList()
                                     If frm.ShowDialog() = DialogResult.OK Then

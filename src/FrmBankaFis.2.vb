@@ -131,11 +131,11 @@ Partial Public Class FrmBankaFis
             RepOdendimi.DisplayMember = "name"
 
 
-            ' The source lookup lists the Moduller enum, and a new voucher defaults to BANKA.
+            ' The source lookup lists the Moduller enum. Its value was set by eski_banka_fisi or
+            ' Yeni_banka_fisi, which every opener calls before Show.
             txtbanfiskaynak.Properties.DataSource = Cevir.EnumToDatatable(GetType(Moduller))
             txtbanfiskaynak.Properties.ValueMember = "ID"
             txtbanfiskaynak.Properties.DisplayMember = "NAME"
-            txtbanfiskaynak.EditValue = Moduller.BANKA
 
             ' A failure while loading the field captions is reported without skipping the rest of
             ' the load.
@@ -265,7 +265,7 @@ Partial Public Class FrmBankaFis
                 TipGenel = ManageFisTip.ParamFisTip.BankaGenel
 
 
-                Text = "Banka Fiş (" & TipFis.BANFTKOD.ToString & ")(" & txtbanfisrefno.Text.Trim & ")"
+                Text = "Banka Fiş (" & TipFis.BANFTKOD.ToString & ")(" & banfisrefno.Trim & ")"
 
 
                 ' Dt is ReadOnly and stays bound to the grid, so only its rows are cleared. Fill

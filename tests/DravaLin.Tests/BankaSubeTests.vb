@@ -39,12 +39,6 @@ Public Class BankaSubeTests
         Return f
     End Function
 
-    ''' <summary>Clicks the editor's first button as the user does.</summary>
-    Private Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit)
-        ed.PerformClick(ed.Properties.Buttons(0))
-        Ortam.Bekle(20)
-    End Sub
-
     ''' <summary>The error mark the form's error provider shows on a control ("" when none).</summary>
     Private Function Hata(f As FrmTanimBankaSube, c As Control) As String
         Dim ep = GetType(FrmTanimBankaSube).GetField("errorprovider", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
@@ -231,6 +225,42 @@ Public Class BankaSubeTests
         Olay(f.txtsubekod, "OnLeave", EventArgs.Empty)
         Assert.Equal("Jbsube Alfa", f.txtSubeAdi.Text)
         Assert.Equal("Eski Kart", f.durum.Text)
+    End Sub
+
+    ''' <summary>Picks, in the next picker of type T that opens, the first row matching the search text.</summary>
+    Private Sub Secilince(Of T As ObredexForms.Ic.FrmSecim)(ara As String)
+        Ortam.Acilinca(Of T)(Sub(l)
+                                 l.txtAra.Text = ara
+                                 l.Sec()
+                             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Secimler_UlkeIlIlceVeOzelKodlarKaydaGirer()
+        Dim f = Kart()
+        f.txtsubekod.Text = "S1"
+        f.txtSubeAdi.Text = "Jbsube Merkez"
+        f.txtulke.Text = ""
+        Yanitla()
+        Dugme(f.txtil)
+        Assert.Equal({"Lütfen Önce Ülke Seçimi Yapınız ..."}, Messages.Gecmis)
+        Secilince(Of ObredexForms.FrmListBolgeAdres)("alm")
+        Dugme(f.txtulke)
+        Secilince(Of ObredexForms.FrmListBolgeAdres)("")
+        Dugme(f.txtil)
+        Secilince(Of ObredexForms.FrmListBolgeAdres)("")
+        Dugme(f.txtilce)
+        Secilince(Of ObredexForms.FrmListOzkod)("ege")
+        Dugme(f.txtozkod1)
+        Secilince(Of ObredexForms.FrmListOzkod)("kurum")
+        Dugme(f.txtozkod2)
+        Assert.Equal({"Almanya", "Berlin", "Mitte", "BOLGE2", "KURUMSAL"}, {f.txtulke.Text, f.txtil.Text, f.txtilce.Text, f.txtozkod1.Text, f.txtozkod2.Text})
+        Yanitla(True)
+        f.btnKaydet.PerformClick()
+        Dim r = Sube(B1, "S1").Rows(0)
+        Assert.Equal({"Almanya", "Berlin", "Mitte", "BOLGE2", "KURUMSAL"}, {"BANSUBULKE", "BANSUBIL", "BANSUBILCE", "BANSUBOZKOD1", "BANSUBOZKOD2"}.Select(Function(c) r(c).ToString.Trim))
+        f.txtulke.Text = ""
+        Assert.Equal({"", ""}, {f.txtil.Text, f.txtilce.Text})
     End Sub
 
     <Fact>

@@ -50,6 +50,12 @@ Friend Module BankaAdim
         Olay(c, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>Clicks the editor's first side button as the user does.</summary>
+    Public Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit)
+        ed.PerformClick(ed.Properties.Buttons(0))
+        Ortam.Bekle(20)
+    End Sub
+
     Public Sub BankaEkle(kod As String, ad As String)
         Ortam.Calistir("INSERT INTO " & M & "..BANKTAN (BANKNO, BANKADI, BANKACIKLAMA1, BANKACIKLAMA2, BANKACIKLAMA3) VALUES (@K, @A, '', '', '')", "@K", kod, "@A", ad)
     End Sub
@@ -58,10 +64,10 @@ Friend Module BankaAdim
         Return Ortam.Sorgu("SELECT * FROM " & M & "..BANKTAN WHERE BANKNO=@K", "@K", kod)
     End Function
 
-    ''' <summary>Deletes the test rows: banks and branches whose code starts with the prefix.</summary>
+    ''' <summary>Deletes the test rows: banks and branches whose code starts with the prefix, and banks named Jbtest...</summary>
     Public Sub Temizle(onek As String)
         Ortam.Calistir("DELETE FROM " & M & "..BANKSUBETAN WHERE BANSUBNO LIKE @K OR BANSUBBANKANO LIKE @K", "@K", onek & "%")
-        Ortam.Calistir("DELETE FROM " & M & "..BANKTAN WHERE BANKNO LIKE @K", "@K", onek & "%")
+        Ortam.Calistir("DELETE FROM " & M & "..BANKTAN WHERE BANKNO LIKE @K OR BANKADI LIKE @A", "@K", onek & "%", "@A", "Jbtest%")
     End Sub
 
 End Module
@@ -221,7 +227,27 @@ Public Class BankaTests
     End Sub
 
     <Fact>
-    Public Sub BankaListesi_CiftTiklamaSecer_OklarBastanSonaDoner()
+    Public Sub KodDugmesi_CiftTiklananBankayiAcar_KaydedilmemisDegisiklikteSorar()
+        BankaEkle(Onek & "1", "Jbtest Alfa")
+        Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
+        f.txtBankaAdi.Text = "Jbtest Yarım"
+        For Each evet In {False, True}
+            Ortam.Acilinca(Of FrmListBanka)(Sub(l)
+                                                l.txtAra.Text = "jbtest alfa"
+                                                l.GridViewBankaListesi.FocusedRowHandle = 0
+                                                Olay(l.GridControl1, "OnDoubleClick", EventArgs.Empty)
+                                            End Sub)
+            Yanitla(evet)
+            Dugme(f.txtBankaKodu)
+            Assert.Equal({Msg.AskAdd}, Messages.Gecmis)
+            Assert.Equal(If(evet, "Jbtest Alfa", "Jbtest Yarım"), f.txtBankaAdi.Text)
+        Next
+        Assert.Equal(Onek & "1", f.txtBankaKodu.Text)
+        Assert.Equal("Eski Kart", f.durum.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BankaListesi_OklarBastanSonaDoner_DisaVerAcilir()
         BankaEkle(Onek & "1", "Jbtest Alfa")
         BankaEkle(Onek & "2", "Jbtest Beta")
         Using l As New FrmListBanka
@@ -234,9 +260,13 @@ Public Class BankaTests
             Assert.Equal(1, g.FocusedRowHandle)
             Tus(l.GridControl1, Keys.Down)
             Assert.Equal(0, g.FocusedRowHandle)
-            Olay(l.GridControl1, "OnDoubleClick", EventArgs.Empty)
-            Assert.Equal(DialogResult.OK, l.DialogResult)
-            Assert.Equal(g.GetDataRow(0)("BANKNO").ToString, l.Result.Single().BankaNo)
+            Dim acildi = False
+            Ortam.Acilinca(Of ObredexForms.FrmExport)(Sub(x)
+                                                          acildi = True
+                                                          x.Close()
+                                                      End Sub)
+            l.GroupControl2.PerformClick(l.GroupControl2.CustomHeaderButtons(0))
+            Assert.True(acildi)
         End Using
     End Sub
 

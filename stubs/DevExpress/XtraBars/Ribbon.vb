@@ -139,7 +139,7 @@ Namespace DevExpress.XtraBars.Ribbon
             _tabs = New TabControl With {.Dock = DockStyle.Fill}
             For Each p In Pages.Where(Function(x) x.Visible)
                 Dim tp As New TabPage(p.Text) With {.Name = p.Name}
-                Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Fill,
+                Dim strip As New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.Fill, .Font = Font,
                                                  .LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow}
                 For Each g In p.Groups.Where(Function(x) x.Visible)
                     If strip.Items.Count > 0 Then strip.Items.Add(New ToolStripSeparator())

@@ -23,7 +23,6 @@ Namespace DevExpress.XtraEditors.Controls
         Delete = 6
         OK = 7
         Plus = 8
-        Minus = 9
         Redo = 10
         Undo = 11
         Combo = 12
@@ -36,6 +35,7 @@ Namespace DevExpress.XtraEditors.Controls
         Separator = 19
         Search = 20
         Clear = 21
+        Minus = 22
     End Enum
     Public Enum CameraMenuItemVisibility
         Auto = 0

@@ -15,7 +15,7 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _props As RepositoryItemTextEdit
         Private _editValue As Object
         Private _settingText As Boolean
-        Public ReadOnly Property MaskBox As New TextBox With {.Dock = DockStyle.Fill}
+        Public ReadOnly Property MaskBox As New TextBox
         Public Event EditValueChanged As EventHandler
         Public Property EnterMoveNextControl As Boolean
         Public Property MenuManager As IDXMenuManager
@@ -140,11 +140,25 @@ Namespace DevExpress.XtraEditors
             If _editValue IsNot Nothing Then ShowValue()
         End Sub
 
+        ''' <summary>The box takes the room the side buttons leave, centred vertically.</summary>
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim r = ClientRectangle
+            For Each c As Control In Controls
+                Dim b = TryCast(c.Tag, EditorButton)
+                If c Is MaskBox OrElse (b IsNot Nothing AndAlso Not b.Visible) Then Continue For
+                If c.Dock = DockStyle.Left Then r.Width -= c.Right - r.X : r.X = c.Right
+                If c.Dock = DockStyle.Right Then r.Width = Math.Min(r.Right, c.Left) - r.X
+            Next
+            Dim h = MaskBox.Height
+            MaskBox.SetBounds(r.X, Math.Max(0, (r.Height - h) \ 2), Math.Max(r.Width, 0), h)
+        End Sub
+
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             If Not e.Handled AndAlso e.KeyCode = Keys.Enter AndAlso EnterMoveNextControl AndAlso e.Modifiers = Keys.None Then
                 Dim f = FindForm()
-                If f IsNot Nothing Then f.SelectNextControl(Me, True, True, True, True)
+                If f IsNot Nothing Then f.SelectNextControl(MaskBox, True, True, True, True)
                 e.Handled = True : e.SuppressKeyPress = True
             End If
         End Sub
@@ -175,22 +189,29 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub ApplyProperties()
             MyBase.ApplyProperties()
-            For Each c In _buttonControls
-                Controls.Remove(c)
-                c.Dispose()
-            Next
-            _buttonControls.Clear()
             Dim bs = Properties.Buttons
-            For i = bs.Count - 1 To 0 Step -1
-                Dim b = bs(i)
+            If _buttonControls.Count <> bs.Count OrElse _buttonControls.Where(Function(c, i) c.Tag IsNot bs(i)).Any() Then
+                For Each c In _buttonControls
+                    Controls.Remove(c)
+                    c.Dispose()
+                Next
+                _buttonControls.Clear()
+                For Each b In bs
+                    Dim eb = b
+                    Dim c As New SideButton With {.BackColor = SystemColors.Control, .Cursor = Cursors.Default, .Tag = b}
+                    AddHandler c.Click, Sub(s, e) PerformClick(eb)
+                    _buttonControls.Add(c)
+                    Controls.Add(c)
+                Next
+            End If
+            For Each c In _buttonControls
+                Dim b = DirectCast(c.Tag, EditorButton)
                 Dim img = b.ImageOptions?.Image
-                Dim c As New SideButton With {.Text = b.GlyphText(), .Image = img, .Enabled = b.Enabled, .Visible = b.Visible, .BackColor = SystemColors.Control,
-                                              .Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right),
-                                              .Width = If(b.Width > 0, b.Width, If(img IsNot Nothing, img.Width + 6, 20)), .Cursor = Cursors.Default}
-                AddHandler c.Click, Sub(s, e) PerformClick(b)
-                _buttonControls.Add(c)
-                Controls.Add(c)
+                c.Text = b.GlyphText() : c.Image = img : c.Enabled = b.Enabled : c.Visible = b.Visible
+                c.Dock = If(b.IsLeft, DockStyle.Left, DockStyle.Right)
+                c.Width = If(b.Width > 0, b.Width, If(img IsNot Nothing, img.Width + 6, 20))
             Next
+            PerformLayout()
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
@@ -204,15 +225,18 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyDown(e)
         End Sub
 
-        ''' <summary>A side button that never takes the focus from the text.</summary>
+        ''' <summary>A side button that hands the focus back to the text.</summary>
         Private Class SideButton
             Inherits Button
             Public Sub New()
-                SetStyle(ControlStyles.Selectable, False)
                 TabStop = False
                 Padding = Padding.Empty
                 Margin = Padding.Empty
                 Font = New Font(SystemFonts.DefaultFont.FontFamily, 7)
+            End Sub
+            Protected Overrides Sub OnGotFocus(e As EventArgs)
+                MyBase.OnGotFocus(e)
+                TryCast(Parent, TextEdit)?.Focus()
             End Sub
         End Class
 
@@ -260,7 +284,7 @@ Namespace DevExpress.XtraEditors
             Return Nothing
         End Function
         Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso IsDropDownKind(button.Kind) Then ShowPopup() Else MyBase.PerformClick(button)
+            If button IsNot Nothing AndAlso button.Index = 0 Then ShowPopup() Else MyBase.PerformClick(button)
         End Sub
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
@@ -277,9 +301,6 @@ Namespace DevExpress.XtraEditors
                                          End Sub
             ShowDropDown(cal)
         End Sub
-        Friend Shared Function IsDropDownKind(k As ButtonPredefines) As Boolean
-            Return k = ButtonPredefines.Combo OrElse k = ButtonPredefines.DropDown
-        End Function
     End Class
 
     ''' <summary>A lookup box: EditValue holds the key (ValueMember) of a DataSource row, the text shows its DisplayMember.</summary>
@@ -317,7 +338,7 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyDown(e)
         End Sub
         Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso DateEdit.IsDropDownKind(button.Kind) Then ShowPopup() Else MyBase.PerformClick(button)
+            If button IsNot Nothing AndAlso button.Index = 0 Then ShowPopup() Else MyBase.PerformClick(button)
         End Sub
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)

@@ -55,12 +55,11 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
             Next
             Return d
         End Function
-        Function Doldur(o As Object, r As DataRow) As Object
+        Sub Doldur(o As Object, r As DataRow)
             For Each f In o.GetType.GetFields(BindingFlags.Public Or BindingFlags.Instance)
                 If r.Table.Columns.Contains(f.Name) AndAlso Not IsDBNull(r(f.Name)) Then f.SetValue(o, System.Convert.ChangeType(r(f.Name), f.FieldType))
             Next
-            Return o
-        End Function
+        End Sub
     End Module
 
     Public Class ManageFisTip
@@ -72,9 +71,10 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
 
         ' The type number is BANFISTIP.BANFTNO and BANGENFISTIP.BANGENFTNO alike (the company's settings of a general type).
         Public Sub New(cmd As SqlCommand, fisTipNo As Integer, modul As Moduller, masterName As String)
-            Dim b As Object = New MdlFisTip.Banka With {.BANFTNO = fisTipNo, .BANFTKOD = ""}
-            For Each r As DataRow In Tablo(cmd, "SELECT TOP 1 * FROM BANFISTIP WHERE BANFTNO=@no", "@no", fisTipNo).Rows : Doldur(b, r) : Next
-            ParamFisTip.Banka = b
+            ParamFisTip.Banka = New MdlFisTip.Banka With {.BANFTNO = fisTipNo, .BANFTKOD = ""}
+            For Each r As DataRow In Tablo(cmd, "SELECT TOP 1 BANFTKOD,ISNULL(BANFTCARFTNO,0) C,ISNULL(BANFTKASFTNO,0) K FROM BANFISTIP WHERE BANFTNO=@no", "@no", fisTipNo).Rows
+                ParamFisTip.Banka = New MdlFisTip.Banka With {.BANFTNO = fisTipNo, .BANFTKOD = r(0).ToString, .BANFTCARFTNO = CInt(r(1)), .BANFTKASFTNO = CInt(r(2))}
+            Next
             ParamFisTip.BankaGenel.BANGENFTNO = fisTipNo
             For Each r As DataRow In Tablo(cmd, "SELECT TOP 1 * FROM " & masterName & "..BANGENFISTIP WHERE BANGENFTNO=@no", "@no", fisTipNo).Rows
                 Doldur(ParamFisTip.BankaGenel, r)
@@ -130,10 +130,11 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 ' An edit first removes the voucher's lines, counter lines and linked vouchers; the header rows stay.
                 Dim hesaplar = If(eski Is Nothing, New List(Of String), Temizle(f.BANFISREFNO, False))
                 Dim refNo = If(f.BANFISREFNO <> 0, f.BANFISREFNO, Sayi("SELECT ISNULL(MAX(BANFISREFNO),0)+1 FROM " & T("BANKAFIS")))
+                Dim E = Function(c As String) If(eski Is Nothing, 0, CInt(eski(c)))
                 Dim virman = tip.BankaGenel.BANGENFTKARSI = 1
                 Dim karRefNo = 0
                 If virman Then
-                    karRefNo = If(eski IsNot Nothing, CInt(eski("BANFISKARREFNO")), f.BANFISKARREFNO)
+                    karRefNo = E("BANFISKARREFNO")
                     If karRefNo = 0 OrElse Sayi("SELECT COUNT(*) FROM " & T("BANKAFIS") & " WHERE BANFISREFNO=@r", "@r", karRefNo) = 0 Then
                         karRefNo = Math.Max(refNo + 1, Sayi("SELECT ISNULL(MAX(BANFISREFNO),0)+1 FROM " & T("BANKAFIS")))
                     End If
@@ -144,11 +145,9 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 Dim muhKodlari = Satirlar(f, tip, refNo, karRefNo, False)
                 If virman Then Satirlar(f, tip, karRefNo, refNo, True)
 
-                Dim topCar = BagliFis(f, refNo, evrakNo, "CARFIS", "CAR", "CARKOD", 1, If(tip.BankaGenel.BANGENFTCAR = 1 AndAlso tip.Banka.BANFTCARFTNO <> 0 AndAlso
-                                      Sayi("SELECT COUNT(*) FROM " & T("CARFISTIP") & " WHERE CARFTNO=@t", "@t", tip.Banka.BANFTCARFTNO) > 0, tip.Banka.BANFTCARFTNO, 0), If(eski Is Nothing, 0, CInt(eski("BANFISTOPCARREFNO"))))
-                Dim topKas = BagliFis(f, refNo, evrakNo, "KASAFIS", "KAS", "KASKOD", 2, If(tip.BankaGenel.BANGENFTKAS = 1 AndAlso tip.Banka.BANFTKASFTNO <> 0 AndAlso
-                                      Sayi("SELECT COUNT(*) FROM " & T("KASFISTIP") & " WHERE KASFTNO=@t", "@t", tip.Banka.BANFTKASFTNO) > 0, tip.Banka.BANFTKASFTNO, 0), If(eski Is Nothing, 0, CInt(eski("BANFISTOPKASREFNO"))))
-                Dim muhRef = If(tip.BankaGenel.BANGENFTMUH = 1, MuhFis(f, refNo, evrakNo, muhKodlari, If(eski Is Nothing, 0, CInt(eski("BANFISMUHREFNO")))), 0)
+                Dim topCar = BagliFis(f, refNo, evrakNo, "CARFIS", "CAR", 1, tip.BankaGenel.BANGENFTCAR = 1, tip.Banka.BANFTCARFTNO, E("BANFISTOPCARREFNO"))
+                Dim topKas = BagliFis(f, refNo, evrakNo, "KASAFIS", "KAS", 2, tip.BankaGenel.BANGENFTKAS = 1, tip.Banka.BANFTKASFTNO, E("BANFISTOPKASREFNO"))
+                Dim muhRef = If(tip.BankaGenel.BANGENFTMUH = 1, MuhFis(f, refNo, evrakNo, muhKodlari, E("BANFISMUHREFNO")), 0)
 
                 ' Header(s).
                 Dim d = Alanlar(f, "BANKAHAREKET")
@@ -246,11 +245,12 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
             Return If(Deger(Cmd, sql, "@k", kod.ToString.Trim), "").ToString.Trim
         End Function
 
-        ' One customer (CARFIS) or cash (KASAFIS) voucher per line of card type kartTip; all share a top refno, which is
-        ' the refno of the first of them (the previous top when the bank voucher is edited). Returns the top refno.
-        Private Function BagliFis(f As BANKAFIS, refNo As Integer, evrakNo As String, tablo As String, onek As String, kodAlan As String,
-                                  kartTip As Integer, fisTip As Integer, eskiTop As Integer) As Integer
-            If fisTip = 0 Then Return 0
+        ' One customer (CARFIS) or cash (KASAFIS) voucher per line of card type kartTip, when the type links them and its
+        ' customer/cash voucher type exists. They share a top refno: the refno of the first of them (the previous top when
+        ' the bank voucher is edited). Returns the top refno.
+        Private Function BagliFis(f As BANKAFIS, refNo As Integer, evrakNo As String, tablo As String, onek As String,
+                                  kartTip As Integer, bagli As Boolean, fisTip As Integer, eskiTop As Integer) As Integer
+            If Not bagli OrElse fisTip = 0 OrElse Sayi("SELECT COUNT(*) FROM " & T(onek & "FISTIP") & " WHERE " & onek & "FTNO=@t", "@t", fisTip) = 0 Then Return 0
             Dim top = 0
             Dim p = onek & "FIS"
             For Each h In f.BANKAHAREKET.Where(Function(x) x.BANHARKARTIP = kartTip AndAlso Not String.IsNullOrWhiteSpace(x.BANHARKARKOD))
@@ -258,7 +258,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 If top = 0 Then top = no
                 Yaz(Cmd, T(tablo), New Dictionary(Of String, Object) From {
                     {p & "REFNO", no}, {p & "TOPREFNO", top}, {p & "TIPI", fisTip}, {p & "TAR", If(h.BANHARTAR.Year <= 1900, f.BANFISTAR, h.BANHARTAR)},
-                    {p & kodAlan, h.BANHARKARKOD.Trim}, {p & "GCFLAG", Ters(h.BANHARGCFLAG)}, {p & "TUTAR", Tutar(h)},
+                    {onek & "FIS" & onek & "KOD", h.BANHARKARKOD.Trim}, {p & "GCFLAG", Ters(h.BANHARGCFLAG)}, {p & "TUTAR", Tutar(h)},
                     {p & "DOVKOD", If(h.BANHARDOVKOD, "")}, {p & "ACIKLAMA", If(h.BANHARACIKLAMA, "")}, {p & "EVRAKNO", If(String.IsNullOrWhiteSpace(h.BANHAREVRAKNO), evrakNo, h.BANHAREVRAKNO)},
                     {p & "KAYNAK", KAYNAK}, {p & "KAYREFNO", refNo}}, True, "")
             Next

@@ -46,12 +46,12 @@ Namespace ObredexForms.Ic
             Return If(String.IsNullOrEmpty(c.Caption), c.FieldName, c.Caption)
         End Function
 
-        ''' <summary>Cell text: empty for null and for the "no date" 01.01.1900, dates as dd.MM.yyyy, numbers in the current culture.</summary>
+        ''' <summary>Cell text in the current culture (as the grid reads it back); empty for null and for the "no date" 01.01.1900.</summary>
         Protected Shared Function Yazi(o As Object) As String
             If o Is Nothing OrElse IsDBNull(o) Then Return ""
             If TypeOf o Is Date Then
                 Dim d = CDate(o)
-                Return If(d.Year <= 1900, "", d.ToString(If(d.TimeOfDay.Ticks = 0, "dd.MM.yyyy", "dd.MM.yyyy HH:mm")))
+                Return If(d.Year <= 1900, "", d.ToString(If(d.TimeOfDay.Ticks = 0, "d", "g")))
             End If
             Return o.ToString.Trim
         End Function
