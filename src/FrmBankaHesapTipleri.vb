@@ -61,7 +61,7 @@ Public Class FrmBankaHesapTipleri
                                 " where BANKTIPKOD+' ' +BANKTIPADI LIKE '%'+@ara+'%'  ORDER BY BANKTIPKOD"
             ' Spaces at the ends are dropped and a "*" typed by the user becomes a SQL wildcard,
             ' so "AB*CD" searches LIKE '%AB%CD%'. An empty box gives '%%' and lists every row.
-            daban.Parameters.AddWithValue("@ara", Replace(txtara.Text.Trim.ToUpper, "*", "%"))
+            daban.Parameters.AddWithValue("@ara", txtara.Text.Trim.ToUpper.Replace("*", "%"))
             Dim dadab As New SqlDataAdapter(daban)
             Dim dtab As New DataTable
             dadab.Fill(dtab)

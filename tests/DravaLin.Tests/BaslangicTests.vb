@@ -16,10 +16,17 @@ Public Class BaslangicTests
             Assert.True(menu.Visible)
             For Each giris In menu.Girisler.ToList()
                 Dim once = Application.OpenForms.Cast(Of Form)().ToList()
+                Dim modal As Form = Nothing
+                If giris.Text.StartsWith("Yeni") Then ' the voucher entry asks for the type first
+                    Ortam.Acilinca(Of DravaLin.FrmBankaFisTipList)(Sub(f)
+                                                                     modal = f
+                                                                     f.DialogResult = DialogResult.Cancel
+                                                                 End Sub)
+                End If
                 giris.PerformClick()
                 Ortam.Bekle()
                 Dim yeni = Application.OpenForms.Cast(Of Form)().Except(once).ToList()
-                Assert.True(yeni.Count > 0, giris.Text & " acmadi")
+                Assert.True(yeni.Count > 0 OrElse modal IsNot Nothing, giris.Text & " acmadi")
                 yeni.ForEach(Sub(f) f.Dispose())
             Next
         End Using

@@ -3,9 +3,6 @@ Namespace DevExpress.XtraSplashScreen
     ''' <summary>Shows and closes a small modeless "please wait" form.</summary>
     Public Class SplashScreenManager
         Private Shared _waitForm As Form
-        Public Shared Sub ShowDefaultWaitForm()
-            ShowDefaultWaitForm("Please Wait", "Loading...")
-        End Sub
         Public Shared Sub ShowDefaultWaitForm(caption As String, description As String)
             CloseDefaultWaitForm()
             Dim f As New Form With {.FormBorderStyle = FormBorderStyle.FixedSingle, .ControlBox = False, .ShowInTaskbar = False, .TopMost = True,

@@ -109,7 +109,6 @@ Namespace DevExpress.XtraBars
         Public Property PaintStyle As BarItemPaintStyle
         Public Property RibbonStyle As DevExpress.XtraBars.Ribbon.RibbonItemStyles
         Public Property SuperTip As SuperToolTip
-        Public Property Hint As String = ""
         Public ReadOnly Property ImageOptions As BarItemImageOptions
         Public Event ItemClick(sender As Object, e As ItemClickEventArgs)
         Public Event ItemPress(sender As Object, e As ItemClickEventArgs)
@@ -193,7 +192,7 @@ Namespace DevExpress.XtraBars
             If Not l.InMenu AndAlso Alignment = BarItemLinkAlignment.Right Then t.Alignment = ToolStripItemAlignment.Right
             t.Enabled = _enabled
             t.Available = l.Visible AndAlso _visibility <> BarItemVisibility.Never
-            Dim tip = If(SuperTip IsNot Nothing, SuperTip.ToString(), If(Hint <> "", Hint, _caption))
+            Dim tip = If(SuperTip IsNot Nothing, SuperTip.ToString(), _caption)
             If ItemShortcut IsNot Nothing AndAlso ItemShortcut.Key <> Keys.None Then tip &= " (" & ItemShortcut.ToString() & ")"
             t.ToolTipText = tip
             Dim mi = TryCast(t, ToolStripMenuItem)
@@ -380,11 +379,6 @@ Namespace DevExpress.XtraBars
 
     Public Class BarDockControls
         Inherits Collection(Of BarDockControl)
-        Public Sub AddRange(controls As BarDockControl())
-            For Each c In controls
-                Add(c)
-            Next
-        End Sub
     End Class
 
     ''' <summary>The strip of a form edge that shows the bars docked there; it sizes itself to them.</summary>
@@ -421,7 +415,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Items As New BarItems
         Public ReadOnly Property DockControls As New BarDockControls
         Public Property MainMenu As Bar
-        Public Property StatusBar As Bar
         Public Property MaxItemId As Integer
         Public Sub New()
             Bars = New Bars(Me)
@@ -467,11 +460,10 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    ''' <summary>A context menu of linked items (a ContextMenuStrip when shown).</summary>
+    ''' <summary>A context menu of linked items (the program never opens it).</summary>
     Public Class PopupMenu
         Inherits Component
         Implements ISupportInitialize
-        Private _menu As ContextMenuStrip
         Public Property Name As String = ""
         Public Property Manager As BarManager
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
@@ -479,13 +471,6 @@ Namespace DevExpress.XtraBars
         End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
-        End Sub
-        Public Sub ShowPopup(screenPoint As Point)
-            If _menu Is Nothing Then
-                _menu = New ContextMenuStrip()
-                LinksPersistInfo.AddLinksTo(_menu.Items, True)
-            End If
-            _menu.Show(screenPoint)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -244,9 +244,6 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             _provider.SetError(control, If(errorText, ""))
             If Not _controls.Contains(control) Then _controls.Add(control)
         End Sub
-        Public Function GetError(control As Control) As String
-            Return _provider.GetError(control)
-        End Function
         Public Sub ClearErrors()
             For Each c In _controls
                 _provider.SetError(c, "")

@@ -149,14 +149,6 @@ Namespace DevExpress.XtraEditors.Controls
             MyBase.InsertItem(index, item)
             OnChanged()
         End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            OnChanged()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            OnChanged()
-        End Sub
         Friend Sub OnChanged()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress: DevExpress.XtraEditors editors (TextEdit, ButtonEdit, DateEdit, LookUpEdit, CheckEdit, PictureEdit),
-' built on the WinForms TextBox, CheckBox and PictureBox.
+' built on WinForms: a TextEdit hosts a TextBox (its MaskBox) with the side buttons beside it; CheckEdit is a CheckBox, PictureEdit a PictureBox.
 Imports System.ComponentModel
 Imports System.Globalization
 Imports DevExpress.Utils
@@ -77,11 +77,6 @@ Namespace DevExpress.XtraEditors
         Public Shadows Function Focus() As Boolean
             Return MaskBox.Focus()
         End Function
-        Public Shadows ReadOnly Property Focused As Boolean
-            Get
-                Return MaskBox.Focused
-            End Get
-        End Property
 
         ''' <summary>The edited value: Nothing until assigned, then the assigned object or the typed text.</summary>
         <Browsable(False)>
@@ -251,7 +246,7 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ''' <summary>A date box: EditValue is a Date or Nothing, Text the date in the current culture's short format; the combo button opens a calendar.</summary>
+    ''' <summary>A date box: EditValue is a Date or Nothing, Text the date in the current culture's short format; the first button opens a calendar.</summary>
     Public Class DateEdit
         Inherits ButtonEdit
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
@@ -261,14 +256,6 @@ Namespace DevExpress.XtraEditors
             Get
                 Return DirectCast(MyBase.Properties, RepositoryItemDateEdit)
             End Get
-        End Property
-        Public Property DateTime As Date
-            Get
-                Return If(TypeOf EditValue Is Date, CDate(EditValue), Date.MinValue)
-            End Get
-            Set(value As Date)
-                EditValue = value
-            End Set
         End Property
         Protected Overrides Function NormalizeValue(value As Object) As Object
             If value Is Nothing OrElse IsDBNull(value) Then Return Nothing
@@ -303,7 +290,7 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ''' <summary>A lookup box: EditValue holds the key (ValueMember) of a DataSource row, the text shows its DisplayMember.</summary>
+    ''' <summary>A lookup box: EditValue holds the key (ValueMember) of a DataSource row, the text shows its DisplayMember; the first button or a click opens the list.</summary>
     Public Class LookUpEdit
         Inherits ButtonEdit
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
@@ -334,7 +321,6 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
-            If e.KeyCode = Keys.Delete AndAlso e.Control AndAlso Not Properties.ReadOnly Then EditValue = Nothing : e.Handled = True : Return
             MyBase.OnKeyDown(e)
         End Sub
         Public Overrides Sub PerformClick(button As EditorButton)

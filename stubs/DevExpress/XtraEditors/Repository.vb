@@ -33,7 +33,6 @@ Namespace DevExpress.XtraEditors.Mask
     End Class
     Public Class MaskProperties
         Public Property UseMaskAsDisplayFormat As Boolean
-        Public Property EditMask As String = ""
     End Class
 End Namespace
 

@@ -87,8 +87,35 @@ Namespace DevExpress.XtraGrid
             AddHandler doc.BeginPrint, Sub(s, e) row = 0
             AddHandler doc.PrintPage, Sub(s, e) row = PrintPage(e, v, row)
             Using dlg As New PrintPreviewDialog With {.Document = doc, .Width = 1000, .Height = 720}
+                Dim noPrinter = True
+                Try
+                    noPrinter = PrinterSettings.InstalledPrinters.Count = 0
+                Catch ex As Exception
+                End Try
+                If noPrinter Then ShowPages(dlg, v)
                 dlg.ShowDialog(FindForm())
             End Using
+        End Sub
+
+        ''' <summary>Without an installed printer Mono lays out no preview pages, so the pages (A4 at 100 dpi) are drawn
+        ''' here as pictures and shown in the dialog instead of its preview control.</summary>
+        Private Shared Sub ShowPages(dlg As PrintPreviewDialog, v As GridView)
+            Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .BackColor = SystemColors.AppWorkspace, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+            Dim row = 0, more = True
+            While more AndAlso pnl.Controls.Count < 500
+                Dim bmp As New Bitmap(827, 1169)
+                Using g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                    Dim e As New PrintPageEventArgs(g, New Rectangle(60, 60, 707, 1049), New Rectangle(0, 0, 827, 1169), Nothing)
+                    row = PrintPage(e, v, row) : more = e.HasMorePages
+                End Using
+                pnl.Controls.Add(New PictureBox With {.Image = bmp, .Size = bmp.Size, .Margin = New Padding(10)})
+            End While
+            For Each c As Control In dlg.Controls
+                If TypeOf c Is PrintPreviewControl Then c.Visible = False
+            Next
+            dlg.Controls.Add(pnl)
+            pnl.BringToFront()
         End Sub
 
         Private Shared Function PrintPage(e As PrintPageEventArgs, v As GridView, row As Integer) As Integer

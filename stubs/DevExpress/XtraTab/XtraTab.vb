@@ -58,7 +58,6 @@ Namespace DevExpress.XtraTab
 
     Public Class PageAppearance
         Public ReadOnly Property PageClient As New AppearanceObject
-        Public ReadOnly Property Header As New AppearanceObject
     End Class
 
     ''' <summary>A TabPage; PageVisible = False takes it out of its tab control, True puts it back where it was.</summary>

@@ -238,22 +238,40 @@ Namespace ObredexForms
                     MessageBox.Show("Fiş bulunamadı: " & RefNo, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
+                Dim yazi As New Font(FontFamily.GenericMonospace, 8), sira = 0
+                ' Draws the next page's lines into r; True while lines are left.
+                Dim ciz = Function(g As Graphics, r As Rectangle) As Boolean
+                              Dim yy = r.Top
+                              While sira < l.Count AndAlso yy + yazi.Height <= r.Bottom
+                                  g.DrawString(l(sira), yazi, Brushes.Black, r.Left, yy)
+                                  yy += yazi.Height : sira += 1
+                              End While
+                              Return sira < l.Count
+                          End Function
                 Dim doc As New PrintDocument With {.DocumentName = "Banka Fişi " & RefNo}
                 doc.DefaultPageSettings.Landscape = True
-                Dim sira = 0
-                Dim yazi As New Font(FontFamily.GenericMonospace, 8)
                 AddHandler doc.BeginPrint, Sub() sira = 0
-                AddHandler doc.PrintPage, Sub(s, e)
-                                              Dim yy = e.MarginBounds.Top
-                                              While sira < l.Count AndAlso yy + yazi.Height <= e.MarginBounds.Bottom
-                                                  e.Graphics.DrawString(l(sira), yazi, Brushes.Black, e.MarginBounds.Left, yy)
-                                                  yy += yazi.Height : sira += 1
-                                              End While
-                                              e.HasMorePages = sira < l.Count
-                                          End Sub
-                Using p As New PrintPreviewDialog With {.Document = doc, .Width = 1000, .Height = 700}
-                    p.ShowDialog(Me)
-                End Using
+                AddHandler doc.PrintPage, Sub(s, e) e.HasMorePages = ciz(e.Graphics, e.MarginBounds)
+                If doc.PrinterSettings.IsValid Then
+                    Using p As New PrintPreviewDialog With {.Document = doc, .Width = 1000, .Height = 700}
+                        p.ShowDialog(Me)
+                    End Using
+                Else
+                    ' Without an installed printer the print preview cannot run: the pages are drawn on images instead.
+                    Dim f As New Form With {.Text = "Baskı Önizleme - " & doc.DocumentName, .Size = New Size(1000, 700)}
+                    Dim fl As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+                    f.Controls.Add(fl)
+                    Dim devam = True
+                    While devam
+                        Dim b As New Bitmap(1100, 850)
+                        Using g = Graphics.FromImage(b)
+                            g.Clear(Color.White)
+                            devam = ciz(g, New Rectangle(50, 50, 1000, 750))
+                        End Using
+                        fl.Controls.Add(New PictureBox With {.Image = b, .SizeMode = PictureBoxSizeMode.AutoSize})
+                    End While
+                    f.ShowDialog(Me)
+                End If
             Catch ex As Exception
                 MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
