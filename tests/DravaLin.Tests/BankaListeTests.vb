@@ -26,7 +26,9 @@ Public Class BankaListeTests
 
     Private Sub Temizle()
         Dim refler = "(SELECT BANFISREFNO FROM " & S & "..BANKAFIS WHERE BANFISHESKOD LIKE @K)"
-        Ortam.Calistir("DELETE FROM " & S & "..SIRKETLOG WHERE SIRLOGMODUL=@M AND SIRLOGKYTREFNO IN " & refler, "@K", Onek & "%", "@M", CInt(Obredex.Enums.Moduller.Banka))
+        For Each t In {"KASAFIS WHERE KASFISKAYNAK=@M AND KASFISKAYREFNO", "SIRKETLOG WHERE SIRLOGMODUL=@M AND SIRLOGKYTREFNO"}
+            Ortam.Calistir("DELETE FROM " & S & ".." & t & " IN " & refler, "@K", Onek & "%", "@M", CInt(Obredex.Enums.Moduller.Banka))
+        Next
         Ortam.Calistir("DELETE FROM " & S & "..BANKAHAR WHERE BANHARHESKOD LIKE @K", "@K", Onek & "%")
         Ortam.Calistir("DELETE FROM " & S & "..BANKAFIS WHERE BANFISHESKOD LIKE @K", "@K", Onek & "%")
         Ortam.Calistir("DELETE FROM " & S & "..BANKHESMIZDEGER WHERE BANHESKOD LIKE @K", "@K", Onek & "%")
@@ -80,32 +82,69 @@ Public Class BankaListeTests
         Return no
     End Function
 
-    <Fact>
-    Public Sub J12_FisListesi_FisiSatirlariVeEkleyeniylePaylasirVeAcar()
-        Hesap(Onek & "1")
-        Dim refno = Fis(Onek & "1", #2026-03-10#, 1, 750D, #2026-03-10#, 2, 250D)
-        Dim f = BankaAdim.MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
-        Dim v = f.gridViewFisListesi
-        Assert.True(Odakla(v, "REFNO", refno) >= 0, "voucher not in the list")
-        Assert.Equal(Islemler.KulKod, v.GetFocusedRowCellValue("EKLEYEN").ToString.Trim)
-        Assert.Equal(750D, CDec(v.GetFocusedRowCellValue("BANFISBORCTOP")))
-        Dim k = f.GridViewKalemListesi
-        Assert.Equal(2, k.DataRowCount)
-        Assert.Equal({750D, 0D}, {CDec(k.GetRowCellValue(0, "BORC")), CDec(k.GetRowCellValue(0, "ALACAK"))})
-        Assert.Equal(250D, CDec(k.GetRowCellValue(1, "ALACAK")))
-        Assert.Equal(CStr(refno), AcilanFis(Sub() f.btnDuzenle.PerformClick()))
+    ''' <summary>Fills the new voucher as the user does (bank code + Enter, one cash line per amount) and saves it.</summary>
+    Private Shared Sub FormdaKaydet(b As FrmBankaFis, kod As String, ParamArray borc() As Decimal)
+        b.txtbanfiskod.Text = kod
+        BankaAdim.Tus(b.txtbanfiskod, Keys.Enter)
+        Dim v = b.GridViewBankaFisKalemleri
+        For i = 0 To borc.Length - 1
+            v.FocusedRowHandle = i
+            For Each h In {({"BANHARISTIPNO", 2}), ({"BANHARKARTIP", 2}), ({"BANHARKARKOD", "K00" & (i + 1)}), ({"BANHARBORC", borc(i)})}
+                v.SetRowCellValue(i, CStr(h(0)), h(1))
+            Next
+        Next
+        BankaAdim.Yanitla(True)
+        b.btnKaydet.PerformClick()
+        Ortam.Bekle(50)
+    End Sub
+
+    Private Shared Sub TipSec(tip As Integer)
+        Ortam.Acilinca(Of FrmBankaFisTipList)(Sub(t)
+                                                  Odakla(t.GridViewFisTipListesi, "BANFTNO", tip)
+                                                  BankaAdim.Tus(t.GridControl1, Keys.Enter)
+                                              End Sub)
     End Sub
 
     <Fact>
-    Public Sub J13_HareketListesi_FisinSatirlariniGosterirVeFisiAcar()
-        Hesap(Onek & "2")
-        Dim refno = Fis(Onek & "2", #2026-04-02#, 1, 120D, #2026-04-03#, 2, 80D)
+    Public Sub J12_FisListesi_YeniFisListedeSatirlariVeEkleyeniyleGorunurVeAcilir()
+        Dim kod = Onek & "1"
+        Hesap(kod)
+        Dim f = BankaAdim.MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
+        Dim refno = ""
+        TipSec(2)
+        Ortam.Acilinca(Of FrmBankaFis)(Sub(b)
+                                           FormdaKaydet(b, kod, 750D, 250D)
+                                           refno = b.txtbanfisrefno.Text
+                                           b.Close()
+                                       End Sub)
+        f.btnYeniBankaFis.PerformClick()
+        Assert.NotEqual("", refno)
+        f.btnYenile.PerformClick()
+        Dim v = f.gridViewFisListesi
+        Assert.True(Odakla(v, "REFNO", refno) >= 0, "voucher not in the list")
+        Assert.Equal({Islemler.KulKod, "1000.00"}, {v.GetFocusedRowCellValue("EKLEYEN").ToString.Trim, CDec(v.GetFocusedRowCellValue("BANFISBORCTOP")).ToString("0.00", Globalization.CultureInfo.InvariantCulture)})
+        Dim k = f.GridViewKalemListesi
+        Assert.Equal({"K001 750", "K002 250"}, Enumerable.Range(0, k.DataRowCount).Select(Function(h) k.GetRowCellValue(h, "BANHARKARKOD").ToString & " " & CDec(k.GetRowCellValue(h, "BORC")).ToString("0.##")))
+        Assert.Equal(refno, AcilanFis(Sub() f.btnDuzenle.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub J13_HareketListesi_YeniFisinSatirlariGorunurVeFisiAcilir()
+        Dim kod = Onek & "2"
+        Hesap(kod)
         Dim f = BankaAdim.MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
+        TipSec(2)
+        f.btnYeniBankaFisi.PerformClick()
+        Ortam.Bekle(200)
+        Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().Single()
+        FormdaKaydet(b, kod, 120D, 80D)
+        Dim refno = CInt(b.txtbanfisrefno.Text)
+        f.btnYenile.PerformClick()
         Dim v = f.GridViewBankaFisKalemListesi
-        Dim satirlar = Enumerable.Range(0, v.DataRowCount).Where(Function(h) v.GetRowCellValue(h, "BANHARHESKOD").ToString = Onek & "2").ToList
-        Assert.Equal(2, satirlar.Count)
-        Assert.Equal({120D, 80D}, satirlar.Select(Function(h) CDec(v.GetRowCellValue(h, "BANHARTUTAR"))).OrderByDescending(Function(x) x).ToArray)
+        Dim satirlar = Enumerable.Range(0, v.DataRowCount).Where(Function(h) v.GetRowCellValue(h, "BANHARHESKOD").ToString = kod).ToList
+        Assert.Equal({"120 1 YATAN", "80 1 YATAN"}, satirlar.Select(Function(h) CDec(v.GetRowCellValue(h, "BANHARTUTAR")).ToString("0.##") & " " & v.GetRowCellValue(h, "BANHARGCFLAG").ToString & " " & v.GetRowCellValue(h, "BANHARTIPI2").ToString).OrderByDescending(Function(x) x.Length))
         Assert.All(satirlar, Sub(h) Assert.Equal(refno, CInt(v.GetRowCellValue(h, "BANHARREFNO"))))
+        b.Close()
         v.FocusedRowHandle = satirlar(1)
         Assert.Equal(CStr(refno), AcilanFis(Sub() BankaAdim.Olay(f.GridControl1, "OnDoubleClick", EventArgs.Empty)))
     End Sub

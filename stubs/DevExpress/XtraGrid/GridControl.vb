@@ -75,7 +75,8 @@ Namespace DevExpress.XtraGrid
         Friend Function RaiseKey(e As KeyEventArgs, inEditor As Boolean) As Boolean
             Dim v = TryCast(_main, GridView), before = If(v Is Nothing, 0, v.FocusedRowHandle)
             If inEditor Then RaiseEvent EditorKeyDown(Me, e) Else OnKeyDown(e)
-            Return e.Handled OrElse (v IsNot Nothing AndAlso v.FocusedRowHandle <> before)
+            ' a read-only list keeps its row on Enter (the handlers pick the focused row)
+            Return e.Handled OrElse (v IsNot Nothing AndAlso (v.FocusedRowHandle <> before OrElse (e.KeyCode = Keys.Enter AndAlso Not inEditor AndAlso Not v.OptionsBehavior.Editable)))
         End Function
 
         ''' <summary>Previews the visible columns and rows (display texts) in a PrintPreviewDialog.</summary>

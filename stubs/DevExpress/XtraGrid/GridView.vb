@@ -135,7 +135,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Return DataRowCount
             End Get
         End Property
-        Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
+        Private Function IsValidRowHandle(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < DataRowCount
         End Function
         Public Function GetRow(rowHandle As Integer) As Object
@@ -146,9 +146,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
         Public Function GetFocusedDataRow() As DataRow
             Return GetDataRow(_focRow)
-        End Function
-        Public Function GetFocusedRow() As Object
-            Return GetRow(_focRow)
         End Function
         ''' <summary>The DataTable value (DBNull for NULL) of any field of the row, with or without a GridColumn; Nothing for an invalid handle or field.</summary>
         Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
@@ -167,9 +164,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
         Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
             Return DisplayText(rowHandle, column, GetRowCellValue(rowHandle, column))
-        End Function
-        Public Function GetRowCellDisplayText(rowHandle As Integer, fieldName As String) As String
-            Return GetRowCellDisplayText(rowHandle, Columns(fieldName))
         End Function
 
         ''' <summary>Writes the value (converted to the column's type; "" is NULL for non-text columns) into the DataRow and
@@ -302,10 +296,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ShowFocus()
             If G?.CurrentCell IsNot Nothing Then G.BeginEdit(True)
         End Sub
-        Public Sub HideEditor()
-            G?.CancelEdit()
-            G?.EndEdit()
-        End Sub
         Public Sub CloseEditor()
             If G IsNot Nothing AndAlso _commit = 0 AndAlso G.IsCurrentCellInEditMode Then G.EndEdit()
         End Sub
@@ -345,9 +335,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler l.ItemCheck, Sub(s, e) cols(e.Index).Visible = (e.NewValue = CheckState.Checked)
             f.Controls.Add(l)
             f.Show(GridControl?.FindForm())
-        End Sub
-        Public Sub ShowPrintPreview()
-            GridControl?.ShowPrintPreview()
         End Sub
 
         '---- binding and layout of the DataGridView ----

@@ -178,11 +178,15 @@ Namespace ObredexMuhasebeForms
         End Sub
     End Class
 
-    ''' <summary>Ledger voucher form (opened only on a path the bank voucher never takes): an empty ledger-line grid.</summary>
+    ''' <summary>Ledger voucher: its MUHHAR lines by refno.</summary>
     Public Class FrmMuhasebeFis
         Inherits FrmIzgara
         Public Sub New()
             Text = "Muhasebe Fişi"
+        End Sub
+        Public Sub EskiMuhasebeFis(refNo As Integer)
+            Text = "Muhasebe Fişi: " & refNo
+            Goster("SELECT * FROM " & Veri.S & "MUHHAR WHERE MUHHARREFNO=@p0 ORDER BY MUHHARSIRANO", refNo)
         End Sub
     End Class
 End Namespace
