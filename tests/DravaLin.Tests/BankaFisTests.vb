@@ -345,6 +345,23 @@ Public Class BankaFisTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub Kalem_HucreSecicileriOdaktakiSatiraYazar()
+        Dim f = YeniFis(2)
+        Dim v = f.GridViewBankaFisKalemleri
+        Kalem(f, 0, 2, 2, Nothing)
+        For Each c In {(f.colBANHARKARKOD, "K002"), (f.GridBANHARDOVKOD, "USD"), (f.colBanKarsiDovKod, "EUR"), (f.colBanKarsiDovTur, "Efektif Sat"), (f.GridBANHARKARMUHKOD, "770 01")}
+            Ortam.Acilinca(Of ObredexForms.Ic.FrmSecim)(Sub(x)
+                                                            x.txtAra.Text = c.Item2
+                                                            x.Sec()
+                                                        End Sub)
+            v.ClickCellButton(0, c.Item1, 0)
+            Ortam.Bekle(50)
+        Next
+        Assert.Equal({"K002", "Şube Kasası", "USD", "EUR", "Efektif Satış", "770 01", "Banka Masrafları"},
+                     {"BANHARKARKOD", "BANHARKARUNVAN", "BANHARDOVKOD", "BANHARDOVKOD2", "BANHARDOVTUR2", "BANHARKARMUHKOD", "BANHARMUHADI"}.Select(Function(a) Hucre(f, 0, a)))
+    End Sub
+
     '---- the rules the save rests on ----
 
     <Fact>
@@ -374,6 +391,14 @@ Public Class BankaFisTests
         Banka(f, "A")
         Kaydet(f)
         Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
+        ' A voucher another module wrote keeps its source when opened (as the lists open it) and is not saved here.
+        Ortam.Calistir("UPDATE " & S & "..BANKAFIS SET BANFISKAYNAK=@M WHERE BANFISREFNO=@R", "@M", CInt(Moduller.Muhasebe), "@R", CInt(f.txtbanfisrefno.Text))
+        Dim g As New FrmBankaFis
+        g.eski_banka_fisi(f.txtbanfisrefno.Text)
+        g.Show()
+        Assert.Equal(CInt(Moduller.Muhasebe), CInt(g.txtbanfiskaynak.EditValue))
+        Kaydet(g)
+        Assert.Equal({"Kaynak Modül Banka Değil ..."}, Messages.Gecmis)
     End Sub
 
     <Fact>

@@ -136,13 +136,13 @@ Public Class BankaListeTests
         TipSec(2)
         f.btnYeniBankaFisi.PerformClick()
         Ortam.Bekle(200)
-        Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().Single()
+        Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().Last()
         FormdaKaydet(b, kod, 120D, 80D)
         Dim refno = CInt(b.txtbanfisrefno.Text)
         f.btnYenile.PerformClick()
         Dim v = f.GridViewBankaFisKalemListesi
-        Dim satirlar = Enumerable.Range(0, v.DataRowCount).Where(Function(h) v.GetRowCellValue(h, "BANHARHESKOD").ToString = kod).ToList
-        Assert.Equal({"120 1 YATAN", "80 1 YATAN"}, satirlar.Select(Function(h) CDec(v.GetRowCellValue(h, "BANHARTUTAR")).ToString("0.##") & " " & v.GetRowCellValue(h, "BANHARGCFLAG").ToString & " " & v.GetRowCellValue(h, "BANHARTIPI2").ToString).OrderByDescending(Function(x) x.Length))
+        Dim satirlar = Enumerable.Range(0, v.DataRowCount).Where(Function(h) v.GetRowCellValue(h, "BANHARHESKOD").ToString = kod).OrderBy(Function(h) CInt(v.GetRowCellValue(h, "BANHARSIRANO"))).ToList
+        Assert.Equal({"120 1 YATAN", "80 1 YATAN"}, satirlar.Select(Function(h) CDec(v.GetRowCellValue(h, "BANHARTUTAR")).ToString("0.##") & " " & v.GetRowCellValue(h, "BANHARGCFLAG").ToString & " " & v.GetRowCellValue(h, "BANHARTIPI2").ToString))
         Assert.All(satirlar, Sub(h) Assert.Equal(refno, CInt(v.GetRowCellValue(h, "BANHARREFNO"))))
         b.Close()
         v.FocusedRowHandle = satirlar(1)
@@ -211,10 +211,7 @@ Public Class BankaListeTests
                             Return l.btnSeciliBankayaYeniFis
                         End Function}
             Dim dugme = ac()
-            Ortam.Acilinca(Of FrmBankaFisTipList)(Sub(t)
-                                                      Odakla(t.GridViewFisTipListesi, "BANFTNO", 2)
-                                                      BankaAdim.Tus(t.GridControl1, Keys.Enter)
-                                                  End Sub)
+            TipSec(2)
             dugme.PerformClick()
             Ortam.Bekle(300)
             Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().LastOrDefault()

@@ -39,10 +39,12 @@ Public Class BankaSubeTests
         Return f
     End Function
 
-    ''' <summary>The error mark the form's error provider shows on a control ("" when none).</summary>
+    ''' <summary>The error mark the form's error provider shows on a control ("" when none): the WinForms ErrorProvider inside it.</summary>
     Private Function Hata(f As FrmTanimBankaSube, c As Control) As String
-        Dim ep = GetType(FrmTanimBankaSube).GetField("errorprovider", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
-        Return If(ep.GetError(c), "")
+        Const Gizli = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim ep = GetType(FrmTanimBankaSube).GetField("errorprovider", Gizli).GetValue(f)
+        Dim ic = ep.GetType().GetFields(Gizli).Single(Function(x) x.FieldType Is GetType(ErrorProvider)).GetValue(ep)
+        Return If(DirectCast(ic, ErrorProvider).GetError(c), "")
     End Function
 
     <Fact>

@@ -177,7 +177,8 @@ Namespace DevExpress.XtraBars
         Private Sub Update(l As UiLink)
             Dim t = l.Strip
             Dim img = If(l.Large, If(ImageOptions.LargeImage, ImageOptions.Image), If(ImageOptions.Image, ImageOptions.LargeImage))
-            t.Text = _caption
+            ' An item with neither caption nor image (its image is in a resource this stand-in lacks) shows its name.
+            t.Text = If(String.IsNullOrEmpty(_caption) AndAlso img Is Nothing, System.Text.RegularExpressions.Regex.Replace(If(Name, ""), "^btn", ""), _caption)
             t.Image = img
             If l.InMenu Then
                 t.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
