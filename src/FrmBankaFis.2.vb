@@ -136,7 +136,6 @@ Partial Public Class FrmBankaFis
             txtbanfiskaynak.Properties.DataSource = Cevir.EnumToDatatable(GetType(Moduller))
             txtbanfiskaynak.Properties.ValueMember = "ID"
             txtbanfiskaynak.Properties.DisplayMember = "NAME"
-            txtbanfiskaynak.EditValue = Moduller.BANKA
 
             ' A failure while loading the field captions is reported without skipping the rest of
             ' the load.
@@ -266,7 +265,7 @@ Partial Public Class FrmBankaFis
                 TipGenel = ManageFisTip.ParamFisTip.BankaGenel
 
 
-                Text = "Banka Fiş (" & TipFis.BANFTKOD.ToString & ")(" & txtbanfisrefno.Text.Trim & ")"
+                Text = "Banka Fiş (" & TipFis.BANFTKOD.ToString & ")(" & banfisrefno.Trim & ")"
 
 
                 ' Dt is ReadOnly and stays bound to the grid, so only its rows are cleared. Fill

@@ -630,7 +630,7 @@ Partial Public Class FrmBankaFis
         Me.colBanKarsiDovKod.AppearanceHeader.Options.UseTextOptions = True
         Me.colBanKarsiDovKod.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.colBanKarsiDovKod.Caption = "Karşı Döviz Kodu"
-        Me.colBanKarsiDovKod.ColumnEdit = Me.secdovkod
+        Me.colBanKarsiDovKod.ColumnEdit = Me.seckarsidovkod
         Me.colBanKarsiDovKod.FieldName = "BANHARDOVKOD2"
         Me.colBanKarsiDovKod.Name = "colBanKarsiDovKod"
         Me.colBanKarsiDovKod.Visible = True

@@ -456,7 +456,7 @@ sonraki:
         Try
             Dim frm As New ObredexForms.FrmListDovizKod
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                sender = frm.Result(0).DovKod
+                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARDOVKOD2", frm.Result(0).DovKod)
 
             End If
         Catch ex As Exception
@@ -468,7 +468,7 @@ sonraki:
         Try
             Dim frm As New ObredexForms.FrmListDovizTur
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                sender = frm.Result(0).DovTurAd
+                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARDOVTUR2", frm.Result(0).DovTurAd)
 
             End If
         Catch ex As Exception

@@ -56,6 +56,9 @@ Partial Public Class FrmBankaFis
         Try
             If txtfismuhrefno.Text.Trim = "" Or txtfismuhrefno.Text.Trim = "0" Then
             Else
+                Dim fis As New ObredexMuhasebeForms.FrmMuhasebeFis
+                fis.EskiMuhasebeFis(CInt(txtfismuhrefno.Text.Trim))
+                fis.Show()
             End If
         Catch ex As Exception
             Msg.Hata(ex)

@@ -89,11 +89,10 @@ Public Class BankaFisTests
         Return Application.OpenForms.OfType(Of FrmBankaFis)().Last()
     End Function
 
-    ''' <summary>Types a bank account code and presses Enter (the counter bank when karsi).</summary>
-    Private Shared Sub Banka(f As FrmBankaFis, kod As String, Optional karsi As Boolean = False)
-        Dim t = If(karsi, f.txtbanfiskarkod, f.txtbanfiskod)
-        t.Text = Onek & kod
-        Tus(t, Keys.Enter)
+    ''' <summary>Types a bank account code and presses Enter.</summary>
+    Private Shared Sub Banka(f As FrmBankaFis, kod As String)
+        f.txtbanfiskod.Text = Onek & kod
+        Tus(f.txtbanfiskod, Keys.Enter)
     End Sub
 
     ''' <summary>Fills line i as the user does, cell by cell (Nothing leaves a cell alone).</summary>
@@ -185,6 +184,26 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
+    Public Sub J9_YeniVeKapat_KaydedilmemisDegisiklikteSorar()
+        Dim f = YeniFis(2)
+        Banka(f, "A")
+        TipSecilince(3)
+        Yanitla(False)
+        f.btnYeni.PerformClick()
+        Assert.Equal({Msg.AskAdd}, Messages.Gecmis)
+        Assert.Equal({"Banka Fiş (YATAN)", "ZZBFA"}, {f.Text, f.txtbanfiskod.Text})
+        TipSecilince(3)
+        Yanitla(True)
+        f.btnYeni.PerformClick()
+        Assert.Equal({"Banka Fiş (CEKILEN)", ""}, {f.Text, f.txtbanfiskod.Text})
+        Banka(f, "A")
+        Yanitla(False)
+        f.btnKapat.PerformClick()
+        Assert.Equal({Msg.AskCloseSave}, Messages.Gecmis)
+        Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
     Public Sub J10_KaydetYeni_ListedenAc_Degistir_Sil()
         Dim f = YeniFis(3)
         Banka(f, "A")
@@ -273,8 +292,13 @@ Public Class BankaFisTests
     Public Sub J11_Virman_KarsiFisiOlusur_KarsiTaraftanDegistirilemez()
         Dim f = YeniFis(4)
         Banka(f, "A")
-        Banka(f, "B", True)
-        Assert.Equal("Bftest Karşı", f.txtbanfiskarad.Text)
+        ' The counter account through its picker.
+        Ortam.Acilinca(Of FrmListBankHesap)(Sub(l)
+                                                 l.GridViewBankHesapListesi.FocusedRowHandle = Satir(l.GridViewBankHesapListesi, "KOD", Onek & "B")
+                                                 Tus(l.GridControl1, Keys.Enter)
+                                             End Sub)
+        Dugme(f.txtbanfiskarkod)
+        Assert.Equal({"ZZBFB", "Bftest Karşı"}, {f.txtbanfiskarkod.Text, f.txtbanfiskarad.Text})
         Kalem(f, 0, 6, Nothing, Nothing, Nothing, 500D)
         Kaydet(f)
         Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
@@ -360,6 +384,29 @@ Public Class BankaFisTests
         Next
         Assert.Equal({"K002", "Şube Kasası", "USD", "EUR", "Efektif Satış", "770 01", "Banka Masrafları"},
                      {"BANHARKARKOD", "BANHARKARUNVAN", "BANHARDOVKOD", "BANHARDOVKOD2", "BANHARDOVTUR2", "BANHARKARMUHKOD", "BANHARMUHADI"}.Select(Function(a) Hucre(f, 0, a)))
+    End Sub
+
+    <Fact>
+    Public Sub Kalem_AracCubuguSatirlariTasirKopyalarSiler_KayitSiraylaYazar()
+        Dim f = YeniFis(2)
+        Banka(f, "A")
+        Kalem(f, 0, 2, 2, "K001", 10D)
+        Kalem(f, 1, 2, 2, "K002", 20D)
+        Dim kodlar = Function() String.Join(",", Enumerable.Range(0, 4).Select(Function(i) Hucre(f, i, "BANHARKARKOD")))
+        f.btnYukari.PerformClick()
+        Assert.Equal("K002,K001,,", kodlar())
+        f.btnAsagi.PerformClick()
+        f.btnYukari.PerformClick()
+        f.btnKopyala.PerformClick()
+        Assert.Equal("K002,K002,K001,", kodlar())
+        f.btnSatirSil.PerformClick()
+        Assert.Equal("K002,K001,,", kodlar())
+        Assert.Equal({30D, 0D}, Toplam(f, 0))
+        f.GridViewBankaFisKalemleri.FocusedRowHandle = 0
+        f.btnSatirEkle.PerformClick()
+        Assert.Equal(",K002,K001,", kodlar())
+        Kaydet(f)
+        Assert.Equal({"K002 20", "K001 10"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR"))))
     End Sub
 
     '---- the rules the save rests on ----
