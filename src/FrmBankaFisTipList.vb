@@ -11,19 +11,11 @@ Imports ObredexCommon.Obredex.Views
 Public Class FrmBankaFisTipList
     Public Class IResult
         Public Property FisTipNo As Integer
-        Public Property FisTipKod As String
-        Public Property GenelTipNo As Integer
-        Public Property GenelTipKod As String
-        Public Property GenelTipAciklama As String
     End Class
     Public Result As New List(Of IResult)
 
     Dim Msg As New Messages(Islemler.ApplicationName)
     Dim Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
-
-    Public Sub New()
-        InitializeComponent()
-    End Sub
 
     Private Sub FrmBankaFisTipList_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
@@ -45,7 +37,7 @@ Public Class FrmBankaFisTipList
             Baglan.Open()
             Dim cmd As New SqlCommand
             cmd.Connection = Baglan
-            cmd.CommandText = "SELECT T.BANFTNO,T.BANFTKOD,ISNULL(G.BANGENFTNO,0) AS BANGENFTNO,ISNULL(G.BANGENFTKOD,'') AS BANGENFTKOD," &
+            cmd.CommandText = "SELECT T.BANFTNO,T.BANFTKOD,ISNULL(G.BANGENFTKOD,'') AS BANGENFTKOD," &
                               "ISNULL(G.BANGENFTACIKLAMA,'') AS BANGENFTACIKLAMA FROM " & Islemler.SirketName & "..BANFISTIP T WITH(NOLOCK)" &
                               " LEFT JOIN " & Islemler.MasterName & "..BANGENFISTIP G WITH(NOLOCK) ON G.BANGENFTNO=T.BANFTNO" &
                               " WHERE T.BANFTKOD+' '+ISNULL(G.BANGENFTKOD,'')+' '+ISNULL(G.BANGENFTACIKLAMA,'') LIKE '%'+@ara+'%' ORDER BY T.BANFTNO"
@@ -66,12 +58,7 @@ Public Class FrmBankaFisTipList
             If GridViewFisTipListesi.FocusedRowHandle < 0 Then Exit Sub
             Dim row As DataRow = GridViewFisTipListesi.GetDataRow(GridViewFisTipListesi.FocusedRowHandle)
             Result.Clear()
-            Result.Add(New IResult With {
-                       .FisTipNo = CInt(row("BANFTNO")),
-                       .FisTipKod = row("BANFTKOD").ToString.Trim,
-                       .GenelTipNo = CInt(row("BANGENFTNO")),
-                       .GenelTipKod = row("BANGENFTKOD").ToString.Trim,
-                       .GenelTipAciklama = row("BANGENFTACIKLAMA").ToString.Trim})
+            Result.Add(New IResult With {.FisTipNo = CInt(row("BANFTNO"))})
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception
             Msg.Hata(ex)

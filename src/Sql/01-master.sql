@@ -64,11 +64,6 @@ CREATE TABLE BANKSUBETAN (
     BANSUBACIK5 varchar(80) NOT NULL DEFAULT '',
     PRIMARY KEY (BANSUBBANKANO, BANSUBNO)
 );
--- Chart of accounts as the (uncalled) master-database check reads it.
-CREATE TABLE MUHHESAP (
-    MUHKOD varchar(40) NOT NULL PRIMARY KEY,
-    MUHADI1 varchar(80) NOT NULL DEFAULT ''
-);
 
 -- General bank voucher types. KARSI=1: counter party is a bank account (transfer);
 -- CAR=1 / KAS=1: lines go to customer / cash cards; MUH=1: ledger codes; NO=1 with KAYONC=1: opening (carried-forward) voucher.

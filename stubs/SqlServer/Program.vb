@@ -8,7 +8,7 @@ Imports Npgsql
 Module Program
     Public PgConn As String = "Host=127.0.0.1;Port=5432;Username=dravalin;Password=dravalin;Database=dravalin"
 
-    ' Helpers the translated SQL relies on: citext, string "+", ISNULL with '' (also for untyped parameters), LEN and GETDATE.
+    ' Helpers the translated SQL relies on: citext, string "+", ISNULL with '' (also for untyped parameters) and LEN.
     Const Helpers As String = "
 CREATE EXTENSION IF NOT EXISTS citext SCHEMA public;
 CREATE OR REPLACE FUNCTION public.tsql_cat(a text, b text) RETURNS text LANGUAGE sql IMMUTABLE STRICT AS 'SELECT a || b';
@@ -30,27 +30,23 @@ BEGIN
 END $$;
 CREATE OR REPLACE FUNCTION public.tsql_isnull(v public.citext, d text) RETURNS public.citext LANGUAGE sql IMMUTABLE AS 'SELECT coalesce(v, d::public.citext)';
 CREATE OR REPLACE FUNCTION public.len(v anyelement) RETURNS int LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim(v::text))';
-CREATE OR REPLACE FUNCTION public.len(v text) RETURNS int LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim(v))';
-CREATE OR REPLACE FUNCTION public.getdate() RETURNS timestamp LANGUAGE sql STABLE AS 'SELECT localtimestamp(3)';
 "
 
     Sub Main(args As String())
-        Dim port = 14330, root As String = Nothing, reset = False
+        Dim port = 14330, reset = False
         For i = 0 To args.Length - 1
             Select Case args(i)
                 Case "--port" : port = CInt(args(i + 1)) : i += 1
                 Case "--pg" : PgConn = args(i + 1) : i += 1
-                Case "--root" : root = args(i + 1) : i += 1
                 Case "--reset" : reset = True
             End Select
         Next
-        If root Is Nothing Then
-            Dim d = New DirectoryInfo(AppContext.BaseDirectory)
-            While d IsNot Nothing AndAlso Not (Directory.Exists(Path.Combine(d.FullName, "src", "Sql")) AndAlso Directory.Exists(Path.Combine(d.FullName, "stubs")))
-                d = d.Parent
-            End While
-            root = If(d?.FullName, Directory.GetCurrentDirectory())
-        End If
+        ' The project root: the first folder above the program that holds src/Sql and stubs.
+        Dim d = New DirectoryInfo(AppContext.BaseDirectory)
+        While d IsNot Nothing AndAlso Not (Directory.Exists(Path.Combine(d.FullName, "src", "Sql")) AndAlso Directory.Exists(Path.Combine(d.FullName, "stubs")))
+            d = d.Parent
+        End While
+        Dim root = If(d?.FullName, Directory.GetCurrentDirectory())
         Using c As New NpgsqlConnection(PgConn)
             c.Open()
             Run(c, Helpers)

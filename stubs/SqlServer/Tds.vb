@@ -14,7 +14,6 @@ Public Class TdsSession
     Dim InitialDb As String = "master"
     Dim InTran As Boolean
     Dim TranId As Long
-    Dim NoCount As Boolean
     Dim Outb As New MemoryStream
 
     Sub New(client As TcpClient, id As Integer)
@@ -170,7 +169,6 @@ Public Class TdsSession
 
     Sub ResetSession()
         Log("reset")
-        NoCount = False
         If Pg Is Nothing Then Return
         If InTran Then PgExec("ROLLBACK") : InTran = False
         If Database <> InitialDb Then UseDatabase(InitialDb)
@@ -219,17 +217,11 @@ Public Class TdsSession
         Send()
     End Sub
 
-    ' ---- RPC (sp_executesql) ----
+    ' ---- RPC (sp_executesql, the only procedure SqlClient calls here) ----
     Sub Rpc(m As Byte())
         Dim p = SkipHeaders(m)
-        Dim procName As String = Nothing, procId = 0
-        Dim nl = BitConverter.ToUInt16(m, p) : p += 2
-        If nl = &HFFFF Then
-            procId = BitConverter.ToUInt16(m, p) : p += 2
-        Else
-            procName = Encoding.Unicode.GetString(m, p, nl * 2) : p += nl * 2
-        End If
-        p += 2 ' option flags
+        Dim nl = BitConverter.ToUInt16(m, p)
+        p += 2 + If(nl = &HFFFF, 2, nl * 2) + 2 ' procedure id or name, option flags
         Dim sql As String = Nothing
         Dim pars As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Dim idx = 0
@@ -245,10 +237,6 @@ Public Class TdsSession
             End If
             idx += 1
         End While
-        If procId <> 10 AndAlso Not String.Equals(procName, "sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-            ErrorToken("Only sp_executesql is supported (procedure " & If(procName, procId.ToString()) & ")")
-            Done(2, 0, &HFE, 0) : Send() : Return
-        End If
         Log("RPC params: " & String.Join(", ", pars.Select(Function(kv) $"@{kv.Key}={If(kv.Value Is DBNull.Value, "NULL", "'" & kv.Value.ToString() & "'")}")))
         Execute(sql, pars, True)
         B(&H79) : I32(0)
@@ -256,32 +244,17 @@ Public Class TdsSession
         Send()
     End Sub
 
-    ' Reads TYPE_INFO + value of an RPC parameter; returns a .NET value or DBNull.
+    ' Reads TYPE_INFO + value of an RPC parameter (the types AddWithValue sends for Integer, Decimal, Date and String); returns a .NET value or DBNull.
     Function ReadValue(m As Byte(), ByRef p As Integer) As Object
         Dim t = m(p) : p += 1
         Select Case t
-            Case &H26, &H68, &H6D, &H6F, &H6E, &H24 ' INTN BITN FLTN DATETIMEN MONEYN GUID
+            Case &H26, &H6F ' INTN DATETIMEN
                 p += 1
                 Dim l = m(p) : p += 1
                 If l = 0 Then Return DBNull.Value
-                Dim v As Object
-                Select Case t
-                    Case &H26 : v = If(l = 1, CLng(m(p)), If(l = 2, CLng(BitConverter.ToInt16(m, p)), If(l = 4, CLng(BitConverter.ToInt32(m, p)), BitConverter.ToInt64(m, p))))
-                    Case &H68 : v = m(p) <> 0
-                    Case &H6D : v = If(l = 4, CDbl(BitConverter.ToSingle(m, p)), BitConverter.ToDouble(m, p))
-                    Case &H6F
-                        If l = 8 Then
-                            v = New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(m, p)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(m, p + 4) * 10 / 3.0))
-                        Else
-                            v = New DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(m, p)).AddMinutes(BitConverter.ToUInt16(m, p + 2))
-                        End If
-                    Case &H6E
-                        Dim raw = If(l = 4, CLng(BitConverter.ToInt32(m, p)), (CLng(BitConverter.ToInt32(m, p)) << 32) Or BitConverter.ToUInt32(m, p + 4))
-                        v = raw / 10000D
-                    Case Else : v = New Guid(m.Skip(p).Take(16).ToArray())
-                End Select
                 p += l
-                Return v
+                If t = &H6F Then Return New DateTime(1900, 1, 1).AddDays(BitConverter.ToInt32(m, p - 8)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(m, p - 4) * 10 / 3.0))
+                Return If(l = 4, CLng(BitConverter.ToInt32(m, p - 4)), BitConverter.ToInt64(m, p - 8))
             Case &H6A, &H6C ' DECIMALN NUMERICN
                 p += 1
                 Dim scale = m(p + 1) : p += 2
@@ -292,39 +265,12 @@ Public Class TdsSession
                 p += l
                 Dim d = CDec(mag.ToString()) / CDec(Math.Pow(10, scale))
                 Return If(sign = 1, d, -d)
-            Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD ' NVARCHAR NCHAR VARCHAR CHAR VARBINARY BINARY
-                Dim maxLen = BitConverter.ToUInt16(m, p) : p += 2
-                If t <> &HA5 AndAlso t <> &HAD Then p += 5
-                Dim bytes As Byte()
-                If maxLen = &HFFFF Then
-                    Dim total = BitConverter.ToUInt64(m, p) : p += 8
-                    If total = ULong.MaxValue Then Return DBNull.Value
-                    Dim ms As New MemoryStream
-                    Do
-                        Dim cl = BitConverter.ToInt32(m, p) : p += 4
-                        If cl = 0 Then Exit Do
-                        ms.Write(m, p, cl) : p += cl
-                    Loop
-                    bytes = ms.ToArray()
-                Else
-                    Dim l = BitConverter.ToUInt16(m, p) : p += 2
-                    If l = &HFFFF Then Return DBNull.Value
-                    bytes = m.Skip(p).Take(l).ToArray() : p += l
-                End If
-                If t = &HA5 OrElse t = &HAD Then Return bytes
-                Return If(t = &HE7 OrElse t = &HEF, Encoding.Unicode.GetString(bytes), Encoding.Latin1.GetString(bytes))
-            Case &H2A, &H28, &H29 ' DATETIME2N DATEN TIMEN
-                Dim scale = If(t = &H28, 0, m(p)) : If t <> &H28 Then p += 1
-                Dim l = m(p) : p += 1
-                If l = 0 Then Return DBNull.Value
-                Dim tl = l - If(t = &H29, 0, 3)
-                Dim ticks As Long = 0
-                For i = tl - 1 To 0 Step -1 : ticks = ticks * 256 + m(p + i) : Next
-                ticks *= CLng(Math.Pow(10, 7 - scale))
-                Dim days = 0
-                If t <> &H29 Then days = m(p + tl) Or (m(p + tl + 1) << 8) Or (m(p + tl + 2) << 16)
+            Case &HE7 ' NVARCHAR
+                p += 7
+                Dim l = BitConverter.ToUInt16(m, p) : p += 2
+                If l = &HFFFF Then Return DBNull.Value
                 p += l
-                Return New DateTime(1, 1, 1).AddDays(days).AddTicks(If(t = &H28, 0, ticks))
+                Return Encoding.Unicode.GetString(m, p - l, l)
             Case Else
                 Throw New Exception("unsupported parameter type 0x" & t.ToString("X2"))
         End Select
@@ -333,7 +279,6 @@ Public Class TdsSession
     ' ---- executing T-SQL through PostgreSQL ----
     Sub Execute(sql As String, pars As Dictionary(Of String, Object), rpc As Boolean)
         Dim stmts As List(Of String)
-        Dim fmtOnly = False
         Try
             stmts = Translator.Split(sql)
         Catch ex As Exception
@@ -351,24 +296,7 @@ Public Class TdsSession
                 Log("translate error: " & ex.Message)
                 ErrorToken(ex.Message) : Done(2 Or If(rpc, 1, 0), 0, tok) : Return
             End Try
-            Select Case tr.Kind
-                Case "use"
-                    Try
-                        UseDatabase(tr.Arg)
-                        Dim dbb = Encoding.Unicode.GetBytes(tr.Arg)
-                        EnvChange(1, Pre(CByte(tr.Arg.Length), dbb), {0})
-                    Catch ex As Exception
-                        ErrorToken(ex.Message) : Done(2 Or If(rpc, 1, 0), 0, tok) : Return
-                    End Try
-                    Done(more, 0, tok, 0) : Continue For
-                Case "set"
-                    Dim a = tr.Arg.ToUpperInvariant()
-                    If a.StartsWith("NOCOUNT") Then NoCount = a.EndsWith("ON")
-                    If a.StartsWith("FMTONLY") Then fmtOnly = a.EndsWith("ON")
-                    Done(more, 0, tok, 0) : Continue For
-            End Select
             Log("  PG: " & tr.Sql)
-            If fmtOnly AndAlso Not tr.Sql.TrimStart().StartsWith("select", StringComparison.OrdinalIgnoreCase) Then Done(more, 0, tok, 0) : Continue For
             Dim sp = InTran
             Dim vals As New List(Of Object)
             Try
@@ -385,11 +313,11 @@ Public Class TdsSession
                             Next
                             Using rd = cmd.ExecuteReader()
                                 If rd.FieldCount > 0 Then
-                                    Dim n = SendResult(rd, fmtOnly)
-                                    Done(more Or If(NoCount, 0, &H10), n, tok)
+                                    Dim n = SendResult(rd)
+                                    Done(more Or &H10, n, tok)
                                 Else
                                     Dim n = rd.RecordsAffected
-                                    Done(more Or If(NoCount OrElse n < 0, 0, &H10), Math.Max(n, 0), tok, &HC3)
+                                    Done(more Or If(n < 0, 0, &H10), Math.Max(n, 0), tok, &HC3)
                                 End If
                             End Using
                         End Using
@@ -437,19 +365,17 @@ Public Class TdsSession
     Shared Function ToPgText(v As Object) As String
         Select Case True
             Case TypeOf v Is DateTime : Return DirectCast(v, DateTime).ToString("yyyy-MM-dd HH:mm:ss.fff")
-            Case TypeOf v Is Boolean : Return If(CBool(v), "1", "0")
-            Case TypeOf v Is Byte() : Return "\x" & Convert.ToHexString(DirectCast(v, Byte()))
             Case TypeOf v Is IFormattable : Return DirectCast(v, IFormattable).ToString(Nothing, Globalization.CultureInfo.InvariantCulture)
             Case Else : Return v.ToString()
         End Select
     End Function
 
     Class Col
-        Public Name As String, Kind As String, Prec As Integer = 38, Scale As Integer, Max As Boolean, Size As Integer
+        Public Name As String, Kind As String, Prec As Integer = 38, Scale As Integer, Size As Integer
     End Class
 
     ' Sends COLMETADATA and all rows of the reader; returns the row count.
-    Function SendResult(rd As NpgsqlDataReader, fmtOnly As Boolean) As Long
+    Function SendResult(rd As NpgsqlDataReader) As Long
         Dim schema = rd.GetColumnSchema()
         Dim cols As New List(Of Col)
         For i = 0 To rd.FieldCount - 1
@@ -471,7 +397,7 @@ Public Class TdsSession
             cols.Add(c)
         Next
         Dim rows As New List(Of Object())
-        While Not fmtOnly AndAlso rd.Read()
+        While rd.Read()
             Dim r(rd.FieldCount - 1) As Object
             For i = 0 To rd.FieldCount - 1
                 If rd.IsDBNull(i) Then
@@ -479,7 +405,6 @@ Public Class TdsSession
                 ElseIf cols(i).Kind = "str" Then
                     Dim o = rd.GetValue(i)
                     r(i) = If(TypeOf o Is DateTime, DirectCast(o, DateTime).ToString("yyyy-MM-dd HH:mm:ss"), If(TypeOf o Is IFormattable, DirectCast(o, IFormattable).ToString(Nothing, Globalization.CultureInfo.InvariantCulture), o.ToString()))
-                    If CStr(r(i)).Length > 4000 Then cols(i).Max = True
                 ElseIf cols(i).Kind = "dec" Then
                     r(i) = rd.GetDecimal(i)
                 ElseIf cols(i).Kind = "date" Then
@@ -508,7 +433,7 @@ Public Class TdsSession
                 Case "float" : B(&H6D, 8)
                 Case "dec" : B(&H6C, 17, CByte(c.Prec), CByte(c.Scale))
                 Case "date" : B(&H6F, 8)
-                Case Else : B(&HE7) : U16(If(c.Max, &HFFFF, 8000)) : B(Collation)
+                Case Else : B(&HE7) : U16(8000) : B(Collation)
             End Select
             BVarChar(c.Name)
         Next
@@ -544,18 +469,7 @@ Public Class TdsSession
                             B(8) : I32(days) : B(BitConverter.GetBytes(ticks))
                         End If
                     Case Else
-                        Dim bytes = If(isNull, Nothing, Encoding.Unicode.GetBytes(CStr(v)))
-                        If c.Max Then
-                            If isNull Then
-                                I64(-1)
-                            Else
-                                I64(bytes.Length)
-                                If bytes.Length > 0 Then I32(bytes.Length) : B(bytes)
-                                I32(0)
-                            End If
-                        Else
-                            If isNull Then U16(&HFFFF) Else U16(bytes.Length) : B(bytes)
-                        End If
+                        If isNull Then U16(&HFFFF) Else U16(Encoding.Unicode.GetByteCount(CStr(v))) : B(Encoding.Unicode.GetBytes(CStr(v)))
                 End Select
             Next
         Next

@@ -3,8 +3,8 @@
 # Usage: stubs/SqlServer/start.sh [--reset]   (--reset drops the schemas and reloads the T-SQL files)
 set -e
 cd "$(dirname "$0")"
-PORT=${SQLSTANDIN_PORT:-14330}
-LOG=${SQLSTANDIN_LOG:-/tmp/sqlserver-standin.log}
+PORT=14330
+LOG=/tmp/sqlserver-standin.log
 PIDF=/tmp/sqlserver-standin.pid
 PG="Host=127.0.0.1;Port=5432;Username=dravalin;Password=dravalin;Database=dravalin"
 pg_ctlcluster 15 main start >/dev/null 2>&1 || true

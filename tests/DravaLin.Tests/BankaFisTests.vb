@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Enums
@@ -53,40 +52,10 @@ Public Class BankaFisTests
         Ortam.Calistir("DELETE FROM " & S & "..BANKHESAP WHERE BANHESKOD LIKE @K", "@K", Onek & "%")
     End Sub
 
-    Private Shared Sub Yanitla(ParamArray evet() As Boolean)
-        Messages.Yanitlar = New Queue(Of DialogResult)(evet.Select(Function(b) If(b, DialogResult.Yes, DialogResult.No)))
-        Messages.Gecmis.Clear()
-    End Sub
-
-    Private Shared Sub Tus(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(k)})
-        Ortam.Bekle(20)
-    End Sub
-
-    Private Shared Function Satir(v As GridView, alan As String, deger As Object) As Integer
-        For i = 0 To v.DataRowCount - 1
-            If v.GetRowCellValue(i, alan).ToString = deger.ToString Then Return i
-        Next
-        Return -1
-    End Function
-
-    ''' <summary>Answers the voucher-type picker the next time it opens.</summary>
-    Private Shared Sub TipSecilince(tip As Integer)
-        Ortam.Acilinca(Of FrmBankaFisTipList)(Sub(l)
-                                                   l.GridViewFisTipListesi.FocusedRowHandle = Satir(l.GridViewFisTipListesi, "BANFTNO", tip)
-                                                   Tus(l.GridControl1, Keys.Enter)
-                                               End Sub)
-    End Sub
-
     ''' <summary>Main menu "Yeni Banka Fişi", picking the voucher type.</summary>
     Private Shared Function YeniFis(tip As Integer) As FrmBankaFis
         TipSecilince(tip)
-        Using menu As New FrmAnaMenu
-            menu.Show()
-            menu.Girisler.First(Function(b) b.Text = "Yeni Banka Fişi").PerformClick()
-            Ortam.Bekle()
-        End Using
-        Return Application.OpenForms.OfType(Of FrmBankaFis)().Last()
+        Return MenudenAc(Of FrmBankaFis)("Yeni Banka Fişi")
     End Function
 
     ''' <summary>Types a bank account code and presses Enter.</summary>
@@ -144,12 +113,6 @@ Public Class BankaFisTests
     Private Shared Function Sayi(o As Object) As String
         Return CDec(o).ToString("0.##", Globalization.CultureInfo.InvariantCulture)
     End Function
-
-    ''' <summary>Clicks an editor's button as the user does.</summary>
-    Private Shared Sub Dugme(t As DevExpress.XtraEditors.ButtonEdit, Optional i As Integer = 0)
-        t.PerformClick(t.Properties.Buttons(i))
-        Ortam.Bekle(50)
-    End Sub
 
     '---- jobs ----
 

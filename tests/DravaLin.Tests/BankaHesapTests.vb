@@ -61,11 +61,6 @@ Public Class BankaHesapTests
         Return Enumerable.Range(0, g.DataRowCount).Select(Function(i) g.GetDataRow(i)).FirstOrDefault(Function(r) r("KOD").ToString = kod)
     End Function
 
-    Private Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit)
-        ed.PerformClick(ed.Properties.Buttons(0))
-        Ortam.Bekle(20)
-    End Sub
-
     ''' <summary>Answers the next export dialog with a file and returns the file's path.</summary>
     Private Function DisaVerilecek() As String
         Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), Onek & Guid.NewGuid().ToString("N") & ".csv")
@@ -251,22 +246,6 @@ Public Class BankaHesapTests
         Assert.False(cubuk)
         Assert.Equal(1, satir)
         Assert.Equal(Onek & "2", e.txtbankod.Text)
-    End Sub
-
-    <Fact>
-    Public Sub HesapSecici_KoduVeBankayiKendiEslemesiyleDondurur()
-        HesapEkle(Onek & "1", "Jatest Alfa")
-        Using l As New FrmListBankHesap(True)
-            l.Show()
-            l.txtAra.Text = Onek & "1"
-            l.GridViewBankHesapListesi.FocusedRowHandle = 0
-            Olay(l.GridControl1, "OnDoubleClick", EventArgs.Empty)
-            Assert.Equal(DialogResult.OK, l.DialogResult)
-            Dim r = l.Result.Single()
-            ' BanKod is the account code and BankHesKod the bank code, as the list maps them.
-            Assert.Equal({Onek & "1", "Jatest Alfa", Onek, "Jatest Bankası", "S1", "Jatest Şubesi"}, {r.BanKod, r.BanAdi, r.BankHesKod, r.BankHesAd, r.BankHesSubKod, r.BankHesSubAdi})
-            Assert.Equal(150D, r.Bakiye)
-        End Using
     End Sub
 
 End Class

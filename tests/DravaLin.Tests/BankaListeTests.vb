@@ -15,12 +15,12 @@ Public Class BankaListeTests
     Public Sub New()
         Ortam.Kur()
         S = Islemler.SirketName
-        BankaAdim.Yanitla()
+        Yanitla()
         Temizle()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        BankaAdim.HepsiniKapat()
+        HepsiniKapat()
         Temizle()
     End Sub
 
@@ -60,14 +60,9 @@ Public Class BankaListeTests
 
     ''' <summary>Focuses the grid row whose column holds the value; returns its handle.</summary>
     Private Shared Function Odakla(v As DevExpress.XtraGrid.Views.Grid.GridView, alan As String, deger As Object) As Integer
-        For h = 0 To v.DataRowCount - 1
-            If v.GetRowCellValue(h, alan).ToString = deger.ToString Then
-                v.FocusedRowHandle = h
-                Ortam.Bekle(20)
-                Return h
-            End If
-        Next
-        Return -1
+        Dim h = Satir(v, alan, deger)
+        If h >= 0 Then v.FocusedRowHandle = h : Ortam.Bekle(20)
+        Return h
     End Function
 
     ''' <summary>Opens the voucher the action shows modally and returns its ref no.</summary>
@@ -85,7 +80,7 @@ Public Class BankaListeTests
     ''' <summary>Fills the new voucher as the user does (bank code + Enter, one cash line per amount) and saves it.</summary>
     Private Shared Sub FormdaKaydet(b As FrmBankaFis, kod As String, ParamArray borc() As Decimal)
         b.txtbanfiskod.Text = kod
-        BankaAdim.Tus(b.txtbanfiskod, Keys.Enter)
+        Tus(b.txtbanfiskod, Keys.Enter)
         Dim v = b.GridViewBankaFisKalemleri
         For i = 0 To borc.Length - 1
             v.FocusedRowHandle = i
@@ -93,25 +88,18 @@ Public Class BankaListeTests
                 v.SetRowCellValue(i, CStr(h(0)), h(1))
             Next
         Next
-        BankaAdim.Yanitla(True)
+        Yanitla(True)
         b.btnKaydet.PerformClick()
         Ortam.Bekle(50)
-    End Sub
-
-    Private Shared Sub TipSec(tip As Integer)
-        Ortam.Acilinca(Of FrmBankaFisTipList)(Sub(t)
-                                                  Odakla(t.GridViewFisTipListesi, "BANFTNO", tip)
-                                                  BankaAdim.Tus(t.GridControl1, Keys.Enter)
-                                              End Sub)
     End Sub
 
     <Fact>
     Public Sub J12_FisListesi_YeniFisListedeSatirlariVeEkleyeniyleGorunurVeAcilir()
         Dim kod = Onek & "1"
         Hesap(kod)
-        Dim f = BankaAdim.MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
+        Dim f = MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
         Dim refno = ""
-        TipSec(2)
+        TipSecilince(2)
         Ortam.Acilinca(Of FrmBankaFis)(Sub(b)
                                            FormdaKaydet(b, kod, 750D, 250D)
                                            refno = b.txtbanfisrefno.Text
@@ -132,8 +120,8 @@ Public Class BankaListeTests
     Public Sub J13_HareketListesi_YeniFisinSatirlariGorunurVeFisiAcilir()
         Dim kod = Onek & "2"
         Hesap(kod)
-        Dim f = BankaAdim.MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
-        TipSec(2)
+        Dim f = MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
+        TipSecilince(2)
         f.btnYeniBankaFisi.PerformClick()
         Ortam.Bekle(200)
         Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().Last()
@@ -146,7 +134,7 @@ Public Class BankaListeTests
         Assert.All(satirlar, Sub(h) Assert.Equal(refno, CInt(v.GetRowCellValue(h, "BANHARREFNO"))))
         b.Close()
         v.FocusedRowHandle = satirlar(1)
-        Assert.Equal(CStr(refno), AcilanFis(Sub() BankaAdim.Olay(f.GridControl1, "OnDoubleClick", EventArgs.Empty)))
+        Assert.Equal(CStr(refno), AcilanFis(Sub() Olay(f.GridControl1, "OnDoubleClick", EventArgs.Empty)))
     End Sub
 
     <Fact>
@@ -156,7 +144,7 @@ Public Class BankaListeTests
         Fis(kod, #2025-12-20#, 1, 1500D, #2025-12-28#, 2, 500D)
         Dim r1 = Fis(kod, #2026-02-10#, 1, 200D)
         Fis(kod, #2026-03-01#, 2, 300D)
-        Dim f = BankaAdim.MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")
+        Dim f = MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")
         f.txtbankod.Text = kod
         f.txtilktar.EditValue = #2026-01-01#
         f.txtsontar.EditValue = #2026-12-31#
@@ -168,7 +156,7 @@ Public Class BankaListeTests
         Assert.Equal({1000D, 1200D, 900D}, Enumerable.Range(0, 3).Select(Function(h) CDec(v.GetRowCellValue(h, "BAKIYE"))).ToArray)
         ' A row's voucher opens (modeless); the print button shows a preview.
         v.FocusedRowHandle = 1
-        BankaAdim.Olay(f.GridControl1, "OnDoubleClick", EventArgs.Empty)
+        Olay(f.GridControl1, "OnDoubleClick", EventArgs.Empty)
         Assert.Contains(Application.OpenForms.OfType(Of FrmBankaFis)(), Function(b) b.txtbanfisrefno.Text = CStr(r1))
         Dim onizleme = False
         Ortam.Acilinca(Of PrintPreviewDialog)(Sub(d)
@@ -181,7 +169,7 @@ Public Class BankaListeTests
 
     <Fact>
     Public Sub J14_Ekstre_KodVeTarihsizMesajVerir_TemizleKoduSiler()
-        Dim f = BankaAdim.MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")
+        Dim f = MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")
         f.btnListele.PerformClick()
         f.txtbankod.Text = Onek & "9"
         f.txtilktar.EditValue = Nothing
@@ -201,23 +189,23 @@ Public Class BankaListeTests
         Hesap(kod)
         Fis(kod, #2026-05-05#, 1, 10D)
         For Each ac In {Function() As Object
-                            Dim l = BankaAdim.MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
+                            Dim l = MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
                             Odakla(l.gridViewFisListesi, "BANFISHESKOD", kod)
                             Return l.btnSeciliBankayaYeniFis
                         End Function,
                         Function() As Object
-                            Dim l = BankaAdim.MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
+                            Dim l = MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
                             Odakla(l.GridViewBankaFisKalemListesi, "BANHARHESKOD", kod)
                             Return l.btnSeciliBankayaYeniFis
                         End Function}
             Dim dugme = ac()
-            TipSec(2)
+            TipSecilince(2)
             dugme.PerformClick()
             Ortam.Bekle(300)
             Dim b = Application.OpenForms.OfType(Of FrmBankaFis)().LastOrDefault()
             Assert.NotNull(b)
             Assert.Equal(kod, b.txtbanfiskod.Text)
-            BankaAdim.HepsiniKapat()
+            HepsiniKapat()
         Next
     End Sub
 

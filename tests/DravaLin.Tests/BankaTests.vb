@@ -1,9 +1,8 @@
-Imports System.Reflection
 Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
 Imports DravaLin
 
-''' <summary>Steps shared by the bank and branch tests: menu, answers to questions, events, test rows.</summary>
+''' <summary>Test rows shared by the bank, branch and account tests.</summary>
 Friend Module BankaAdim
 
     Public ReadOnly Property M As String
@@ -12,49 +11,6 @@ Friend Module BankaAdim
             Return Islemler.MasterName
         End Get
     End Property
-
-    ''' <summary>Queues the answers to the next questions (True = Yes) and forgets the texts shown so far.</summary>
-    Public Sub Yanitla(ParamArray evet() As Boolean)
-        Messages.Yanitlar = New Queue(Of DialogResult)(evet.Select(Function(b) If(b, DialogResult.Yes, DialogResult.No)))
-        Messages.Gecmis.Clear()
-    End Sub
-
-    ''' <summary>Clicks the main menu entry with this caption and returns the form it shows.</summary>
-    Public Function MenudenAc(Of T As Form)(baslik As String) As T
-        Ortam.Kur()
-        Using menu As New FrmAnaMenu
-            menu.Show()
-            menu.Girisler.First(Function(b) b.Text = baslik).PerformClick()
-            Ortam.Bekle()
-        End Using
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    ''' <summary>Closes every open form of the program, answering Yes to any question.</summary>
-    Public Sub HepsiniKapat()
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(FrmAnaMenu).Assembly).ToList()
-            Yanitla(True, True, True)
-            f.Close()
-            f.Dispose()
-        Next
-        Yanitla()
-    End Sub
-
-    ''' <summary>Raises a control's protected On... method, as the user's key, focus change or double-click does.</summary>
-    Public Sub Olay(c As Control, ad As String, e As EventArgs)
-        GetType(Control).GetMethod(ad, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-        Ortam.Bekle(20)
-    End Sub
-
-    Public Sub Tus(c As Control, k As Keys)
-        Olay(c, "OnKeyDown", New KeyEventArgs(k))
-    End Sub
-
-    ''' <summary>Clicks the editor's first side button as the user does.</summary>
-    Public Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit)
-        ed.PerformClick(ed.Properties.Buttons(0))
-        Ortam.Bekle(20)
-    End Sub
 
     Public Sub BankaEkle(kod As String, ad As String)
         Ortam.Calistir("INSERT INTO " & M & "..BANKTAN (BANKNO, BANKADI, BANKACIKLAMA1, BANKACIKLAMA2, BANKACIKLAMA3) VALUES (@K, @A, '', '', '')", "@K", kod, "@A", ad)

@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 Imports ObredexCommon
+Imports ObredexCommon.Obredex.Editors
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Test helpers: the program's start once, database reads, and answering modal dialogs.</summary>
+''' <summary>Test helpers: the program's start once, database reads, answering modal dialogs, and the user's steps (menu, keys, buttons).</summary>
 Public Module Ortam
 
     Private kuruldu As Boolean
@@ -66,6 +67,65 @@ Public Module Ortam
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop While sw.ElapsedMilliseconds < ms
+    End Sub
+
+    ''' <summary>Queues the answers to the next questions (True = Yes) and forgets the texts shown so far.</summary>
+    Public Sub Yanitla(ParamArray evet() As Boolean)
+        Messages.Yanitlar = New Queue(Of DialogResult)(evet.Select(Function(b) If(b, DialogResult.Yes, DialogResult.No)))
+        Messages.Gecmis.Clear()
+    End Sub
+
+    ''' <summary>Clicks the main menu entry with this caption and returns the form it shows.</summary>
+    Public Function MenudenAc(Of T As Form)(baslik As String) As T
+        Kur()
+        Using menu As New DravaLin.FrmAnaMenu
+            menu.Show()
+            menu.Girisler.First(Function(b) b.Text = baslik).PerformClick()
+            Bekle()
+        End Using
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Closes every open form of the program, answering Yes to any question.</summary>
+    Public Sub HepsiniKapat()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Assembly Is GetType(DravaLin.FrmAnaMenu).Assembly).ToList()
+            Yanitla(True, True, True)
+            f.Close()
+            f.Dispose()
+        Next
+        Yanitla()
+    End Sub
+
+    ''' <summary>Raises a control's protected On... method, as the user's key, focus change or double-click does.</summary>
+    Public Sub Olay(c As Control, ad As String, e As EventArgs)
+        GetType(Control).GetMethod(ad, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Bekle(20)
+    End Sub
+
+    Public Sub Tus(c As Control, k As Keys)
+        Olay(c, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    ''' <summary>Clicks the editor's side button (the first unless told) as the user does.</summary>
+    Public Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit, Optional i As Integer = 0)
+        ed.PerformClick(ed.Properties.Buttons(i))
+        Bekle(50)
+    End Sub
+
+    ''' <summary>The handle of the first grid row whose column holds the value, -1 when none.</summary>
+    Public Function Satir(v As DevExpress.XtraGrid.Views.Grid.GridView, alan As String, deger As Object) As Integer
+        For i = 0 To v.DataRowCount - 1
+            If v.GetRowCellValue(i, alan).ToString = deger.ToString Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Answers the voucher-type picker the next time it opens with the type of this number.</summary>
+    Public Sub TipSecilince(tip As Integer)
+        Acilinca(Of DravaLin.FrmBankaFisTipList)(Sub(l)
+                                                     l.GridViewFisTipListesi.FocusedRowHandle = Satir(l.GridViewFisTipListesi, "BANFTNO", tip)
+                                                     Tus(l.GridControl1, Keys.Enter)
+                                                 End Sub)
     End Sub
 
 End Module

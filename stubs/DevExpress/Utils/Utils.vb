@@ -17,43 +17,23 @@ Namespace DevExpress.Utils
         None = 0
         Numeric = 1
         DateTime = 2
-        Custom = 3
     End Enum
     Public Enum GroupElementLocation
-        [Default] = 0
-        BeforeText = 1
         AfterText = 2
     End Enum
     Public Enum GroupStyle
-        [Default] = 0
-        Standard = 1
         Title = 2
-        Light = 3
         Card = 4
     End Enum
     Public Enum Locations
-        [Default] = 0
-        Top = 1
-        Bottom = 2
         Left = 3
-        Right = 4
     End Enum
     Public Enum ToolTipAnchor
         [Default] = 0
-        BarItemLink = 1
-        [Object] = 2
-        Cursor = 3
     End Enum
     Public Enum ToolTipIconType
-        None = 0
-        Application = 1
-        Asterisk = 2
-        [Error] = 3
-        Exclamation = 4
         Hand = 5
         Information = 6
-        Question = 7
-        Warning = 8
     End Enum
 
     Public Class AppearanceOptions
@@ -116,10 +96,6 @@ Namespace DevExpress.Utils
         End Function
     End Class
 
-    Public Class AppearanceObjectEx
-        Inherits AppearanceObject
-    End Class
-
     Public Class SerializableAppearanceObject
         Inherits AppearanceObject
     End Class
@@ -138,6 +114,16 @@ Namespace DevExpress.Utils
             End If
             Return value.ToString()
         End Function
+    End Class
+
+    ''' <summary>A collection with the AddRange that designer code calls; the base of the stand-in's item collections.</summary>
+    Public Class RangeCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+        Public Sub AddRange(items As T())
+            For Each i In items
+                Add(i)
+            Next
+        End Sub
     End Class
 
     Public Class KeyShortcut
@@ -170,8 +156,6 @@ Namespace DevExpress.Utils.Behaviors
     Public Class BehaviorManager
         Inherits Component
         Implements ISupportInitialize
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub

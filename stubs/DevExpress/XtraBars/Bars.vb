@@ -7,44 +7,27 @@ Imports DevExpress.Utils.Menu
 
 Namespace DevExpress.XtraBars
     Public Enum BarDockStyle
-        None = 0
-        Left = 1
         Top = 2
-        Right = 3
-        Bottom = 4
         Standalone = 5
     End Enum
     Public Enum BarItemCaptionAlignment
-        [Default] = 0
-        Left = 1
-        Top = 2
         Right = 3
-        Bottom = 4
     End Enum
     Public Enum BarItemLinkAlignment
-        [Default] = 0
-        Left = 1
         Right = 2
     End Enum
     Public Enum BarItemPaintStyle
         Standard = 0
-        Caption = 1
         CaptionInMenu = 2
         CaptionGlyph = 3
     End Enum
     Public Enum BarItemVisibility
         Always = 0
         Never = 1
-        OnlyInCustomizing = 2
-        OnlyInRuntime = 3
     End Enum
     <Flags>
     Public Enum BarLinkUserDefines
-        None = 0
-        Caption = 1
-        Glyph = 2
         PaintStyle = 4
-        Width = 8
     End Enum
 
     Public Class BarShortcut
@@ -88,9 +71,8 @@ Namespace DevExpress.XtraBars
     Public Class ItemClickEventArgs
         Inherits EventArgs
         Public ReadOnly Property Item As BarItem
-        Public ReadOnly Property Link As Object
-        Public Sub New(item As BarItem, link As Object)
-            Me.Item = item : Me.Link = link
+        Public Sub New(item As BarItem)
+            Me.Item = item
         End Sub
     End Class
 
@@ -142,10 +124,10 @@ Namespace DevExpress.XtraBars
         End Property
         ''' <summary>Clicks the item as the user would (raises ItemClick when enabled).</summary>
         Public Sub PerformClick()
-            If _enabled Then RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, Nothing))
+            If _enabled Then RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me))
         End Sub
         Protected Sub RaiseItemPress()
-            RaiseEvent ItemPress(Me, New ItemClickEventArgs(Me, Nothing))
+            RaiseEvent ItemPress(Me, New ItemClickEventArgs(Me))
         End Sub
         ''' <summary>True when its shortcut can run now.</summary>
         Friend Function ShortcutMatches(keyData As Keys) As Boolean
@@ -182,7 +164,7 @@ Namespace DevExpress.XtraBars
             t.Image = img
             If l.InMenu Then
                 t.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
-            ElseIf img Is Nothing OrElse l.Style = BarItemPaintStyle.Caption Then
+            ElseIf img Is Nothing Then
                 t.DisplayStyle = ToolStripItemDisplayStyle.Text
             ElseIf l.Style = BarItemPaintStyle.CaptionGlyph OrElse l.Large Then
                 t.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
@@ -254,7 +236,6 @@ Namespace DevExpress.XtraBars
         Public Property Item As BarItem
         Public Property BeginGroup As Boolean
         Public Property Visible As Boolean = True
-        Public Property UserDefine As BarLinkUserDefines
         Public Property PaintStyle As BarItemPaintStyle
         Public Sub New(item As BarItem)
             Me.Item = item
@@ -266,7 +247,7 @@ Namespace DevExpress.XtraBars
         End Sub
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, paintStyle As BarItemPaintStyle)
             Me.New(item)
-            Me.UserDefine = userDefine : Me.PaintStyle = paintStyle
+            Me.PaintStyle = paintStyle
         End Sub
         Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, mostRecentlyUsed As Boolean,
                        visible As Boolean, width As Integer, glyph As Object, paintStyle As BarItemPaintStyle)
@@ -276,12 +257,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class LinksInfo
-        Inherits Collection(Of LinkPersistInfo)
-        Public Sub AddRange(links As LinkPersistInfo())
-            For Each l In links
-                Add(l)
-            Next
-        End Sub
+        Inherits RangeCollection(Of LinkPersistInfo)
         ''' <summary>Adds a ToolStripItem for each link (separators where a group begins).</summary>
         Friend Sub AddLinksTo(items As ToolStripItemCollection, inMenu As Boolean)
             For Each l In Me
@@ -302,7 +278,7 @@ Namespace DevExpress.XtraBars
         Public Property UseWholeRow As Boolean
     End Class
 
-    ''' <summary>A toolbar: its links become a ToolStrip in the manager's dock control (or its StandaloneBarDockControl).</summary>
+    ''' <summary>A toolbar: its links become a ToolStrip in the manager's top dock control (or its StandaloneBarDockControl).</summary>
     Public Class Bar
         Private _visible As Boolean = True
         Friend Manager As BarManager
@@ -328,32 +304,21 @@ Namespace DevExpress.XtraBars
         End Property
         Friend Sub Build()
             If Strip IsNot Nothing OrElse Manager Is Nothing Then Return
-            Select Case DockStyle
-                Case BarDockStyle.Standalone : Dock = StandaloneBarDockControl
-                Case BarDockStyle.Top, BarDockStyle.Bottom, BarDockStyle.Left, BarDockStyle.Right
-                    Dim want = CType([Enum].Parse(GetType(DockStyle), DockStyle.ToString()), DockStyle)
-                    Dock = Manager.DockControls.FirstOrDefault(Function(d) d.Dock = want AndAlso Not TypeOf d Is StandaloneBarDockControl)
-            End Select
+            Dock = If(DockStyle = BarDockStyle.Standalone, StandaloneBarDockControl,
+                      Manager.DockControls.FirstOrDefault(Function(d) d.Dock = Windows.Forms.DockStyle.Top AndAlso Not TypeOf d Is StandaloneBarDockControl))
             If Dock Is Nothing Then Return
             Strip = New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden, .Text = Text, .Name = BarName, .Visible = _visible,
-                                        .Dock = If(Dock.Dock = Windows.Forms.DockStyle.Left OrElse Dock.Dock = Windows.Forms.DockStyle.Right, Windows.Forms.DockStyle.Left, Windows.Forms.DockStyle.Top)}
-            Strip.LayoutStyle = If(Strip.Dock = Windows.Forms.DockStyle.Left, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.Flow)
-            Strip.Font = Dock.Font
+                                        .Dock = Windows.Forms.DockStyle.Top, .LayoutStyle = ToolStripLayoutStyle.Flow, .Font = Dock.Font}
             LinksPersistInfo.AddLinksTo(Strip.Items, False)
             Dock.AddStrip(Strip)
         End Sub
     End Class
 
     Public Class Bars
-        Inherits Collection(Of Bar)
+        Inherits RangeCollection(Of Bar)
         Private ReadOnly _manager As BarManager
         Friend Sub New(manager As BarManager)
             _manager = manager
-        End Sub
-        Public Sub AddRange(bars As Bar())
-            For Each b In bars
-                Add(b)
-            Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As Bar)
             item.Manager = _manager
@@ -363,12 +328,7 @@ Namespace DevExpress.XtraBars
 
     ''' <summary>The items of a bar manager or ribbon; runs their shortcuts.</summary>
     Public Class BarItems
-        Inherits Collection(Of BarItem)
-        Public Sub AddRange(items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits RangeCollection(Of BarItem)
         ''' <summary>Clicks the enabled, visible item whose ItemShortcut is keyData; True if there was one.</summary>
         Public Function ProcessShortcut(keyData As Keys) As Boolean
             Dim item = Me.FirstOrDefault(Function(i) i.ShortcutMatches(keyData))
@@ -417,11 +377,8 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property DockControls As New BarDockControls
         Public Property MainMenu As Bar
         Public Property MaxItemId As Integer
-        Public Sub New()
-            Bars = New Bars(Me)
-        End Sub
         Public Sub New(container As IContainer)
-            Me.New()
+            Bars = New Bars(Me)
             container?.Add(Me)
         End Sub
         ''' <summary>The form whose keys run the items' shortcuts.</summary>
@@ -468,8 +425,6 @@ Namespace DevExpress.XtraBars
         Public Property Name As String = ""
         Public Property Manager As BarManager
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub

@@ -6,27 +6,14 @@ Imports DevExpress.Utils
 
 Namespace DevExpress.XtraBars.Ribbon
     Public Enum RibbonControlStyle
-        [Default] = 0
-        Office2007 = 1
-        Office2010 = 2
-        Office2013 = 3
-        MacOffice = 4
         Office2019 = 5
-        OfficeUniversal = 6
     End Enum
     <Flags>
     Public Enum RibbonItemStyles
-        [Default] = 0
         Large = 1
-        SmallWithText = 2
-        SmallWithoutText = 4
-        All = 7
     End Enum
     Public Enum ShowPageHeadersMode
-        [Default] = 0
         Show = 1
-        Hide = 2
-        ShowOnMultiplePages = 3
     End Enum
 
     Public Class RibbonForm
@@ -71,12 +58,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageGroupCollection
-        Inherits Collection(Of RibbonPageGroup)
-        Public Sub AddRange(groups As RibbonPageGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
+        Inherits RangeCollection(Of RibbonPageGroup)
     End Class
 
     Public Class RibbonPage
@@ -88,12 +70,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageCollection
-        Inherits Collection(Of RibbonPage)
-        Public Sub AddRange(pages As RibbonPage())
-            For Each p In pages
-                Add(p)
-            Next
-        End Sub
+        Inherits RangeCollection(Of RibbonPage)
     End Class
 
     ''' <summary>A strip docked at the top of the form: a tab per page, each page a ToolStrip of its groups' links (separated per group).</summary>

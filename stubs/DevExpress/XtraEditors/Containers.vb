@@ -78,13 +78,8 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>The header buttons of a GroupControl.</summary>
     Public Class BaseButtonCollection
-        Inherits System.Collections.ObjectModel.Collection(Of IBaseButton)
+        Inherits RangeCollection(Of IBaseButton)
         Public Event Changed As EventHandler
-        Public Sub AddRange(buttons As IBaseButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As IBaseButton)
             MyBase.InsertItem(index, item)
             RaiseEvent Changed(Me, EventArgs.Empty)
@@ -123,7 +118,7 @@ Namespace DevExpress.XtraEditors
         End Sub
         ''' <summary>Clicks a header button as the user would.</summary>
         Public Sub PerformClick(button As IBaseButton)
-            RaiseEvent CustomButtonClick(Me, New DevExpress.XtraBars.Docking2010.BaseButtonEventArgs(button))
+            RaiseEvent CustomButtonClick(Me, New DevExpress.XtraBars.Docking2010.BaseButtonEventArgs())
         End Sub
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
@@ -277,22 +272,13 @@ Namespace DevExpress.XtraEditors.ButtonsPanelControl
         Public Property Caption As String = ""
         Public Property UseCaption As Boolean = True
         Public Property ImageOptions As New ButtonImageOptions
-        Public Property Style As DevExpress.XtraBars.Docking2010.ButtonStyle
-        Public Property ToolTip As String = ""
-        Public Property VisibleIndex As Integer
         Public Property Enabled As Boolean = True
         Public Property Visible As Boolean = True
-        Public Property Checked As Boolean
-        Public Property Tag As Object
-        Public Property GroupIndex As Integer
-        Public Sub New()
-        End Sub
         Public Sub New(caption As String, useCaption As Boolean, imageOptions As ButtonImageOptions, style As DevExpress.XtraBars.Docking2010.ButtonStyle,
                        toolTip As String, visibleIndex As Integer, enabled As Boolean, superTip As SuperToolTip, useImage As Boolean,
                        checked As Boolean, visible As Boolean, tag As Object, groupIndex As Integer)
             Me.Caption = If(caption, "") : Me.UseCaption = useCaption : Me.ImageOptions = If(imageOptions, New ButtonImageOptions)
-            Me.Style = style : Me.ToolTip = toolTip : Me.VisibleIndex = visibleIndex : Me.Enabled = enabled : Me.Checked = checked
-            Me.Visible = visible : Me.Tag = tag : Me.GroupIndex = groupIndex
+            Me.Enabled = enabled : Me.Visible = visible
         End Sub
         Public ReadOnly Property Properties As IButtonProperties Implements IBaseButton.Properties
             Get
@@ -330,13 +316,8 @@ End Namespace
 Namespace DevExpress.XtraBars.Docking2010
     Public Enum ButtonStyle
         PushButton = 0
-        CheckButton = 1
     End Enum
     Public Class BaseButtonEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Button As IBaseButton
-        Public Sub New(button As IBaseButton)
-            Me.Button = button
-        End Sub
     End Class
 End Namespace

@@ -234,7 +234,19 @@ Namespace DevExpress.XtraEditors
                 TryCast(Parent, TextEdit)?.Focus()
             End Sub
         End Class
+    End Class
 
+    ''' <summary>A ButtonEdit whose first button, F4 or Alt+Down opens a drop-down (ShowPopup).</summary>
+    Public MustInherit Class PopupBaseEdit
+        Inherits ButtonEdit
+        Public MustOverride Sub ShowPopup()
+        Public Overrides Sub PerformClick(button As EditorButton)
+            If button IsNot Nothing AndAlso button.Index = 0 Then ShowPopup() Else MyBase.PerformClick(button)
+        End Sub
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
+            MyBase.OnKeyDown(e)
+        End Sub
         ''' <summary>Shows a drop-down control under the editor.</summary>
         Protected Sub ShowDropDown(content As Control)
             Dim host As New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
@@ -248,7 +260,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>A date box: EditValue is a Date or Nothing, Text the date in the current culture's short format; the first button opens a calendar.</summary>
     Public Class DateEdit
-        Inherits ButtonEdit
+        Inherits PopupBaseEdit
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
             Return New RepositoryItemDateEdit
         End Function
@@ -270,14 +282,7 @@ Namespace DevExpress.XtraEditors
             If text.Trim() <> "" AndAlso Date.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Return d
             Return Nothing
         End Function
-        Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso button.Index = 0 Then ShowPopup() Else MyBase.PerformClick(button)
-        End Sub
-        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
-            MyBase.OnKeyDown(e)
-        End Sub
-        Public Sub ShowPopup()
+        Public Overrides Sub ShowPopup()
             If Properties.ReadOnly Then Return
             Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
             If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
@@ -292,7 +297,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>A lookup box: EditValue holds the key (ValueMember) of a DataSource row, the text shows its DisplayMember; the first button or a click opens the list.</summary>
     Public Class LookUpEdit
-        Inherits ButtonEdit
+        Inherits PopupBaseEdit
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
             Return New RepositoryItemLookUpEdit
         End Function
@@ -319,19 +324,12 @@ Namespace DevExpress.XtraEditors
             MyBase.OnKeyPress(e)
             e.Handled = True
         End Sub
-        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            If e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down) Then ShowPopup() : e.Handled = True : Return
-            MyBase.OnKeyDown(e)
-        End Sub
-        Public Overrides Sub PerformClick(button As EditorButton)
-            If button IsNot Nothing AndAlso button.Index = 0 Then ShowPopup() Else MyBase.PerformClick(button)
-        End Sub
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             MyBase.OnMouseDown(e)
             If e.Button = MouseButtons.Left Then ShowPopup()
         End Sub
         ''' <summary>Opens the list of DataSource rows; a click or Enter picks one.</summary>
-        Public Sub ShowPopup()
+        Public Overrides Sub ShowPopup()
             If Properties.ReadOnly OrElse Not Enabled Then Return
             Dim cols = Properties.DropDownColumns()
             Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False,
@@ -383,11 +381,7 @@ Namespace DevExpress.XtraEditors
         Public Property MenuManager As IDXMenuManager
         Public Sub New()
             AddHandler Properties.PropertiesChanged, Sub(s, e)
-                                                         Select Case Properties.SizeMode
-                                                             Case PictureSizeMode.Clip : SizeMode = PictureBoxSizeMode.Normal
-                                                             Case PictureSizeMode.Zoom, PictureSizeMode.Squeeze : SizeMode = PictureBoxSizeMode.Zoom
-                                                             Case Else : SizeMode = PictureBoxSizeMode.StretchImage
-                                                         End Select
+                                                         SizeMode = If(Properties.SizeMode = PictureSizeMode.Clip, PictureBoxSizeMode.Normal, PictureBoxSizeMode.Zoom)
                                                          If Properties.Appearance.Options.UseBackColor Then BackColor = Properties.Appearance.BackColor
                                                      End Sub
         End Sub

@@ -1,6 +1,5 @@
 ' Stand-in for DevExpress: DevExpress.XtraEditors.Repository (the settings objects behind editors' Properties and in-cell editors),
 ' DevExpress.XtraEditors.Mask and DevExpress.LookAndFeel.
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Globalization
 Imports DevExpress.Utils
@@ -20,14 +19,11 @@ Namespace DevExpress.XtraEditors.Mask
         Public Sub [Set](name As String, value As Object)
             _values(name) = value
         End Sub
-        Public Function [Get](name As String) As Object
-            Dim v As Object = Nothing
-            _values.TryGetValue(name, v)
-            Return v
-        End Function
         Public ReadOnly Property MaskExpression As String
             Get
-                Return If(TryCast([Get]("mask"), String), "")
+                Dim v As Object = Nothing
+                _values.TryGetValue("mask", v)
+                Return If(TryCast(v, String), "")
             End Get
         End Property
     End Class
@@ -96,16 +92,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
         ''' <summary>DisplayFormat's format string, else a numeric mask ("n5"), else the value's own text.</summary>
         Public Overrides Function GetDisplayText(value As Object) As String
-            If value Is Nothing OrElse IsDBNull(value) Then Return ""
-            Dim fmt = DisplayFormat.FormatString
-            If fmt = "" AndAlso IsNumber(value) Then fmt = MaskSettings.MaskExpression
-            If fmt <> "" AndAlso TypeOf value Is IFormattable Then
-                Try
-                    Return DirectCast(value, IFormattable).ToString(fmt, CultureInfo.CurrentCulture)
-                Catch ex As FormatException
-                End Try
-            End If
-            Return value.ToString()
+            If DisplayFormat.FormatString <> "" OrElse Not IsNumber(value) Then Return DisplayFormat.GetDisplayText(value)
+            Return New FormatInfo With {.FormatString = MaskSettings.MaskExpression}.GetDisplayText(value)
         End Function
         Friend Shared Function IsNumber(v As Object) As Boolean
             Return TypeOf v Is Decimal OrElse TypeOf v Is Double OrElse TypeOf v Is Single OrElse TypeOf v Is Integer OrElse
@@ -239,11 +227,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>The in-cell editors a grid holds (GridControl.RepositoryItems).</summary>
     Public Class RepositoryItemCollection
-        Inherits Collection(Of RepositoryItem)
-        Public Sub AddRange(items As RepositoryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits RangeCollection(Of RepositoryItem)
     End Class
 End Namespace

@@ -56,28 +56,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         Inherits EventArgs
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Value As Object
-        Public ReadOnly Property ListSourceRowIndex As Integer
         Public Property DisplayText As String
-        Public Sub New(column As GridColumn, value As Object, displayText As String, listSourceRowIndex As Integer)
-            Me.Column = column : Me.Value = value : Me.DisplayText = displayText : Me.ListSourceRowIndex = listSourceRowIndex
-        End Sub
-    End Class
-
-    Public Class FocusedRowChangedEventArgs
-        Inherits EventArgs
-        Public ReadOnly Property PrevFocusedRowHandle As Integer
-        Public ReadOnly Property FocusedRowHandle As Integer
-        Public Sub New(prevFocusedRowHandle As Integer, focusedRowHandle As Integer)
-            Me.PrevFocusedRowHandle = prevFocusedRowHandle : Me.FocusedRowHandle = focusedRowHandle
+        Public Sub New(column As GridColumn, value As Object, displayText As String)
+            Me.Column = column : Me.Value = value : Me.DisplayText = displayText
         End Sub
     End Class
 
     Public Class FocusedRowObjectChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property FocusedRowHandle As Integer
-        Public ReadOnly Property Row As Object
-        Public Sub New(focusedRowHandle As Integer, row As Object)
-            Me.FocusedRowHandle = focusedRowHandle : Me.Row = row
-        End Sub
     End Class
 End Namespace

@@ -1,5 +1,4 @@
 ' Stand-in for DevExpress: DevExpress.XtraGrid.Columns (grid columns and their collection).
-Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
@@ -24,7 +23,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String = ""
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property GroupFormat As New FormatInfo
-        Public ReadOnly Property AppearanceHeader As New AppearanceObjectEx
+        Public ReadOnly Property AppearanceHeader As New AppearanceObject
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property OptionsEditForm As New OptionsColumnEditForm
         Public ReadOnly Property Summary As New List(Of GridSummaryItem)
@@ -79,11 +78,6 @@ Namespace DevExpress.XtraGrid.Columns
                 _width = value : View?.ApplyColumn(Me)
             End Set
         End Property
-        Public ReadOnly Property AbsoluteIndex As Integer
-            Get
-                Return If(View Is Nothing, -1, View.Columns.IndexOf(Me))
-            End Get
-        End Property
         ''' <summary>The header text: Caption, or the field name when there is none.</summary>
         Public Function GetCaption() As String
             Return If(_caption <> "", _caption, _field)
@@ -91,15 +85,10 @@ Namespace DevExpress.XtraGrid.Columns
     End Class
 
     Public Class GridColumnCollection
-        Inherits Collection(Of GridColumn)
+        Inherits RangeCollection(Of GridColumn)
         Private ReadOnly View As GridView
         Friend Sub New(view As GridView)
             Me.View = view
-        End Sub
-        Public Sub AddRange(columns As GridColumn())
-            For Each c In columns
-                Add(c)
-            Next
         End Sub
         ''' <summary>The column bound to this field (case-insensitive), else the one of this name, else Nothing.</summary>
         Default Public Overloads ReadOnly Property Item(fieldName As String) As GridColumn

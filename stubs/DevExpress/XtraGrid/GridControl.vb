@@ -13,7 +13,6 @@ Namespace DevExpress.XtraGrid
     Public Class GridControl
         Inherits Control
         Implements ISupportInitialize
-        Public Const InvalidRowHandle As Integer = Integer.MinValue
         Public Const NewItemRowHandle As Integer = Integer.MinValue + 1
         Friend ReadOnly Grid As GridInner
         Friend Initializing As Boolean
@@ -161,23 +160,13 @@ Namespace DevExpress.XtraGrid
         End Class
     End Class
 
+    ''' <summary>A column summary; the stand-in shows no footer, so nothing of it is kept.</summary>
     Public Class GridSummaryItem
-        Public Property SummaryType As DevExpress.Data.SummaryItemType
-        Public Property FieldName As String = ""
-        Public Property DisplayFormat As String = ""
-        Public Sub New()
-        End Sub
-        Public Sub New(summaryType As DevExpress.Data.SummaryItemType, fieldName As String, displayFormat As String)
-            Me.SummaryType = summaryType : Me.FieldName = fieldName : Me.DisplayFormat = displayFormat
-        End Sub
     End Class
 
     Public Class GridColumnSummaryItem
         Inherits GridSummaryItem
-        Public Sub New()
-        End Sub
         Public Sub New(summaryType As DevExpress.Data.SummaryItemType, fieldName As String, displayFormat As String)
-            MyBase.New(summaryType, fieldName, displayFormat)
         End Sub
     End Class
 End Namespace

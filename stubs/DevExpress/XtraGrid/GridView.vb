@@ -9,13 +9,10 @@ Imports DevExpress.XtraGrid.Views.Base
 Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum NewItemRowPosition
         None = 0
-        Top = 1
         Bottom = 2
     End Enum
 
     Public Enum DrawFocusRectStyle
-        None = 0
-        CellFocus = 1
         RowFocus = 2
         RowFullFocus = 3
     End Enum
@@ -29,7 +26,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
         Public Property EnableAppearanceEvenRow As Boolean
-        Public Property EnableAppearanceOddRow As Boolean
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowFooter As Boolean
         Public Property ShowIndicator As Boolean
@@ -103,7 +99,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event CustomColumnDisplayText As EventHandler(Of CustomColumnDisplayTextEventArgs)
         Public Event RowStyle As EventHandler(Of RowStyleEventArgs)
         Public Event CustomDrawRowIndicator As EventHandler(Of RowIndicatorCustomDrawEventArgs)
-        Public Event FocusedRowChanged As EventHandler(Of FocusedRowChangedEventArgs)
         Public Event FocusedRowObjectChanged As EventHandler(Of FocusedRowObjectChangedEventArgs)
         Public Event DataSourceChanged As EventHandler
 
@@ -130,11 +125,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Return If(_dv Is Nothing, 0, _dv.Count)
             End Get
         End Property
-        Public ReadOnly Property RowCount As Integer
-            Get
-                Return DataRowCount
-            End Get
-        End Property
         Private Function IsValidRowHandle(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < DataRowCount
         End Function
@@ -143,9 +133,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
         Public Function GetDataRow(rowHandle As Integer) As DataRow
             Return If(IsValidRowHandle(rowHandle), _dv(rowHandle).Row, Nothing)
-        End Function
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(_focRow)
         End Function
         ''' <summary>The DataTable value (DBNull for NULL) of any field of the row, with or without a GridColumn; Nothing for an invalid handle or field.</summary>
         Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
@@ -163,7 +150,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return GetRowCellValue(_focRow, column)
         End Function
         Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
-            Return DisplayText(rowHandle, column, GetRowCellValue(rowHandle, column))
+            Return DisplayText(column, GetRowCellValue(rowHandle, column))
         End Function
 
         ''' <summary>Writes the value (converted to the column's type; "" is NULL for non-text columns) into the DataRow and
@@ -259,8 +246,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim oldH = _focRow, oldObj = _focObj
             _focRow = h : _focObj = GetRow(h)
             If push Then ShowFocus()
-            If oldH <> h Then RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(oldH, h))
-            If force OrElse oldH <> h OrElse oldObj IsNot _focObj Then RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(h, _focObj))
+            If force OrElse oldH <> h OrElse oldObj IsNot _focObj Then RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs())
         End Sub
         ''' <summary>Puts the grid's current cell on the focused row and column.</summary>
         Private Sub ShowFocus()
@@ -288,7 +274,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim cc = G.CurrentCell
             If _move > 0 OrElse _fill > 0 OrElse cc Is Nothing Then Return
             _focCol = ColumnAt(cc.ColumnIndex)
-            SetFocusedRow(If(cc.RowIndex < DataRowCount, cc.RowIndex, GridControl.NewItemRowHandle), False)
+            SetFocusedRow(RowHandleAt(cc.RowIndex), False)
         End Sub
 
         '---- editor ----
@@ -299,21 +285,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub CloseEditor()
             If G IsNot Nothing AndAlso _commit = 0 AndAlso G.IsCurrentCellInEditMode Then G.EndEdit()
         End Sub
-        Public Sub PostEditor()
-            If G IsNot Nothing AndAlso G.IsCurrentCellDirty Then G.CommitEdit(DataGridViewDataErrorContexts.Commit)
-        End Sub
-        Public Sub UpdateCurrentRow()
-            CloseEditor()
-        End Sub
 
         '---- filters, layout ----
         ''' <summary>The stand-in applies no column or find filters, so every data row is always shown.</summary>
         Public Sub ClearColumnsFilter()
         End Sub
         Public Sub ClearFindFilter()
-        End Sub
-        Public Sub RefreshData()
-            Refill()
         End Sub
         Public Sub BestFitColumns()
             If G Is Nothing Then Return
@@ -445,7 +422,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If ColumnPanelRowHeight > 0 Then g.ColumnHeadersHeight = ColumnPanelRowHeight
                 If IndicatorWidth > 0 Then g.RowHeadersWidth = IndicatorWidth
                 StyleFrom(Appearance.Row, g.DefaultCellStyle)
-                If OptionsView.EnableAppearanceOddRow Then StyleFrom(Appearance.OddRow, g.RowsDefaultCellStyle)
                 If OptionsView.EnableAppearanceEvenRow Then StyleFrom(Appearance.EvenRow, g.AlternatingRowsDefaultCellStyle)
                 StyleFrom(Appearance.HeaderPanel, g.ColumnHeadersDefaultCellStyle)
                 For Each c In Columns
@@ -482,6 +458,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Function FieldType(field As String) As Type
             If _dv Is Nothing OrElse field Is Nothing OrElse Not _dv.Table.Columns.Contains(field) Then Return Nothing
             Return _dv.Table.Columns(field).DataType
+        End Function
+        ''' <summary>The row handle of a DataGridView row: the data row, or NewItemRowHandle for the new-item row under them.</summary>
+        Private Function RowHandleAt(rowIndex As Integer) As Integer
+            Return If(rowIndex < DataRowCount, rowIndex, GridControl.NewItemRowHandle)
         End Function
         Private Function ColumnAt(index As Integer) As GridColumn
             Return If(index < 0 OrElse G Is Nothing OrElse index >= G.Columns.Count, Nothing, TryCast(G.Columns(index).Tag, GridColumn))
@@ -565,7 +545,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         '---- cells: display text, parsing, user edits ----
-        Private Function DisplayText(h As Integer, c As GridColumn, v As Object) As String
+        Private Function DisplayText(c As GridColumn, v As Object) As String
             If c Is Nothing Then Return ""
             Dim s As String, lk = TryCast(c.ColumnEdit, RepositoryItemLookUpEdit)
             If lk IsNot Nothing Then
@@ -576,7 +556,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Else
                 s = c.DisplayFormat.GetDisplayText(v)
             End If
-            Dim a As New CustomColumnDisplayTextEventArgs(c, v, s, h)
+            Dim a As New CustomColumnDisplayTextEventArgs(c, v, s)
             RaiseEvent CustomColumnDisplayText(Me, a)
             Return If(a.DisplayText, "")
         End Function
@@ -584,14 +564,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub OnCellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
             Dim c = ColumnAt(e.ColumnIndex)
             If c Is Nothing OrElse e.RowIndex < 0 Then Return
-            Dim h = If(e.RowIndex < DataRowCount, e.RowIndex, GridControl.NewItemRowHandle)
+            Dim h = RowHandleAt(e.RowIndex)
             If RowStyleEvent IsNot Nothing AndAlso h >= 0 Then
                 Dim a As New RowStyleEventArgs(h, New AppearanceObject)
                 RaiseEvent RowStyle(Me, a)
                 StyleFrom(a.Appearance, e.CellStyle)
             End If
             If TypeOf G.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then Return
-            e.Value = DisplayText(h, c, e.Value) : e.FormattingApplied = True
+            e.Value = DisplayText(c, e.Value) : e.FormattingApplied = True
         End Sub
 
         Private Sub OnCellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
@@ -600,7 +580,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim v = G.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
             _commit += 1
             Try
-                WriteCell(If(e.RowIndex < DataRowCount, e.RowIndex, GridControl.NewItemRowHandle), c, v)
+                WriteCell(RowHandleAt(e.RowIndex), c, v)
             Catch ex As Exception   ' text that is no value of the column: the cell shows the stored value again
                 If e.RowIndex < DataRowCount Then FillRow(e.RowIndex)
             Finally
@@ -664,7 +644,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim rc = G.GetCellDisplayRectangle(ht.ColumnIndex, ht.RowIndex, False)
             For i = 0 To bs.Count - 1
                 If ButtonRect(rc, bs.Count, i).Contains(e.Location) Then
-                    ClickCellButton(If(ht.RowIndex < DataRowCount, ht.RowIndex, GridControl.NewItemRowHandle), c, If(bs(i) Is Nothing, 0, bs(i).Index))
+                    ClickCellButton(RowHandleAt(ht.RowIndex), c, If(bs(i) Is Nothing, 0, bs(i).Index))
                     Return
                 End If
             Next
@@ -712,7 +692,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub OnRowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
             If CustomDrawRowIndicatorEvent Is Nothing OrElse Not G.RowHeadersVisible Then Return
-            Dim a As New RowIndicatorCustomDrawEventArgs(If(e.RowIndex < DataRowCount, e.RowIndex, GridControl.NewItemRowHandle), New IndicatorObjectInfoArgs With {.IsRowIndicator = True}, New AppearanceObject)
+            Dim a As New RowIndicatorCustomDrawEventArgs(RowHandleAt(e.RowIndex), New IndicatorObjectInfoArgs With {.IsRowIndicator = True}, New AppearanceObject)
             RaiseEvent CustomDrawRowIndicator(Me, a)
             If a.Info.DisplayText <> "" Then
                 TextRenderer.DrawText(e.Graphics, a.Info.DisplayText, G.Font, New Rectangle(e.RowBounds.Left, e.RowBounds.Top, G.RowHeadersWidth, e.RowBounds.Height), SystemColors.ControlText,
@@ -738,7 +718,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Inherits EventArgs
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Appearance As AppearanceObject
-        Public Property HighPriority As Boolean
         Public Sub New(rowHandle As Integer, appearance As AppearanceObject)
             Me.RowHandle = rowHandle : Me.Appearance = appearance
         End Sub
@@ -754,7 +733,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Info As IndicatorObjectInfoArgs
         Public ReadOnly Property Appearance As AppearanceObject
-        Public Property Handled As Boolean
         Public Sub New(rowHandle As Integer, info As IndicatorObjectInfoArgs, appearance As AppearanceObject)
             Me.RowHandle = rowHandle : Me.Info = info : Me.Appearance = appearance
         End Sub

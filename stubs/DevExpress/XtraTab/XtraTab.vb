@@ -5,9 +5,6 @@ Imports DevExpress.Utils
 Namespace DevExpress.XtraTab
     Public Enum TabHeaderLocation
         Top = 0
-        Bottom = 1
-        Left = 2
-        Right = 3
     End Enum
 
     Public Class XtraTabControl

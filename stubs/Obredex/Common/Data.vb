@@ -77,17 +77,14 @@ Namespace ObredexCommon.Obredex.Data.Eta
 
         Public Function Islem(tip As Type) As IResult
             Dim bas = If(tip = Type.Kod, "Özel Kod ", "Açıklama ")
-            Dim r As New IResult With {.Saha1 = bas & 1, .Saha2 = bas & 2, .Saha3 = bas & 3, .Saha4 = bas & 4, .Saha5 = bas & 5}
             Dim dt = Vt.Tablo(Cmd, "SELECT BASSAHA1, BASSAHA2, BASSAHA3, BASSAHA4, BASSAHA5 FROM " & Islemler.SirketName & "..BASLIKTAN WHERE BASMODUL=@BASMODUL AND BASTIP=@BASTIP",
                               "@BASMODUL", CInt(Modul), "@BASTIP", CInt(tip))
-            If dt.Rows.Count > 0 Then
-                Dim s = dt.Rows(0)
-                If Vt.Yazi(s(0)) <> "" Then r.Saha1 = Vt.Yazi(s(0))
-                If Vt.Yazi(s(1)) <> "" Then r.Saha2 = Vt.Yazi(s(1))
-                If Vt.Yazi(s(2)) <> "" Then r.Saha3 = Vt.Yazi(s(2))
-                If Vt.Yazi(s(3)) <> "" Then r.Saha4 = Vt.Yazi(s(3))
-                If Vt.Yazi(s(4)) <> "" Then r.Saha5 = Vt.Yazi(s(4))
-            End If
+            ' A caption the table leaves empty (or a missing row) stays the default, e.g. "Özel Kod 4".
+            Dim r As New IResult
+            For i = 1 To 5
+                Dim v = If(dt.Rows.Count > 0, Vt.Yazi(dt.Rows(0)(i - 1)), "")
+                CallByName(r, "Saha" & i, CallType.Let, If(v = "", bas & i, v))
+            Next
             Return r
         End Function
     End Class

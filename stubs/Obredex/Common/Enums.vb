@@ -17,12 +17,11 @@ Namespace ObredexCommon.Obredex.Enums
     Public Class Log
         Public Enum Tip
             Mizan = 1
-            T2 = 2
             FisLog = 11
-            DegerAtama = 12
         End Enum
-        Public Const T2 As Integer = Tip.T2
-        Public Const DegerAtama As Integer = Tip.DegerAtama
+        ''' <summary>SIRLOGKYTTIPI and SIRLOGKONU of a bank account's log row.</summary>
+        Public Const T2 As Integer = 2
+        Public Const DegerAtama As Integer = 12
     End Class
 
     ''' <summary>Print-design module keys.</summary>

@@ -21,8 +21,7 @@ Namespace ObredexCommon
             Dim dt = Vt.Tablo(Command, "SELECT * FROM " & MasterName & "..KULKART WHERE KULKOD=@KULKOD", "@KULKOD", KulKod)
             If dt.Rows.Count = 0 Then Throw New Exception("Kullanıcı Bulunamadı: " & KulKod)
             Dim r = dt.Rows(0)
-            KulInfo = New Tipler.KullaniciBilgi With {.KULKOD = Vt.Yazi(r("KULKOD")), .KULADI = Vt.Yazi(r("KULADI")),
-                .KULYETKIKOD = Vt.Yazi(r("KULYETKIKOD")), .KULKISITKOD = Vt.Yazi(r("KULKISITKOD"))}
+            KulInfo = New Tipler.KullaniciBilgi With {.KULYETKIKOD = Vt.Yazi(r("KULYETKIKOD")), .KULKISITKOD = Vt.Yazi(r("KULKISITKOD"))}
             KulSevNo = CInt(r("KULSEVNO"))
             Ozellikler = New Tipler.KullaniciOzellik With {.HazKod = Vt.Yazi(r("KULHAZKOD")), .KontKod = Vt.Yazi(r("KULKONTKOD")),
                 .OnayKod = Vt.Yazi(r("KULONAYKOD")), .MasrafMerkezi = Vt.Yazi(r("KULMASMER")), .IsyeriKodu = Vt.Yazi(r("KULISYKOD"))}
@@ -39,8 +38,6 @@ End Namespace
 
 Namespace ObredexCommon.Tipler
     Public Class KullaniciBilgi
-        Public Property KULKOD As String = ""
-        Public Property KULADI As String = ""
         Public Property KULYETKIKOD As String = ""
         Public Property KULKISITKOD As String = ""
     End Class

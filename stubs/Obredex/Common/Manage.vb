@@ -3,6 +3,7 @@
 ' Everything runs on the SqlCommand handed in (its connection and the caller's transaction), in T-SQL with parameters.
 Imports System.Data.SqlClient
 Imports System.Reflection
+Imports ObredexCommon.Yardim
 Imports ObredexCommon.Obredex.Data.Eta.Models
 Imports ObredexCommon.Obredex.Data.Eta.Models.ModelBankaGrup
 Imports Moduller = ObredexCommon.Obredex.Enums.Moduller
@@ -10,32 +11,6 @@ Imports LogTip = ObredexCommon.Obredex.Enums.Log.Tip
 
 Namespace ObredexCommon.Obredex.Data.Eta.Manage
     Friend Module ManageSql
-        ' Runs one statement with parameters given as name, value pairs; leaves the command without parameters.
-        Function Tablo(cmd As SqlCommand, sql As String, ParamArray p() As Object) As DataTable
-            Dim dt As New DataTable
-            Hazirla(cmd, sql, p)
-            Using da As New SqlDataAdapter(cmd) : da.Fill(dt) : End Using
-            cmd.Parameters.Clear()
-            Return dt
-        End Function
-        Function Calistir(cmd As SqlCommand, sql As String, ParamArray p() As Object) As Integer
-            Hazirla(cmd, sql, p)
-            Calistir = cmd.ExecuteNonQuery()
-            cmd.Parameters.Clear()
-        End Function
-        Function Deger(cmd As SqlCommand, sql As String, ParamArray p() As Object) As Object
-            Hazirla(cmd, sql, p)
-            Dim o = cmd.ExecuteScalar()
-            cmd.Parameters.Clear()
-            Return If(IsDBNull(o), Nothing, o)
-        End Function
-        Private Sub Hazirla(cmd As SqlCommand, sql As String, p() As Object)
-            cmd.CommandText = sql
-            cmd.Parameters.Clear()
-            For i = 0 To p.Length - 2 Step 2
-                cmd.Parameters.AddWithValue(p(i), If(p(i + 1) Is Nothing, "", p(i + 1)))
-            Next
-        End Sub
         ' INSERT or UPDATE of one row from column/value pairs.
         Sub Yaz(cmd As SqlCommand, tablo As String, d As Dictionary(Of String, Object), ekle As Boolean, anahtar As String)
             Dim p As New List(Of Object)
@@ -71,6 +46,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
 
         ' The type number is BANFISTIP.BANFTNO and BANGENFISTIP.BANGENFTNO alike (the company's settings of a general type).
         Public Sub New(cmd As SqlCommand, fisTipNo As Integer, modul As Moduller, masterName As String)
+            cmd.Parameters.Clear()
             ParamFisTip.Banka = New MdlFisTip.Banka With {.BANFTNO = fisTipNo, .BANFTKOD = ""}
             For Each r As DataRow In Tablo(cmd, "SELECT TOP 1 BANFTKOD,ISNULL(BANFTCARFTNO,0) C,ISNULL(BANFTKASFTNO,0) K FROM BANFISTIP WHERE BANFTNO=@no", "@no", fisTipNo).Rows
                 ParamFisTip.Banka = New MdlFisTip.Banka With {.BANFTNO = fisTipNo, .BANFTKOD = r(0).ToString, .BANFTCARFTNO = CInt(r(1)), .BANFTKASFTNO = CInt(r(2))}
@@ -108,6 +84,10 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
             Dim o = Deger(Cmd, sql, p)
             Return If(o Is Nothing, 0, CInt(o))
         End Function
+        ' The next free number of a company table's refno column.
+        Private Function YeniNo(tablo As String, kolon As String) As Integer
+            Return Sayi("SELECT ISNULL(MAX(" & kolon & "),0)+1 FROM " & T(tablo))
+        End Function
 
         Public Sub InsertBanka(model As BANKA)
             Dim var = Sayi("SELECT COUNT(*) FROM " & Master & "..BANKTAN WHERE BANKNO=@BANKNO", "@BANKNO", model.BANKNO) > 0
@@ -129,14 +109,14 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 Dim eski = If(f.BANFISREFNO = 0, Nothing, Tablo(Cmd, "SELECT * FROM " & T("BANKAFIS") & " WHERE BANFISREFNO=@r", "@r", f.BANFISREFNO).Rows.Cast(Of DataRow).FirstOrDefault)
                 ' An edit first removes the voucher's lines, counter lines and linked vouchers; the header rows stay.
                 Dim hesaplar = If(eski Is Nothing, New List(Of String), Temizle(f.BANFISREFNO, False))
-                Dim refNo = If(f.BANFISREFNO <> 0, f.BANFISREFNO, Sayi("SELECT ISNULL(MAX(BANFISREFNO),0)+1 FROM " & T("BANKAFIS")))
+                Dim refNo = If(f.BANFISREFNO <> 0, f.BANFISREFNO, YeniNo("BANKAFIS", "BANFISREFNO"))
                 Dim E = Function(c As String) If(eski Is Nothing, 0, CInt(eski(c)))
                 Dim virman = tip.BankaGenel.BANGENFTKARSI = 1
                 Dim karRefNo = 0
                 If virman Then
                     karRefNo = E("BANFISKARREFNO")
                     If karRefNo = 0 OrElse Sayi("SELECT COUNT(*) FROM " & T("BANKAFIS") & " WHERE BANFISREFNO=@r", "@r", karRefNo) = 0 Then
-                        karRefNo = Math.Max(refNo + 1, Sayi("SELECT ISNULL(MAX(BANFISREFNO),0)+1 FROM " & T("BANKAFIS")))
+                        karRefNo = Math.Max(refNo + 1, YeniNo("BANKAFIS", "BANFISREFNO"))
                     End If
                 End If
                 Dim evrakNo = If(String.IsNullOrWhiteSpace(f.BANFISEVRAKNO1), CStr(refNo), f.BANFISEVRAKNO1.Trim)
@@ -254,7 +234,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
             Dim top = 0
             Dim p = onek & "FIS"
             For Each h In f.BANKAHAREKET.Where(Function(x) x.BANHARKARTIP = kartTip AndAlso Not String.IsNullOrWhiteSpace(x.BANHARKARKOD))
-                Dim no = If(top = 0 AndAlso eskiTop <> 0, eskiTop, Sayi("SELECT ISNULL(MAX(" & p & "REFNO),0)+1 FROM " & T(tablo)))
+                Dim no = If(top = 0 AndAlso eskiTop <> 0, eskiTop, YeniNo(tablo, p & "REFNO"))
                 If top = 0 Then top = no
                 Yaz(Cmd, T(tablo), New Dictionary(Of String, Object) From {
                     {p & "REFNO", no}, {p & "TOPREFNO", top}, {p & "TIPI", fisTip}, {p & "TAR", If(h.BANHARTAR.Year <= 1900, f.BANFISTAR, h.BANHARTAR)},
@@ -269,7 +249,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
         Private Function MuhFis(f As BANKAFIS, refNo As Integer, evrakNo As String, satirlar As List(Of String()), eskiNo As Integer) As Integer
             Dim tamam = satirlar.Where(Function(s) s(0) <> "" AndAlso s(1) <> "").ToList
             If tamam.Count = 0 Then Return 0
-            Dim no = If(eskiNo <> 0, eskiNo, Sayi("SELECT ISNULL(MAX(MUHFISREFNO),0)+1 FROM " & T("MUHFIS")))
+            Dim no = If(eskiNo <> 0, eskiNo, YeniNo("MUHFIS", "MUHFISREFNO"))
             Dim sira = 0, borc = 0D
             For Each s In tamam
                 For Each taraf In {0, 1}

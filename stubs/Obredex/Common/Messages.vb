@@ -7,12 +7,8 @@ Namespace ObredexCommon.Obredex.Editors
         Public Shared Gecmis As New List(Of String)
         Private ReadOnly Baslik As String
 
-        Public Sub New()
-            Me.New(Islemler.ApplicationName)
-        End Sub
-
-        Public Sub New(applicationName As String)
-            Baslik = If(applicationName, "")
+        Public Sub New(Optional applicationName As String = Nothing)
+            Baslik = If(applicationName, Islemler.ApplicationName)
         End Sub
 
         Public ReadOnly Property AskSave As String = "Kayıt Edilsin mi?"

@@ -17,12 +17,10 @@ Namespace ObredexCommon.Obredex.Editors
         Public Sub EventObject(target As Object, key As String)
             Dim ctl As Control = If(TypeOf target Is GridView, CType(target, GridView).GridControl, TryCast(target, Control))
             Dim dosya = IO.Path.Combine(Klasor, key & "." & If(TypeOf target Is GridView, CType(target, GridView).Name, ctl.Name) & ".layout")
-            Dim eski As String = Nothing
-            If Kayitli.TryGetValue(target, eski) Then
-                If eski <> dosya Then Kaydet(target, eski)
-                Kayitli(target) = dosya
-            Else
-                Kayitli(target) = dosya
+            Dim eski As String = Nothing, yeni = Not Kayitli.TryGetValue(target, eski)
+            If Not yeni AndAlso eski <> dosya Then Kaydet(target, eski)
+            Kayitli(target) = dosya
+            If yeni Then
                 Dim frm = ctl.FindForm()
                 Dim sakla = Sub()
                                 If Kayitli.TryGetValue(target, eski) Then Kaydet(target, eski) : Kayitli.Remove(target)

@@ -21,7 +21,6 @@ Namespace ObredexCommon.Obredex.Views
         ''' <summary>Data-entry grid: indicator of width n with row numbers; leaves Editable and the new-item row as they are.</summary>
         Public Sub VeriListeAyar(n As Integer)
             V.OptionsView.ShowGroupPanel = False
-            V.OptionsView.ShowIndicator = True
             V.IndicatorWidth = n
             Indicator()
         End Sub

@@ -5,23 +5,30 @@ Namespace ObredexCommon.Yardim
     Friend Module Vt
         ''' <summary>Runs sql on cmd's connection (and transaction) with parameters given as name, value pairs; leaves cmd as it was.</summary>
         Function Tablo(cmd As SqlCommand, sql As String, ParamArray p() As Object) As DataTable
+            Dim dt As New DataTable
+            Calis(cmd, sql, p, Sub() Call New SqlDataAdapter(cmd).Fill(dt))
+            Return dt
+        End Function
+
+        Sub Calistir(cmd As SqlCommand, sql As String, ParamArray p() As Object)
+            Calis(cmd, sql, p, Sub() cmd.ExecuteNonQuery())
+        End Sub
+
+        Private Sub Calis(cmd As SqlCommand, sql As String, p() As Object, islem As Action)
             Dim eski = cmd.CommandText, n = cmd.Parameters.Count
             Try
                 cmd.CommandText = sql
                 For i = 0 To p.Length - 2 Step 2
                     cmd.Parameters.AddWithValue(CStr(p(i)), If(p(i + 1), DBNull.Value))
                 Next
-                Dim dt As New DataTable
-                Dim a As New SqlDataAdapter(cmd)
-                a.Fill(dt)
-                Return dt
+                islem()
             Finally
                 While cmd.Parameters.Count > n
                     cmd.Parameters.RemoveAt(n)
                 End While
                 cmd.CommandText = eski
             End Try
-        End Function
+        End Sub
 
         Function Deger(cmd As SqlCommand, sql As String, ParamArray p() As Object) As Object
             Dim dt = Tablo(cmd, sql, p)

@@ -57,10 +57,7 @@ End Namespace
 Namespace ObredexCommon.Obredex.Kisit
     ''' <summary>Record restrictions of one restriction profile (KULKISITKOD); the project only constructs it.</summary>
     Public Class Controls
-        Public ReadOnly Property KisitKod As String
-
         Public Sub New(kisitKod As String, cmd As SqlCommand)
-            Me.KisitKod = If(kisitKod, "")
         End Sub
     End Class
 End Namespace

@@ -123,7 +123,7 @@ Namespace ObredexForms
                 File.WriteAllText(yol, sb.ToString, New UTF8Encoding(True))
                 DialogResult = DialogResult.OK
             Catch ex As Exception
-                MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Veri.Hata(Me, ex)
             End Try
         End Sub
     End Class
@@ -164,7 +164,7 @@ Namespace ObredexForms
                 Next
                 DialogResult = DialogResult.OK
             Catch ex As Exception
-                MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Veri.Hata(Me, ex)
             End Try
         End Sub
     End Class
@@ -273,7 +273,7 @@ Namespace ObredexForms
                     f.ShowDialog(Me)
                 End If
             Catch ex As Exception
-                MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Veri.Hata(Me, ex)
             End Try
         End Sub
     End Class

@@ -5,18 +5,14 @@ Imports ObredexForms.Ic
 Namespace ObredexCariForms
     ''' <summary>Customer picker over CARKART.</summary>
     Public Class FrmListCarKart
-        Inherits FrmSecim
+        Inherits FrmSecim(Of FrmListCarKart.IResult)
         Public Class IResult
             Public Property CarKod As String
             Public Property Unvan1 As String
         End Class
-        Public Result As New List(Of IResult)
         Public Sub New(formDialog As Boolean)
             Text = "Cari Kartlar"
             Sorgu = "SELECT CARKOD, CARUNVAN AS UNVAN1 FROM " & Veri.S & "CARKART WHERE UPPER(CARKOD + ' ' + CARUNVAN) LIKE @p0 ORDER BY CARKOD"
-        End Sub
-        Protected Overrides Sub Ekle(r As DataRow)
-            Result.Add(Veri.Yap(Of IResult)(r))
         End Sub
     End Class
 
@@ -79,12 +75,11 @@ End Namespace
 Namespace ObredexKasaForms
     ''' <summary>Cash-box picker over KASAKART; its search box is txtarama.</summary>
     Public Class FrmListKasaKart
-        Inherits FrmSecim
+        Inherits FrmSecim(Of FrmListKasaKart.IResult)
         Public Class IResult
             Public Property KasKod As String
             Public Property KasAdi As String
         End Class
-        Public Result As New List(Of IResult)
         Public ReadOnly Property txtarama As DevExpress.XtraEditors.TextEdit
             Get
                 Return txtAra
@@ -93,9 +88,6 @@ Namespace ObredexKasaForms
         Public Sub New(formDialog As Boolean)
             Text = "Kasa Kartları"
             Sorgu = "SELECT KASKOD, KASADI FROM " & Veri.S & "KASAKART WHERE UPPER(KASKOD + ' ' + KASADI) LIKE @p0 ORDER BY KASKOD"
-        End Sub
-        Protected Overrides Sub Ekle(r As DataRow)
-            Result.Add(Veri.Yap(Of IResult)(r))
         End Sub
     End Class
 
@@ -158,12 +150,11 @@ End Namespace
 Namespace ObredexMuhasebeForms
     ''' <summary>Ledger-account picker over MUHHESAP; its search box is txtkod.</summary>
     Public Class FrmListMuhasebe
-        Inherits FrmSecim
+        Inherits FrmSecim(Of FrmListMuhasebe.IResult)
         Public Class IResult
             Public Property HesKod As String
             Public Property HesAdi As String
         End Class
-        Public Result As New List(Of IResult)
         Public ReadOnly Property txtkod As DevExpress.XtraEditors.TextEdit
             Get
                 Return txtAra
@@ -172,9 +163,6 @@ Namespace ObredexMuhasebeForms
         Public Sub New(formDialog As Boolean)
             Text = "Hesap Planı"
             Sorgu = "SELECT MUHKOD AS HESKOD, MUHADI1 AS HESADI FROM " & Veri.S & "MUHHESAP WHERE UPPER(MUHKOD + ' ' + MUHADI1) LIKE @p0 ORDER BY MUHKOD"
-        End Sub
-        Protected Overrides Sub Ekle(r As DataRow)
-            Result.Add(Veri.Yap(Of IResult)(r))
         End Sub
     End Class
 

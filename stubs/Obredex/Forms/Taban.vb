@@ -43,6 +43,10 @@ Namespace ObredexForms.Ic
             End Using
         End Function
 
+        Shared Sub Hata(f As Form, ex As Exception)
+            MessageBox.Show(ex.Message, f.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Sub
+
         ''' <summary>Fills the same-named public properties of a new T from the row's columns (names compared case-insensitively).</summary>
         Shared Function Yap(Of T As New)(r As DataRow) As T
             Dim o As New T
@@ -73,7 +77,7 @@ Namespace ObredexForms.Ic
             Try
                 dgvListe.DataSource = Veri.Tablo(sql, p)
             Catch ex As Exception
-                MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Veri.Hata(Me, ex)
             End Try
         End Sub
 
@@ -137,6 +141,15 @@ Namespace ObredexForms.Ic
         End Function
     End Class
 
+    ''' <summary>A picker whose Result gets the picked row as a T (columns fill the same-named properties).</summary>
+    Public MustInherit Class FrmSecim(Of T As New)
+        Inherits FrmSecim
+        Public Result As New List(Of T)
+        Protected Overrides Sub Ekle(r As DataRow)
+            Result.Add(Veri.Yap(Of T)(r))
+        End Sub
+    End Class
+
     ''' <summary>Card of one table row: a text box per column, Kaydet inserts or updates the row by its key (first column).</summary>
     Public Class FrmKart
         Inherits DevExpress.XtraEditors.XtraForm
@@ -189,12 +202,12 @@ Namespace ObredexForms.Ic
         End Sub
 
         ''' <summary>Inserts the card or updates the existing row with the same code.</summary>
-        Public Function Kaydet() As Boolean
+        Public Sub Kaydet()
             Try
                 Dim v = Kolonlar.Select(Function(k) CObj(Kutular(k).Text.Trim)).ToArray
                 If CStr(v(0)) = "" Then
                     MessageBox.Show("Kod boş olamaz.", Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Return False
+                    Exit Sub
                 End If
                 Dim varmi = Veri.Tablo("SELECT COUNT(*) FROM " & Veri.S & Tablo & " WHERE " & Kolonlar(0) & "=@p0", v(0)).Rows(0)(0)
                 If CInt(varmi) > 0 Then
@@ -206,11 +219,9 @@ Namespace ObredexForms.Ic
                 End If
                 Kutular(Kolonlar(0)).ReadOnly = True
                 durum.Text = "Eski Kart"
-                Return True
             Catch ex As Exception
-                MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Return False
+                Veri.Hata(Me, ex)
             End Try
-        End Function
+        End Sub
     End Class
 End Namespace

@@ -17,22 +17,13 @@ INSERT INTO BASLIKTAN VALUES (3, 2, 'Açıklama', 'Ek Açıklama', 'Not', 'Açı
 INSERT INTO BASLIKTAN VALUES (4, 1, 'Hesap Grubu', 'Bölge', 'Temsilci', 'Sektör', 'Özel Kod 5')
 INSERT INTO BASLIKTAN VALUES (4, 2, 'Açıklama 1', 'Açıklama 2', 'Açıklama 3', 'Açıklama 4', 'Açıklama 5')
 
--- Module parameters by name (PARMODUL = Moduller number).
+-- Module parameters by name (PARMODUL = Moduller number; PARADI = a property of Params.BankaParametre,
+-- e.g. GFisOzelKodZorunlu1 '1' = header special code 1 required). A parameter without a row is 0 or ''.
 CREATE TABLE PARAMETRE (
     PARMODUL INT NOT NULL,
     PARADI VARCHAR(60) NOT NULL,
     PARDEGER VARCHAR(100) NOT NULL
 )
-
-INSERT INTO PARAMETRE VALUES (3, 'GFisOzelKodZorunlu1', '0')
-INSERT INTO PARAMETRE VALUES (3, 'GFisOzelKodZorunlu2', '0')
-INSERT INTO PARAMETRE VALUES (3, 'GFisOzelKodZorunlu3', '0')
-INSERT INTO PARAMETRE VALUES (3, 'KFisAciklamaOnDegerAciklama1', '')
-INSERT INTO PARAMETRE VALUES (3, 'KFisAciklamaOnDegerAciklama2', '')
-INSERT INTO PARAMETRE VALUES (3, 'KFisAciklamaOnDegerAciklama3', '')
-INSERT INTO PARAMETRE VALUES (3, 'KFisOzelKodOnDegerOzelKod1', '')
-INSERT INTO PARAMETRE VALUES (3, 'KFisOzelKodOnDegerOzelKod2', '')
-INSERT INTO PARAMETRE VALUES (3, 'KFisOzelKodOnDegerOzelKod3', '')
 
 -- Accounting periods per module; DONKILIT 0 = open, 1 = locked.
 CREATE TABLE DONEMTAN (

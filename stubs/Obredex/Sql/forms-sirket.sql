@@ -1,7 +1,7 @@
 -- Stand-in for the vendor libraries ObredexForms, ObredexCariForms, ObredexKasaForms, ObredexMuhasebeForms: company-database tables their pickers read (special codes, cost centres, workplaces), and demo customers, cash boxes and ledger accounts.
 USE DRAVALIN01
 
--- Special codes: OZKMODUL is the module number (Enums.Moduller: Banka 3, BankaHesabi 4, BankaFis 5, CariKart 8, Tanimlamalar_BankaSube 9), OZKGRUP the code slot.
+-- Special codes: OZKMODUL is the module number (Enums.Moduller: Banka 3, BankaHesabi 4, BankaFis 5, Tanimlamalar_BankaSube 9), OZKGRUP the code slot.
 CREATE TABLE OZELKOD (OZKMODUL INT NOT NULL, OZKGRUP INT NOT NULL, OZKKOD VARCHAR(20) NOT NULL, OZKADI VARCHAR(60) NOT NULL DEFAULT '',
   PRIMARY KEY (OZKMODUL, OZKGRUP, OZKKOD))
 INSERT INTO OZELKOD (OZKMODUL, OZKGRUP, OZKKOD, OZKADI) VALUES
@@ -10,7 +10,6 @@ INSERT INTO OZELKOD (OZKMODUL, OZKGRUP, OZKKOD, OZKADI) VALUES
   (4, 1, 'TICARI', 'Ticari hesaplar'), (4, 1, 'MAAS', 'Maaş hesapları'), (4, 2, 'MARMARA', 'Marmara'), (4, 3, 'T01', 'Temsilci 1'),
   (4, 4, 'GIDA', 'Gıda'), (4, 5, 'X', 'Özel'),
   (5, 9, 'KIRA', 'Kira'), (5, 9, 'MAAS', 'Maaş'), (5, 9, 'VERGI', 'Vergi'),
-  (8, 1, 'BAYI', 'Bayi'), (8, 1, 'PERAKENDE', 'Perakende'),
   (9, 1, 'BOLGE1', 'Marmara'), (9, 1, 'BOLGE2', 'Ege'), (9, 2, 'KURUMSAL', 'Kurumsal'), (9, 2, 'BIREYSEL', 'Bireysel'),
   (9, 3, 'A', 'A sınıfı'), (9, 3, 'B', 'B sınıfı'), (9, 4, 'AKTIF', 'Aktif'), (9, 5, 'YENI', 'Yeni şube')
 
