@@ -166,9 +166,9 @@ Public Class BankaHesapTests
         Assert.Equal("Yeni Kart", k.durum.Text)
         k.txtbanheskod.Text = Onek & "1"
         k.txtbanhesadi.Text = "Jatest Vadesiz TL"
-        k.txtbanhesbankod.EditValue = Onek
-        k.txtbanhessubkod.EditValue = "S1"
-        k.txtbanheshesaptip.Text = Onek & "1"
+        Sec(k.txtbanhesbankod, Onek)
+        Sec(k.txtbanhessubkod, "S1")
+        Elle("key Tab type " & Onek & "1")
         Yanitla(True)
         k.btnKaydet.PerformClick()
         Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)

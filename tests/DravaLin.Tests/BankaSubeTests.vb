@@ -49,8 +49,9 @@ Public Class BankaSubeTests
 
     <Fact>
     Public Sub J3_YeniSube_MenudenAcilipBankaAltinaKaydedilir()
-        Dim f = Kart()
-        f.txtsubekod.Text = "S1"
+        Dim f = Kart(Nothing)
+        Sec(f.txtbanhesbankod, B1)
+        Elle("key Tab type S1")
         f.txtSubeAdi.Text = "Jbsube Merkez"
         f.txtadres1.Text = "Cumhuriyet Cad. 1"
         Yanitla(True)

@@ -106,6 +106,29 @@ Public Module Ortam
         Olay(c, "OnKeyDown", New KeyEventArgs(k))
     End Sub
 
+    ''' <summary>Picks the row of this key in a lookup editor as the user does: a click on the editor opens its list, Home and the
+    ''' arrow keys walk to the row and Enter picks it.</summary>
+    Public Sub Sec(ed As DevExpress.XtraEditors.LookUpEdit, anahtar As Object)
+        Dim i = ed.Properties.GetRows().Cast(Of Object).ToList().FindIndex(Function(r) ed.Properties.GetKeyValue(r).ToString = anahtar.ToString)
+        Dim p = ed.PointToScreen(New Point(ed.Width \ 3, ed.Height \ 2))
+        Elle($"mousemove {p.X} {p.Y} click 1", "key Home" & String.Concat(Enumerable.Repeat(" Down", i)) & " Return")
+    End Sub
+
+    ''' <summary>The user's hands: runs the steps, xdotool commands on the test display (e.g. "key Tab type S1"), while the program's
+    ''' message loop runs, as under Sub Main, so that the clicks and keys go through the loop that hands them on in the program.</summary>
+    Public Sub Elle(ParamArray adimlar() As String)
+        Dim dongu As New ApplicationContext, n = 0
+        Using tm As New Timer With {.Interval = 300}
+            AddHandler tm.Tick, Sub()
+                                    If n = adimlar.Length Then tm.Stop() : dongu.ExitThread() : Return
+                                    Process.Start(New ProcessStartInfo("xdotool", adimlar(n)) With {.UseShellExecute = False}).WaitForExit()
+                                    n += 1
+                                End Sub
+            tm.Start()
+            Application.Run(dongu)
+        End Using
+    End Sub
+
     ''' <summary>Clicks the editor's side button (the first unless told) as the user does.</summary>
     Public Sub Dugme(ed As DevExpress.XtraEditors.ButtonEdit, Optional i As Integer = 0)
         ed.PerformClick(ed.Properties.Buttons(i))

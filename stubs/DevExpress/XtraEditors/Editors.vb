@@ -249,12 +249,35 @@ Namespace DevExpress.XtraEditors
         End Sub
         ''' <summary>Shows a drop-down control under the editor.</summary>
         Protected Sub ShowDropDown(content As Control)
-            Dim host As New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
-            Dim dd As New ToolStripDropDown With {.Padding = Padding.Empty, .AutoClose = True}
-            dd.Items.Add(host)
-            AddHandler dd.Closed, Sub(s, e) dd.Dispose()
-            dd.Show(Me, New Point(0, Height))
-            content.Focus()
+            Call New DropDown(content).Open(Me, New Point(0, Height))
+        End Sub
+    End Class
+
+    ''' <summary>The drop-down of an editor or of a grid cell: one control (a list, a calendar) under its owner, which takes the keys
+    ''' but Esc, which closes it. Closed, it hands the keyboard and the focus back to the owner: Mono's message loop keeps sending
+    ''' the keys to a drop-down that code closed (only Esc or a click outside dismisses it), so it is dismissed as those do; it is
+    ''' disposed once the handler that closed it has returned.</summary>
+    Friend Class DropDown
+        Inherits ToolStripDropDown
+        Private ReadOnly _content As Control
+        Private _owner As Control
+        Public Sub New(content As Control)
+            _content = content : Padding = Padding.Empty : AutoClose = True
+            Items.Add(New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
+        End Sub
+        Public Sub Open(owner As Control, at As Point)
+            _owner = owner
+            Show(owner, at)
+            _content.Focus()
+        End Sub
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            Return keyData = Keys.Escape AndAlso MyBase.ProcessDialogKey(keyData)
+        End Function
+        Protected Overrides Sub OnClosed(e As ToolStripDropDownClosedEventArgs)
+            MyBase.OnClosed(e)
+            GetType(ToolStrip).GetMethod("Dismiss", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing)?.Invoke(Me, Nothing)
+            Call If(TryCast(_owner, TextEdit)?.MaskBox, _owner).Focus()
+            _owner.BeginInvoke(New Action(AddressOf Dispose))
         End Sub
     End Class
 
@@ -284,7 +307,7 @@ Namespace DevExpress.XtraEditors
         End Function
         Public Overrides Sub ShowPopup()
             If Properties.ReadOnly Then Return
-            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}   ' the drop-down's font, that it is sized for
             If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
             cal.Size = cal.PreferredSize
             AddHandler cal.DateSelected, Sub(s, e)
@@ -332,10 +355,10 @@ Namespace DevExpress.XtraEditors
         Public Overrides Sub ShowPopup()
             If Properties.ReadOnly OrElse Not Enabled Then Return
             Dim cols = Properties.DropDownColumns()
-            Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False,
+            Dim lv As New ListView With {.View = View.Details, .FullRowSelect = True, .Font = Font, .MultiSelect = False, .HideSelection = False,
                                          .HeaderStyle = If(cols.Count > 1, ColumnHeaderStyle.Nonclickable, ColumnHeaderStyle.None)}
             For Each c In cols
-                lv.Columns.Add(If(c.Caption = "", c.FieldName, c.Caption), Math.Max(Width \ cols.Count - 4, 60))
+                lv.Columns.Add(If(c.Caption = "", c.FieldName, c.Caption), Math.Max((Math.Max(Width, 150) - 6) \ cols.Count, 60))
             Next
             For Each r In Properties.GetRows()
                 Dim texts = cols.Select(Function(c)
@@ -346,7 +369,7 @@ Namespace DevExpress.XtraEditors
                 lv.Items.Add(it)
                 If RepositoryItemLookUpEdit.ValuesEqual(Properties.GetKeyValue(r), EditValue) Then it.Selected = True : it.Focused = True
             Next
-            lv.Size = New Size(Math.Max(Width, 150), Math.Min(20 + 18 * Math.Max(lv.Items.Count, 1), 300))
+            lv.Size = New Size(Math.Max(Width, 150), Math.Min((Font.Height + 6) * (Math.Max(lv.Items.Count, 1) + If(cols.Count > 1, 1, 0)) + 6, 300))
             Dim pick = Sub()
                            If lv.SelectedItems.Count = 0 Then Return
                            Dim row = lv.SelectedItems(0).Tag

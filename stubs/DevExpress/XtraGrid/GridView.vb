@@ -84,6 +84,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Const BW As Integer = 17   ' width of a cell button
         Private _dv As DataView, _focRow As Integer = -1, _focObj As Object, _focCol As GridColumn
         Private _fill As Integer, _move As Integer, _commit As Integer, _colsDirty As Boolean = True, _extra As Boolean   ' _extra: the grid shows the new-item row as its last row
+        Private _dropDown As ToolStripDropDown   ' the open lookup or date drop-down
         Public ReadOnly Property Columns As GridColumnCollection
         Public ReadOnly Property OptionsView As GridOptionsView
         Public ReadOnly Property OptionsBehavior As GridOptionsBehavior
@@ -664,30 +665,34 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         ''' <summary>A lookup cell lists its DataSource's DisplayMember texts, a date cell shows a calendar; the choice is written
-        ''' to the focused row.</summary>
+        ''' to the focused row. One drop-down at a time: a click on the button of the current cell also begins its edit.</summary>
         Private Sub ShowDropDown(c As GridColumn)
             Dim g = Me.G, h = _focRow
-            If g Is Nothing OrElse g.CurrentCell Is Nothing OrElse c Is Nothing Then Return
+            If g Is Nothing OrElse g.CurrentCell Is Nothing OrElse c Is Nothing OrElse (_dropDown IsNot Nothing AndAlso _dropDown.Visible) Then Return
             Dim rc = g.GetCellDisplayRectangle(g.CurrentCell.ColumnIndex, g.CurrentCell.RowIndex, False)
             Dim lk = TryCast(c.ColumnEdit, RepositoryItemLookUpEdit)
-            Dim dd As New ToolStripDropDown
             If lk IsNot Nothing Then
-                dd = New ContextMenuStrip
+                Dim menu As New ContextMenuStrip
                 For Each r In lk.GetRows()
                     Dim key = lk.GetKeyValue(r)
-                    dd.Items.Add(lk.GetRowDisplayText(r), Nothing, Sub(s, e) SetRowCellValue(h, c, key))
+                    menu.Items.Add(lk.GetRowDisplayText(r), Nothing, Sub(s, e) SetRowCellValue(h, c, key))
                 Next
+                AddHandler menu.Closed, Sub(s, e) g.BeginInvoke(New Action(AddressOf menu.Dispose))
+                _dropDown = menu
+                menu.Show(g, New Point(rc.Left, rc.Bottom))
             Else
-                Dim cal As New MonthCalendar With {.MaxSelectionCount = 1}
+                Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}
                 Dim v = GetRowCellValue(h, c)
                 If TypeOf v Is Date Then cal.SetDate(CDate(v))
-                dd.Items.Add(New ToolStripControlHost(cal))
+                cal.Size = cal.PreferredSize
+                Dim dd As New DevExpress.XtraEditors.DropDown(cal)
                 AddHandler cal.DateSelected, Sub(s, e)
                                                  dd.Close()
                                                  SetRowCellValue(h, c, e.Start)
                                              End Sub
+                _dropDown = dd
+                dd.Open(g, New Point(rc.Left, rc.Bottom))
             End If
-            dd.Show(g, New Point(rc.Left, rc.Bottom))
         End Sub
 
         Private Sub OnRowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
