@@ -165,6 +165,13 @@ Public Class BankaListeTests
                                               End Sub)
         f.btnYazdir.PerformClick()
         Assert.True(onizleme, "no print preview")
+        ' A voucher saved with the form's default date (now) is in a statement that ends today.
+        TipSecilince(2)
+        FormdaKaydet(MenudenAc(Of FrmBankaFis)("Yeni Banka Fişi"), kod, 300D)
+        f.txtilktar.EditValue = Today
+        f.txtsontar.EditValue = Today
+        f.btnListele.PerformClick()
+        Assert.Equal({900D, 1200D}, Enumerable.Range(0, v.DataRowCount).Select(Function(h) CDec(v.GetRowCellValue(h, "BAKIYE"))).ToArray)
     End Sub
 
     <Fact>

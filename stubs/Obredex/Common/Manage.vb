@@ -105,6 +105,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
         Public Function InsertBankaFis(fisler As List(Of BANKAFIS)) As List(Of IResult)
             Dim sonuc As New List(Of IResult)
             For Each f In fisler
+                f.BANFISTAR = f.BANFISTAR.Date   ' voucher dates are days; the lines and linked vouchers take theirs from it
                 Dim tip = New ManageFisTip(Cmd, f.BANFISTIPI, Moduller.Banka, Master).ParamFisTip
                 Dim eski = If(f.BANFISREFNO = 0, Nothing, Tablo(Cmd, "SELECT * FROM " & T("BANKAFIS") & " WHERE BANFISREFNO=@r", "@r", f.BANFISREFNO).Rows.Cast(Of DataRow).FirstOrDefault)
                 ' An edit first removes the voucher's lines, counter lines and linked vouchers; the header rows stay.
