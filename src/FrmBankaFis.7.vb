@@ -250,6 +250,7 @@ Partial Public Class FrmBankaFis
                 ' Totals are recomputed right after.
                 If GridViewBankaFisKalemleri.FocusedRowHandle >= 0 Then
                     GridViewBankaFisKalemleri.DeleteRow(GridViewBankaFisKalemleri.FocusedRowHandle)
+                    Dt.AcceptChanges()
                     Banka_alttoplam()
                 End If
             Catch ex As Exception

@@ -362,6 +362,7 @@ Public Class BankaFisTests
         f.btnYukari.PerformClick()
         f.btnKopyala.PerformClick()
         Assert.Equal("K002,K002,K001,", kodlar())
+        Assert.Equal({50D, 0D}, Toplam(f, 0))
         f.btnSatirSil.PerformClick()
         Assert.Equal("K002,K001,,", kodlar())
         Assert.Equal({30D, 0D}, Toplam(f, 0))
@@ -370,6 +371,30 @@ Public Class BankaFisTests
         Assert.Equal(",K002,K001,", kodlar())
         Kaydet(f)
         Assert.Equal({"K002 20", "K001 10"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR"))))
+        ' A line deleted from the saved voucher, opened again, is gone after the next save.
+        f.eski_banka_fisi(f.txtbanfisrefno.Text)
+        f.GridViewBankaFisKalemleri.FocusedRowHandle = 0
+        f.btnSatirSil.PerformClick()
+        Kaydet(f)
+        Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
+        Assert.Equal({"K001 10"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR"))))
+    End Sub
+
+    <Fact>
+    Public Sub Kalem_DisardanAlinanSatirlarKartBilgisiyleKaydedilir()
+        Dim f = YeniFis(2)
+        Banka(f, "A")
+        f.GridViewBankaFisKalemleri.FocusedRowHandle = 2
+        Dim yol = IO.Path.Combine(IO.Path.GetTempPath(), "bftest-disardan.csv")
+        IO.File.WriteAllText(yol, "İşlem Cinsi;Kart Tipi;Kart Kodu;Borç Tutarı" & vbCrLf & "2;2;K002;15" & vbCrLf & "2;2;K003;25" & vbCrLf)
+        Ortam.Acilinca(Of ObredexForms.FrmImports)(Sub(d)
+                                                       d.txtDosya.Text = yol
+                                                       d.btnIslem.PerformClick()
+                                                   End Sub)
+        f.btnDisardanAl.PerformClick()
+        Kaydet(f)
+        Assert.Equal({"K002 Şube Kasası 100 02 15", "K003 Döviz Kasası 100 03 25"},
+                     Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) String.Join(" ", h("BANHARKARKOD"), h("BANHARKARUNVAN"), h("BANHARKARMUHKOD"), Sayi(h("BANHARTUTAR")))))
     End Sub
 
     '---- the rules the save rests on ----

@@ -71,13 +71,17 @@ Namespace ObredexCommon.Obredex.Views
             End If
         End Sub
 
-        ''' <summary>Duplicates the focused row just below it.</summary>
+        ''' <summary>Duplicates the focused row just below it: the new row is focused and the copy written into it cell by cell through the
+        ''' view, as the user's entry does, so that the view's change handlers see it.</summary>
         Public Shared Sub CopyRow(view As GridView)
             Dim h = view.FocusedRowHandle
             If h < 0 OrElse h >= view.DataRowCount Then Return
+            Dim kaynak = view.GetDataRow(h), degerler = kaynak.ItemArray
             Kaydir(view, h + 1)
-            view.GetDataRow(h + 1).ItemArray = view.GetDataRow(h).ItemArray
             view.FocusedRowHandle = h + 1
+            For i = 0 To degerler.Length - 1
+                view.SetFocusedRowCellValue(kaynak.Table.Columns(i).ColumnName, degerler(i))
+            Next
         End Sub
 
         ''' <summary>Appends a row and moves rows h.. one down, so row h is free.</summary>

@@ -128,7 +128,8 @@ Namespace ObredexForms
         End Sub
     End Class
 
-    ''' <summary>Reads such a CSV file into the grid: header cells name columns by caption or field name; each line fills the first empty row, or a new one.</summary>
+    ''' <summary>Reads such a CSV file into the grid: header cells name columns by caption or field name; each line fills the first empty row, or a new one,
+    ''' focused and through the view, as the user's entry does, so that the view's change handlers see the row.</summary>
     Public Class FrmImports
         Inherits FrmDosya
         Public Sub New(view As GridView, modul As Moduller)
@@ -154,12 +155,9 @@ Namespace ObredexForms
                         Dim r = i
                         If dolu.All(Function(c) Yazi(View.GetRowCellValue(r, c.FieldName)) = "") Then h = i : Exit For
                     Next
-                    If h < 0 Then
-                        View.AddNewRow()
-                        h = View.FocusedRowHandle
-                    End If
+                    If h < 0 Then View.AddNewRow() Else View.FocusedRowHandle = h
                     For k = 0 To Math.Min(satir.Count, cols.Count) - 1
-                        If cols(k) IsNot Nothing AndAlso satir(k).Trim <> "" Then View.SetRowCellValue(h, cols(k).FieldName, satir(k).Trim)
+                        If cols(k) IsNot Nothing AndAlso satir(k).Trim <> "" Then View.SetFocusedRowCellValue(cols(k).FieldName, satir(k).Trim)
                     Next
                 Next
                 DialogResult = DialogResult.OK
