@@ -356,6 +356,7 @@ Public Class BankaFisTests
         Kalem(f, 0, 2, 2, "K001", 10D)
         Kalem(f, 1, 2, 2, "K002", 20D)
         Dim kodlar = Function() String.Join(",", Enumerable.Range(0, 4).Select(Function(i) Hucre(f, i, "BANHARKARKOD")))
+        Dim kayitli = Function() Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR")))
         f.btnYukari.PerformClick()
         Assert.Equal("K002,K001,,", kodlar())
         f.btnAsagi.PerformClick()
@@ -370,14 +371,14 @@ Public Class BankaFisTests
         f.btnSatirEkle.PerformClick()
         Assert.Equal(",K002,K001,", kodlar())
         Kaydet(f)
-        Assert.Equal({"K002 20", "K001 10"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR"))))
+        Assert.Equal({"K002 20", "K001 10"}, kayitli())
         ' A line deleted from the saved voucher, opened again, is gone after the next save.
         f.eski_banka_fisi(f.txtbanfisrefno.Text)
         f.GridViewBankaFisKalemleri.FocusedRowHandle = 0
         f.btnSatirSil.PerformClick()
         Kaydet(f)
         Assert.Equal({Msg.AskSave, Msg.Saved}, Messages.Gecmis)
-        Assert.Equal({"K001 10"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) h("BANHARKARKOD") & " " & Sayi(h("BANHARTUTAR"))))
+        Assert.Equal({"K001 10"}, kayitli())
     End Sub
 
     <Fact>

@@ -265,6 +265,18 @@ Namespace DevExpress.XtraEditors
             _content = content : Padding = Padding.Empty : AutoClose = True
             Items.Add(New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
         End Sub
+        ''' <summary>A calendar on the value's day (when it is a date); the day the user picks closes it and goes to pick.</summary>
+        Public Shared Function Calendar(value As Object, pick As Action(Of Date)) As DropDown
+            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}   ' the drop-down's font, that it is sized for
+            If TypeOf value Is Date Then cal.SetDate(CDate(value))
+            cal.Size = cal.PreferredSize
+            Dim dd As New DropDown(cal)
+            AddHandler cal.DateSelected, Sub(s, e)
+                                             dd.Close()
+                                             pick(e.Start.Date)
+                                         End Sub
+            Return dd
+        End Function
         Public Sub Open(owner As Control, at As Point)
             _owner = owner
             Show(owner, at)
@@ -307,14 +319,7 @@ Namespace DevExpress.XtraEditors
         End Function
         Public Overrides Sub ShowPopup()
             If Properties.ReadOnly Then Return
-            Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}   ' the drop-down's font, that it is sized for
-            If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
-            cal.Size = cal.PreferredSize
-            AddHandler cal.DateSelected, Sub(s, e)
-                                             EditValue = e.Start.Date
-                                             CType(cal.Parent, ToolStripDropDown)?.Close()
-                                         End Sub
-            ShowDropDown(cal)
+            DropDown.Calendar(EditValue, Sub(d) EditValue = d).Open(Me, New Point(0, Height))
         End Sub
     End Class
 

@@ -681,15 +681,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _dropDown = menu
                 menu.Show(g, New Point(rc.Left, rc.Bottom))
             Else
-                Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}
-                Dim v = GetRowCellValue(h, c)
-                If TypeOf v Is Date Then cal.SetDate(CDate(v))
-                cal.Size = cal.PreferredSize
-                Dim dd As New DevExpress.XtraEditors.DropDown(cal)
-                AddHandler cal.DateSelected, Sub(s, e)
-                                                 dd.Close()
-                                                 SetRowCellValue(h, c, e.Start)
-                                             End Sub
+                Dim dd = DevExpress.XtraEditors.DropDown.Calendar(GetRowCellValue(h, c), Sub(d) SetRowCellValue(h, c, d))
                 _dropDown = dd
                 dd.Open(g, New Point(rc.Left, rc.Bottom))
             End If
