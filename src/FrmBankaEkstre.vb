@@ -122,22 +122,24 @@ order by SIRATAR,BANHARKAYONC,BANHARREFNO"
             Dim dt As New DataTable
             Dim da As New SqlDataAdapter(cmd)
             da.Fill(dt)
+            Baglan.Close()
             GridControl1.DataSource = dt
             ' Running balance = previous BAKIYE + BORC - ALACAK, in view row order, so it is only
             ' right while the grid shows rows in query order. Example: opening BORC 1500, ALACAK
             ' 500 gives 1000; a 200 debit then makes 1200, and a 300 credit makes 900.
             For i = 0 To GridViewBankaEkstre.DataRowCount - 1
                 ' Row 0 is the carry-forward row, so it gets the caption and loses its zero ref
-                ' number.
+                ' number (the column holds integers, so it is emptied with DBNull).
                 If i = 0 Then
                     GridViewBankaEkstre.SetRowCellValue(i, "BANHARTAR", "Nakli Yekün")
-                    GridViewBankaEkstre.SetRowCellValue(i, "BANHARREFNO", "")
+                    GridViewBankaEkstre.SetRowCellValue(i, "BANHARREFNO", DBNull.Value)
                 End If
                 Dim ekbak As Decimal = If(i > 0, CDec(GridViewBankaEkstre.GetRowCellValue(i - 1, "BAKIYE")), 0)
                 Dim midbak As Decimal = CDec(GridViewBankaEkstre.GetRowCellValue(i, "ALACAK")) - CDec(GridViewBankaEkstre.GetRowCellValue(i, "BORC"))
                 GridViewBankaEkstre.SetRowCellValue(i, "BAKIYE", ekbak - midbak)
             Next
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

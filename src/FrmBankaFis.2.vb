@@ -321,6 +321,7 @@ Partial Public Class FrmBankaFis
             Bekle = False
             txtbanfiskod.Focus()
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

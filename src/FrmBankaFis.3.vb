@@ -450,6 +450,7 @@ Partial Public Class FrmBankaFis
 
             Catch ex As Exception
                 If Baglan.State = 1 Then Baglan.Close()
+                Throw
             End Try
 
             ' Both bounds are inclusive, so 51 blank rows are added.

@@ -258,7 +258,7 @@ Partial Public Class FrmBankaFis
             ' to KalemSayi.
             For i As Integer = 0 To GridViewBankaFisKalemleri.DataRowCount - 1
                 Dim cntrow As Integer
-                Dim DRow As DataRow = Dt.Rows(i)
+                Dim DRow As DataRow = GridViewBankaFisKalemleri.GetDataRow(i)
                 cntrow = 0
                 If Not DRow Is Nothing Then
                     For Each row In DRow.ItemArray
@@ -381,6 +381,7 @@ Partial Public Class FrmBankaFis
                                 ' row's own code.
                                 DRow.Item("BANHAREKCHAR1") = modalKarMuhKod
                             ElseIf ModalKartTip = "2" Then
+                                If TipGenel.BANGENFTKAS = "1" Then KasaSayi = KasaSayi + 1
                             Else
                                 'Kart Tipi <> Cari ve Kasa ise Muh Kodu Olduğu Gibi Kalacak
                                 DRow.Item("BANHAREKCHAR1") = modalKarMuhKod
@@ -397,6 +398,7 @@ Partial Public Class FrmBankaFis
                         ' dated one day later is refused.
                         If Not IsNothing(ModalBanHarTar) Then
                             If Not ModalBanHarTar.ToString("yyyyMMdd") <= CDate(txtbanfistar.EditValue).ToString("yyyyMMdd") Then
+                                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                 Msg.Mesaj("Evrak Tarihi Fiş Tarihinden Büyük Olamaz ...", True)
                                 Exit Sub
                             End If
@@ -609,8 +611,8 @@ Partial Public Class FrmBankaFis
                     KarRefNo = If(txtfiskarsirefno.Text = "", 0, CInt(txtfiskarsirefno.EditValue))
                 End If
                 ' Only rows whose debit plus credit is nonzero become lines, which drops the blank
-                ' rows skipped during validation. The index i is used for both the view and
-                ' Dt.Rows, relying on the filters cleared at the start.
+                ' rows skipped during validation. Every value is read from view row i, so a sorted
+                ' grid keeps each line's values together.
                 For i As Integer = 0 To GridViewBankaFisKalemleri.DataRowCount - 1
                     Dim ModalBorc As Decimal = _convert.StringToDecimal(If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARBORC").ToString.Trim = "", 0, CDec(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARBORC").ToString.Trim)))
                     Dim ModalAlacak As Decimal = _convert.StringToDecimal(If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARALACAK").ToString.Trim = "", 0, CDec(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARALACAK").ToString.Trim)))
@@ -618,7 +620,7 @@ Partial Public Class FrmBankaFis
                     If (ModalBorc + ModalAlacak) <> 0 Then
                         ' ISTIPKOD is ISLEMKOD2 of the first DtIslemtip row whose ISLEMNO matches.
                         ' With no match it stays empty.
-                        Dim ModalISTipNo As String = Dt.Rows(i).Item("BANHARISTIPNO").ToString.Trim
+                        Dim ModalISTipNo As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARISTIPNO").ToString.Trim
                         Dim ModalISTipKod As String = ""
                         For Each item As DataRow In DtIslemtip.Rows
                             If item("ISLEMNO").ToString = ModalISTipNo Then
@@ -638,7 +640,7 @@ Partial Public Class FrmBankaFis
                                            .BANHARHESADI = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARHESADI").ToString,
                                            .BANHARACIKLAMA = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARACIKLAMA").ToString,
                                            .BANHARGCFLAG = If(ModalBorc > 0, 1, 2),
-                                           .BANHARKARTIP = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Length = 0, 0, CInt(Dt.Rows(i).Item("BANHARKARTIP").ToString.Trim)),
+                                           .BANHARKARTIP = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Length = 0, 0, CInt(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Trim)),
                                            .BANHARKARKOD = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARKOD").ToString,
                                            .BANHARKARUNVAN = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARUNVAN").ToString,
                                            .BANHARKARMUHKOD = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARMUHKOD").ToString,

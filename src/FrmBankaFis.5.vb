@@ -460,7 +460,7 @@ sonraki:
 
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

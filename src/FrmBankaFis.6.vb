@@ -58,6 +58,7 @@ Partial Public Class FrmBankaFis
                     Return True
                 End If
             Else
+                dr.Close()
                 Msg.Mesaj("Seçmiş Olduğunuz Muhasebe Hesabı Hesap Planında Bulunamadı ...", True)
                 Me.GridViewBankaFisKalemleri.FocusedRowHandle = i
                 Return False

@@ -385,9 +385,9 @@ Partial Public Class FrmBankaFis
                         Yapistirilacak.Rows.Add(rowData.Split(vbTab)(0), rowData.Split(vbTab)(1), rowData.Split(vbTab)(2), rowData.Split(vbTab)(3))
                 End Select
             Next
-            ' Pasted values are written starting at the row that was focused before the paste.
-            ' Example: focused row 5 and three parsed lines write to rows 5, 6 and 7.
-            focusRow = GridViewBankaFisKalemleri.FocusedRowHandle - 1
+            ' Pasted values are written into the rows added at the end, so no existing line is
+            ' overwritten. Example: 10 rows and three parsed lines write to rows 10, 11 and 12.
+            focusRow = GridViewBankaFisKalemleri.DataRowCount - 1
 
             ''''SATIR EKLENİYOR
             For i = 0 To Yapistirilacak.Rows.Count - 1

@@ -40,6 +40,7 @@ Partial Public Class FrmBankaFis
                 Yeni_banka_fisi(x.Result(0).FisTipNo)
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Public Sub Eski_Entegre(ByVal id As Integer, ByVal modul As Obredex.Enums.Moduller)
@@ -65,6 +66,7 @@ Partial Public Class FrmBankaFis
             Dim refno As Integer = cmd.ExecuteScalar.ToString
             eski_banka_fisi("" + refno.ToString)
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -137,6 +139,7 @@ Partial Public Class FrmBankaFis
                 Next
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub txtbanfisdovtur_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtbanfisdovtur.ButtonClick
@@ -254,6 +257,7 @@ Partial Public Class FrmBankaFis
                 ' A count of 1 opens that voucher directly. More than one opens a list filtered by
                 ' the shared top ref number. Zero opens nothing.
                 Dim say As Integer = cmd.ExecuteScalar
+                Baglan.Close()
                 If say <> 0 Then
                     If say = 1 Then
                         Dim fis As New FrmCarFis
@@ -281,6 +285,7 @@ Partial Public Class FrmBankaFis
                 cmd.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..KASAFIS WHERE KASFISTOPREFNO=@refno"
                 cmd.Parameters.AddWithValue("@refno", txtfistopkasrefno.Text.Trim)
                 Dim say As Integer = cmd.ExecuteScalar
+                Baglan.Close()
                 If say <> 0 Then
                     If say = 1 Then
                         Dim fis As New FrmKasaFis

@@ -63,6 +63,7 @@ Public Class FrmListBankHesap
             List()
             KullaniciGetir()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub KullaniciGetir()
@@ -191,6 +192,7 @@ Public Class FrmListBankHesap
                     ' refreshes it.
                     Form.eski_bankakarti(Kod)
                     Form.ShowDialog()
+                    Form.Dispose()
                 End If
 
             End If

@@ -6,6 +6,7 @@ Imports ObredexForms
 Imports ObredexCommon
 
 Public Class FrmListBanka
+    Dim Msg As New Messages
     Public Sub New()
 
         ' This call is required by the designer.
@@ -45,7 +46,7 @@ Public Class FrmListBanka
             & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "'+'%'"
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

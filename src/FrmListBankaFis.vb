@@ -52,7 +52,7 @@ Public Class FrmListBankaFis
             BaslikGetir()
             KullaniciGetir()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -109,11 +109,10 @@ Public Class FrmListBankaFis
                 If FormDialog Then
                     Dim S As New IResult
                     S.Tarih = SatirCurrent("BANFISTAR")
-                    S.FisTip = SatirCurrent("FISTIPI")
-                    ' These typed properties need non-null columns. BANFTNO comes from a LEFT
-                    ' JOIN, and a DBNull in any of them throws on conversion, which the Catch
-                    ' below passes on to the caller.
-                    S.FisTipKod = SatirCurrent("BANFTNO")
+                    S.FisTip = SatirCurrent("FISTIPI").ToString
+                    ' These typed properties need non-null columns. FISTIPI and BANFTNO come from
+                    ' a LEFT JOIN, so a voucher whose type has no row gets an empty type and 0.
+                    S.FisTipKod = If(IsDBNull(SatirCurrent("BANFTNO")), 0, SatirCurrent("BANFTNO"))
                     S.BankKod = SatirCurrent("BANFISHESKOD")
                     S.BankAd = SatirCurrent("BANFISHESADI")
                     S.EvrakNo1 = SatirCurrent("BANFISEVRAKNO1")
@@ -137,7 +136,7 @@ Public Class FrmListBankaFis
             End If
 
         Catch ex As Exception
-            Throw ex
+            Msg.Hata(ex)
         End Try
     End Sub
     ''' <summary>
@@ -212,7 +211,7 @@ Public Class FrmListBankaFis
             Data.DataFill.View(Command, GridControl1)
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

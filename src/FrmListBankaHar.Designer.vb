@@ -271,7 +271,7 @@ Partial Class FrmListBankaHar
         Me.GridColumn1.FieldName = "BANHARTAR"
         Me.GridColumn1.Name = "GridColumn1"
         Me.GridColumn1.ShowUnboundExpressionMenu = True
-        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "STKKOD", "{0}")})
+        Me.GridColumn1.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "BANHARTAR", "{0}")})
         Me.GridColumn1.Visible = True
         Me.GridColumn1.VisibleIndex = 0
         Me.GridColumn1.Width = 86
@@ -476,7 +476,7 @@ Partial Class FrmListBankaHar
         Me.GridColumn27.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn27.FieldName = "BANHARVADETAR"
         Me.GridColumn27.GroupFormat.FormatString = "d"
-        Me.GridColumn27.GroupFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn27.GroupFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.GridColumn27.Name = "GridColumn27"
         Me.GridColumn27.Visible = True
         Me.GridColumn27.VisibleIndex = 13

@@ -40,6 +40,7 @@ Public Class FrmListBankaHar
             secGCFLAGMuh.ValueMember = "ID"
             secGCFLAGMuh.DisplayMember = "NAME"
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub Liste()
@@ -76,6 +77,7 @@ Public Class FrmListBankaHar
                 FR.Show()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub btnDuzenle_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDuzenle.ItemClick
@@ -100,6 +102,7 @@ Public Class FrmListBankaHar
                 Dim FR As New FrmBankaFis
                 FR.eski_banka_fisi(refno)
                 FR.ShowDialog()
+                FR.Dispose()
             End If
 
         Catch ex As Exception
@@ -157,6 +160,7 @@ Public Class FrmListBankaHar
             FH.yeni_bankakarti()
             FH.ShowDialog()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

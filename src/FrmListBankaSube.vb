@@ -10,6 +10,7 @@ Public Class FrmListBankaSube
 
     Public Result As New List(Of IResult)
     Dim BankNo As String
+    Dim Msg As New Obredex.Editors.Messages
     Public Sub New()
 
         ' Bu çağrı Windows Form Tasarımcısı için gereklidir.
@@ -54,7 +55,7 @@ Public Class FrmListBankaSube
             Obredex.Data.DataFill.View(Islemler.Command, GridControl1)
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As DevExpress.XtraBars.Docking2010.BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
@@ -89,7 +90,7 @@ Public Class FrmListBankaSube
             DialogResult = DialogResult.OK
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub

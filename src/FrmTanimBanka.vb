@@ -348,6 +348,7 @@ Public Class FrmTanimBanka
             Okr.Close()
             ' An empty result means there is no bank beyond the current one in that direction.
             If BankaNo = "" Then
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj("Banka Kartı Bulunamadı ...", True)
                 Exit Sub
             End If

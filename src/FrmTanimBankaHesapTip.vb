@@ -52,6 +52,7 @@ Public Class FrmTanimBankaHesapTip
             Komut.Parameters.AddWithValue("@Ara", txtAra.Text.Trim.Replace("*", "%").ToUpper)
             GridControl1.DataSource = ObredexCommon.Obredex.Data.DataFill.Datatable(Komut)
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -154,7 +155,8 @@ Public Class FrmTanimBankaHesapTip
 
     ''' <summary>
     ''' Up on the first row wraps to the last and Down on the last wraps to the first. PageUp on the
-    ''' first row, or any other key, sends focus back to the filter box.
+    ''' first row, or in pick mode any other key, sends focus back to the filter box; in definition
+    ''' mode other keys stay with the grid for editing.
     ''' </summary>
     Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.KeyDown
         Try
@@ -173,7 +175,7 @@ Public Class FrmTanimBankaHesapTip
             ElseIf e.KeyCode = Keys.Escape Then
                 Me.Close()
             Else
-                If e.KeyCode <> Keys.Down And e.KeyCode <> Keys.PageDown And e.KeyCode <> Keys.Up And e.KeyCode <> Keys.PageUp And e.KeyCode <> Keys.Enter Then
+                If _tip = Tip.Liste And e.KeyCode <> Keys.Down And e.KeyCode <> Keys.PageDown And e.KeyCode <> Keys.Up And e.KeyCode <> Keys.PageUp And e.KeyCode <> Keys.Enter Then
                     txtAra.Focus()
                 End If
             End If

@@ -437,9 +437,10 @@ Partial Public Class FrmTanimBankaSube
             cmd.Transaction = tran
             Try
 
-                cmd.CommandText = "SELECT * FROM " & Islemler.MasterName & "..BANKSUBETAN WITH(NOLOCK) WHERE BANSUBNO=@SUBENO"
+                cmd.CommandText = "SELECT * FROM " & Islemler.MasterName & "..BANKSUBETAN WITH(NOLOCK) WHERE BANSUBNO=@SUBENO AND BANSUBBANKANO=@BANKAKOD"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@SUBENO", txtsubekod.Text.Trim)
+                cmd.Parameters.AddWithValue("@BANKAKOD", Convert.ToString(txtbanhesbankod.EditValue))
                 sdr = cmd.ExecuteReader
                 ' The row is checked inside the transaction before deleting. If it is gone, the
                 ' transaction is rolled back and the user is told.
@@ -465,7 +466,7 @@ Partial Public Class FrmTanimBankaSube
                 Yeni()
                 Msg.Mesaj(Msg.Deleted)
             Catch ex As Exception
-                sdr.Close()
+                If sdr IsNot Nothing Then sdr.Close()
                 tran.Rollback()
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Hata(ex) : Exit Sub

@@ -43,6 +43,7 @@ Partial Public Class FrmTanimBankaSube
             End If
 
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub

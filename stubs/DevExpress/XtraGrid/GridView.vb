@@ -154,7 +154,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return DisplayText(column, GetRowCellValue(rowHandle, column))
         End Function
 
-        ''' <summary>Writes the value (converted to the column's type; "" is NULL for non-text columns) into the DataRow and
+        ''' <summary>Writes the value (converted to the column's type) into the DataRow and
         ''' raises CellValueChanged. On the new-item row it first adds a DataTable row.</summary>
         Public Sub SetRowCellValue(rowHandle As Integer, fieldName As String, value As Object)
             WriteCell(rowHandle, If(Columns.ColumnByFieldName(fieldName), New GridColumn With {.FieldName = fieldName}), value)
@@ -173,7 +173,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If h = GridControl.NewItemRowHandle AndAlso ShowsNewItemRow Then h = AddRow()
             Dim r = GetDataRow(h)
             If r Is Nothing OrElse Not r.Table.Columns.Contains(column.FieldName) Then Return
-            Dim v = ToColumnType(value, r.Table.Columns(column.FieldName).DataType)
+            ' A cell the user empties is NULL; "" given in code is refused by a non-text column, as by its DataRow.
+            Dim v = If(_commit = 0 AndAlso "".Equals(value), value, ToColumnType(value, r.Table.Columns(column.FieldName).DataType))
             r(column.FieldName) = v
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(h, column, v))
         End Sub
@@ -329,6 +330,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler g.CellPainting, AddressOf OnCellPainting
             AddHandler g.MouseUp, AddressOf OnMouseUp
             AddHandler g.KeyDown, AddressOf OnGridKeyDown
+            AddHandler g.ColumnHeaderMouseClick, AddressOf OnHeaderClick
             AddHandler g.RowPostPaint, AddressOf OnRowPostPaint
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False
         End Sub
@@ -367,7 +369,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     g.Rows.Clear() : g.Columns.Clear()
                     For Each c In VisibleColumns.Concat(Columns.Where(Function(x) Not x.Visible))
                         c.Col = If(TypeOf c.ColumnEdit Is RepositoryItemCheckEdit, New DataGridViewCheckBoxColumn(), New DataGridViewTextBoxColumn With {.CellTemplate = New TextCell})
-                        c.Col.Tag = c : c.Col.SortMode = DataGridViewColumnSortMode.NotSortable
+                        c.Col.Tag = c : c.Col.SortMode = DataGridViewColumnSortMode.Programmatic
                         g.Columns.Add(c.Col)
                     Next
                 Finally
@@ -587,6 +589,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Finally
                 _commit -= 1
             End Try
+        End Sub
+
+        ''' <summary>A click on a column header sorts the rows by it, a second click the other way round.</summary>
+        Private Sub OnHeaderClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+            Dim c = ColumnAt(e.ColumnIndex)
+            If c Is Nothing OrElse _dv Is Nothing OrElse Not _dv.Table.Columns.Contains(c.FieldName) Then Return
+            Dim asc = "[" & c.FieldName & "] ASC"
+            _dv.Sort = If(_dv.Sort = asc, "[" & c.FieldName & "] DESC", asc)
+            For Each dc As DataGridViewColumn In G.Columns : dc.HeaderCell.SortGlyphDirection = SortOrder.None : Next
+            c.Col.HeaderCell.SortGlyphDirection = If(_dv.Sort = asc, SortOrder.Ascending, SortOrder.Descending)
         End Sub
 
         Private Sub OnCellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
