@@ -382,6 +382,28 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
+    Public Sub Kalem_YapistirilanSatirEklenir_BaslikSiralamasindaSatirlarKendiBilgisiyleKaydedilir()
+        Dim f = YeniFis(2)
+        Dim v = f.GridViewBankaFisKalemleri
+        Banka(f, "A")
+        Kalem(f, 0, 2, 2, "K001", 1000D)
+        v.FocusedRowHandle = 0
+        Clipboard.SetText("3" & vbTab & "ZZBFA" & vbTab & "20" & vbCrLf)
+        f.btnYapistir.PerformClick()
+        Assert.Equal({"K001", "1000"}, {Hucre(f, 0, "BANHARKARKOD"), Sayi(Hucre(f, 0, "BANHARBORC"))})
+        Assert.Equal({1020D, 0D}, Toplam(f, 0))
+        Kalem(f, Satir(v, "BANHARBORC", 20), Nothing, 2, "K002")
+        ' A click on the debit header sorts the lines (blank ones first); each is saved with its own type and card.
+        Dim g = f.GridControl1.Controls.OfType(Of DataGridView)().First()
+        Dim r = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = f.GridViewBankaFisKalemleri.Columns("BANHARBORC").GetCaption()).Index, -1, False)
+        Dim p = g.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        Elle($"mousemove {p.X} {p.Y} click 1")
+        Assert.Equal("1000", Sayi(Hucre(f, v.DataRowCount - 1, "BANHARBORC")))
+        Kaydet(f)
+        Assert.Equal({"K002 HAV 2 20", "K001 YAT 2 1000"}, Kalemler(f.txtbanfisrefno.Text).Rows.Cast(Of DataRow).Select(Function(h) String.Join(" ", h("BANHARKARKOD"), h("BANHARISTIPKOD"), h("BANHARKARTIP"), Sayi(h("BANHARTUTAR")))))
+    End Sub
+
+    <Fact>
     Public Sub Kalem_DisardanAlinanSatirlarKartBilgisiyleKaydedilir()
         Dim f = YeniFis(2)
         Banka(f, "A")

@@ -114,6 +114,18 @@ Public Class BankaListeTests
         Dim k = f.GridViewKalemListesi
         Assert.Equal({"K001 750", "K002 250"}, Enumerable.Range(0, k.DataRowCount).Select(Function(h) k.GetRowCellValue(h, "BANHARKARKOD").ToString & " " & CDec(k.GetRowCellValue(h, "BORC")).ToString("0.##")))
         Assert.Equal(refno, AcilanFis(Sub() f.btnDuzenle.PerformClick()))
+        ' The voucher's list button (F7) picks from the same list, also a voucher whose type has no row.
+        f.Close()
+        Ortam.Calistir("UPDATE " & S & "..BANKAFIS SET BANFISTIPI=99 WHERE BANFISREFNO=@R", "@R", CInt(refno))
+        Dim secilen = 0
+        Ortam.Acilinca(Of FrmListBankaFis)(Sub(l)
+                                               Odakla(l.gridViewFisListesi, "REFNO", refno)
+                                               Tus(l.GridControl1, Keys.Enter)
+                                               If l.Result.Count = 0 Then l.Close() Else secilen = l.Result(0).RefNo
+                                           End Sub)
+        TipSecilince(2)
+        MenudenAc(Of FrmBankaFis)("Yeni Banka Fişi").btnListe.PerformClick()
+        Assert.Equal(CInt(refno), secilen)
     End Sub
 
     <Fact>
@@ -184,9 +196,12 @@ Public Class BankaListeTests
         f.txtilktar.EditValue = #2026-01-01#
         f.txtsontar.EditValue = Nothing
         f.btnListele.PerformClick()
+        f.txtsontar.Text = "31.02.2026"   ' no such day: the error is shown
+        f.btnListele.PerformClick()
         f.btnTemizle.PerformClick()
         f.btnListele.PerformClick()
-        Assert.Equal({"Lütfen Banka Seçiniz ...", "Lütfen İlk Tarih Giriniz ...", "Lütfen Son Tarih Giriniz ...", "Lütfen Banka Seçiniz ..."}, Messages.Gecmis.ToArray)
+        Assert.Equal({"Lütfen Banka Seçiniz ...", "Lütfen İlk Tarih Giriniz ...", "Lütfen Son Tarih Giriniz ...", "Lütfen Banka Seçiniz ..."}, Messages.Gecmis.Where(Function(m) m.StartsWith("Lütfen")))
+        Assert.Equal(5, Messages.Gecmis.Count)
         Assert.Equal(0, f.GridViewBankaEkstre.DataRowCount)
     End Sub
 
