@@ -352,6 +352,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 End If
             End If
             Relayout()
+            ShowSortGlyphs()
             SetFocusedRow(If(DataRowCount > 0, 0, -1), True, True)
             RaiseEvent DataSourceChanged(Me, EventArgs.Empty)
         End Sub
@@ -597,8 +598,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If c Is Nothing OrElse _dv Is Nothing OrElse Not _dv.Table.Columns.Contains(c.FieldName) Then Return
             Dim asc = "[" & c.FieldName & "] ASC"
             _dv.Sort = If(_dv.Sort = asc, "[" & c.FieldName & "] DESC", asc)
-            For Each dc As DataGridViewColumn In G.Columns : dc.HeaderCell.SortGlyphDirection = SortOrder.None : Next
-            c.Col.HeaderCell.SortGlyphDirection = If(_dv.Sort = asc, SortOrder.Ascending, SortOrder.Descending)
+            ShowSortGlyphs()
+        End Sub
+        Private Sub ShowSortGlyphs()
+            For Each dc As DataGridViewColumn In G.Columns
+                Dim s = "[" & CType(dc.Tag, GridColumn).FieldName & "] "
+                dc.HeaderCell.SortGlyphDirection = If(_dv Is Nothing, SortOrder.None, If(_dv.Sort = s & "ASC", SortOrder.Ascending, If(_dv.Sort = s & "DESC", SortOrder.Descending, SortOrder.None)))
+            Next
         End Sub
 
         Private Sub OnCellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
