@@ -395,7 +395,7 @@ Public Class BankaFisTests
         Kalem(f, Satir(v, "BANHARBORC", 20), Nothing, 2, "K002")
         ' A click on the debit header sorts the lines (blank ones first); each is saved with its own type and card.
         Dim g = f.GridControl1.Controls.OfType(Of DataGridView)().First()
-        Dim r = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = f.GridViewBankaFisKalemleri.Columns("BANHARBORC").GetCaption()).Index, -1, False)
+        Dim r = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = v.Columns("BANHARBORC").GetCaption()).Index, -1, False)
         Dim p = g.PointToScreen(New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
         Elle($"mousemove {p.X} {p.Y} click 1")
         Assert.Equal("1000", Sayi(Hucre(f, v.DataRowCount - 1, "BANHARBORC")))
