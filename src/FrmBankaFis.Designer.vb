@@ -809,9 +809,9 @@ Partial Class FrmBankaFis
         Me.BarButtonItem5.Id = 5
         Me.BarButtonItem5.ImageOptions.Image = CType(resources.GetObject("BarButtonItem5.ImageOptions.Image"), System.Drawing.Image)
         Me.BarButtonItem5.ImageOptions.LargeImage = CType(resources.GetObject("BarButtonItem5.ImageOptions.LargeImage"), System.Drawing.Image)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeSeritVeFisBilgileri()
+        InitializeEkSekmeler()
+        InitializeKalemIzgarasi()
+        InitializeBakiyeSekmeleri()
     End Sub
 End Class

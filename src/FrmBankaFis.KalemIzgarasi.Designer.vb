@@ -7,7 +7,7 @@ Imports DevExpress.XtraTreeList
 Partial Public Class FrmBankaFis
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeKalemIzgarasi()
         Dim EditorButtonImageOptions1 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
         Dim EditorButtonImageOptions2 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
         Me.LabelControl32.TabIndex = 16
