@@ -7,7 +7,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class FrmBankaEkstre
     Dim Baglan As New SqlConnection(Command.Connection.ConnectionString)
     Dim Msg As New ObredexCommon.Obredex.Editors.Messages
-    Private Sub frm_banka_ekstre_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmBankaEkstre_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim sr As SaveRestore = New SaveRestore(LayoutPath, KulKod)
 
@@ -39,7 +39,7 @@ Public Class FrmBankaEkstre
         End Try
     End Sub
 
-    Private Sub GridView1_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GridViewBankaEkstre.RowStyle
+    Private Sub GridViewBankaEkstre_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GridViewBankaEkstre.RowStyle
         Try
             ' Row handle 0 is the carry-forward row after a listing.
             If e.RowHandle = 0 Then

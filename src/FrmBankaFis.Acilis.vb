@@ -61,7 +61,7 @@ Partial Public Class FrmBankaFis
 
     End Sub
 
-    Private Sub frm_banfis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmBankaFis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim GridRestore As New SaveRestore(LayoutPath, KulKod)
             GridRestore.EventObject(GridViewBankaBakiye, Name)

@@ -233,7 +233,7 @@ Partial Public Class FrmBankaFis
         '-----------------------------------------------
     End Sub
     '--------------------------------------------------------------------------------------------
-    Private Sub TextEdit11_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtbanfisozkod3.ButtonClick, txtbanfisozkod2.ButtonClick, txtbanfisozkod1.ButtonClick
+    Private Sub txtbanfisozkod_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtbanfisozkod3.ButtonClick, txtbanfisozkod2.ButtonClick, txtbanfisozkod1.ButtonClick
         Try
             ' The editor's Tag holds the number passed to FrmListOzkod. If Tag is empty or not
             ' numeric, CInt throws and the text is left unchanged.

@@ -54,7 +54,7 @@ Partial Public Class FrmBankaFis
     End Sub
 
 
-    Private Sub BarButtonItem3_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
+    Private Sub btnListe_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
 
         Try
             ' The bank movement permission is checked first; without it nothing is reset or
@@ -401,7 +401,7 @@ sonraki:
         End Try
     End Sub
 
-    Private Sub GridView1_CellValueChanged(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewBankaFisKalemleri.CellValueChanged
+    Private Sub GridViewBankaFisKalemleri_CellValueChanged(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewBankaFisKalemleri.CellValueChanged
 
         Try
             ' Yantopla writes back into the same grid columns it reacts to, and every

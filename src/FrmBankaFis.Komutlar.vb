@@ -177,7 +177,7 @@ Partial Public Class FrmBankaFis
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
+    Private Sub btnSil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSil.ItemClick
         Try
             ' Deleting requires the voucher-cancel permission. Without it the handler returns
             ' before any prompt.
@@ -226,7 +226,7 @@ Partial Public Class FrmBankaFis
         End Try
     End Sub
 
-    Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -446,7 +446,7 @@ Partial Public Class FrmBankaFis
     Private Sub txtbanfisevrakno3_EditValueChanged(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub BarButtonItem23_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSatirKopyala.ItemClick, btnKopyala.ItemClick
+    Private Sub btnKopyala_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSatirKopyala.ItemClick, btnKopyala.ItemClick
         Try
             Obredex.Views.Grid.CopyRow(GridViewBankaFisKalemleri)
         Catch ex As Exception
@@ -484,7 +484,7 @@ Partial Public Class FrmBankaFis
         End Try
     End Sub
 
-    Private Sub BarButtonItem9_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
+    Private Sub btnYazdir_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
         Try
             ' Printing requires the voucher-print permission.
             If Yetki.Banka(Obredex.Yetki.Banka.BankaFisBas, True) Then

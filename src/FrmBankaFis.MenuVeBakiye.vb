@@ -115,7 +115,7 @@ Partial Public Class FrmBankaFis
     ''' While Bekle is set, the form closes only if the user confirms the prompt. Otherwise closing
     ''' is never blocked.
     ''' </summary>
-    Private Sub Frm_banfis_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmBankaFis_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If Bekle = True Then
                 If Msg.Sor(Msg.AskCloseSave, True) = DialogResult.OK Then
@@ -136,7 +136,7 @@ Partial Public Class FrmBankaFis
     ''' First, Last, Next and Previous all share this handler, and e.Item.Name selects which query
     ''' runs.
     ''' </summary>
-    Private Sub BarLargeButtonItem1_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOnceki.ItemClick, btnIlk.ItemClick, btnSonraki.ItemClick, btnSon.ItemClick
+    Private Sub btnIlk_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOnceki.ItemClick, btnIlk.ItemClick, btnSonraki.ItemClick, btnSon.ItemClick
         Try
             ' Row focus, column filters and the find filter are cleared so the voucher that loads
             ' next starts with an unfiltered grid.
@@ -271,7 +271,7 @@ Partial Public Class FrmBankaFis
     ''' Needs bank-add permission. The new bank card starts with the code and name already typed in
     ''' this voucher's header.
     ''' </summary>
-    Private Sub BarButtonItem15_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniBankaKarti.ItemClick
+    Private Sub btnYeniBankaKarti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniBankaKarti.ItemClick
         Try
             If Yetki.Banka(Banka.Ekleme, True) = True Then
             Else
@@ -308,7 +308,7 @@ Partial Public Class FrmBankaFis
     ''' <summary>
     ''' Same as the bank card button, but opens the counter bank from the header.
     ''' </summary>
-    Private Sub BarButtonItem21_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliKarsiBankaBilgileri.ItemClick
+    Private Sub btnSeciliKarsiBankaBilgileri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliKarsiBankaBilgileri.ItemClick
         Try
             If Yetki.Banka(Banka.Duzeltme, True) = True Then
             Else
@@ -323,7 +323,7 @@ Partial Public Class FrmBankaFis
         End Try
     End Sub
 
-    Private Sub BarButtonItem17_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniMusteriKarti.ItemClick
+    Private Sub btnYeniMusteriKarti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniMusteriKarti.ItemClick
         Try
             Dim frm As New ObredexCariForms.FrmCariKart(Moduller.Banka, ObredexCariForms.FrmCariKart.PotType.Normal)
             frm.Yeni_carkart()
@@ -333,7 +333,7 @@ Partial Public Class FrmBankaFis
         End Try
     End Sub
 
-    Private Sub BarButtonItem18_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliMusteriBilgileri.ItemClick
+    Private Sub btnSeciliMusteriBilgileri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliMusteriBilgileri.ItemClick
         Try
             Dim bankod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
             Dim frm As New ObredexCariForms.FrmCariKart(Moduller.Banka, ObredexCariForms.FrmCariKart.PotType.Normal)
@@ -348,7 +348,7 @@ Partial Public Class FrmBankaFis
     ''' Needs customer-statement permission. The statement is opened for the customer on the focused
     ''' line only.
     ''' </summary>
-    Private Sub BarButtonItem22_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliMusteriEkstresi.ItemClick
+    Private Sub btnSeciliMusteriEkstresi_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliMusteriEkstresi.ItemClick
         Try
             If Yetki.Cari(Cari.cariekstre, True) = True Then
             Else
@@ -364,7 +364,7 @@ Partial Public Class FrmBankaFis
         End Try
     End Sub
 
-    Private Sub BarButtonItem19_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniKasaKarti.ItemClick
+    Private Sub btnYeniKasaKarti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniKasaKarti.ItemClick
         Try
             Dim frm As New ObredexKasaForms.FrmKasaKarti
             frm.yeni_kasakarti()

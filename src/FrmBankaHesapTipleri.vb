@@ -23,7 +23,7 @@ Public Class FrmBankaHesapTipleri
 #End Region
 
 #Region "Form Load"
-    Private Sub frm_bankhestip_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmBankaHesapTipleri_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             Dim cls As New SaveRestore(LayoutPath, KulKod)

@@ -21,7 +21,7 @@ Public Class FrmListBanka
     End Class
     Public Result As New List(Of IResult)
 
-    Private Sub FrmListBankaSube_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmListBanka_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' Grid layout is saved and restored per user, keyed by the form name.
             Dim Kayit As New SaveRestore(Islemler.LayoutPath, Islemler.KulKod)

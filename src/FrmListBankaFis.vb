@@ -16,7 +16,7 @@ Public Class FrmListBankaFis
         Me.FormDialog = _FormDialog
     End Sub
 
-    Private Sub frm_banfis_liste_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FrmListBankaFis_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Try
             ' Both grid layouts and the splitter position are saved and restored under this form's
             ' name.
@@ -224,7 +224,7 @@ Public Class FrmListBankaFis
         End Try
     End Sub
 
-    Private Sub GridView1_FocusedRowObjectChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowObjectChangedEventArgs) Handles gridViewFisListesi.FocusedRowObjectChanged
+    Private Sub gridViewFisListesi_FocusedRowObjectChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.FocusedRowObjectChangedEventArgs) Handles gridViewFisListesi.FocusedRowObjectChanged
         Try
             If gridViewFisListesi.FocusedRowHandle >= 0 Then
                 ' Type codes render as number-code with one-digit numbers padded, e.g. 5 and 'X'
@@ -256,7 +256,7 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
             GridControl2.DataSource = ""
         End Try
     End Sub
-    Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniBankaFis.ItemClick
+    Private Sub btnYeniBankaFis_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniBankaFis.ItemClick
         Try
             Dim Frm As New FrmBankaFisTipList()
 
@@ -275,7 +275,7 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
 
         End Try
     End Sub
-    Private Sub BarButtonItem2_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDuzenle.ItemClick
+    Private Sub btnDuzenle_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDuzenle.ItemClick
         Try
             GridControl1_DoubleClick(sender, e)
         Catch ex As Exception
@@ -291,7 +291,7 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub BarButtonItem4_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
+    Private Sub btnKapat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKapat.ItemClick
         Try
             Me.Close()
         Catch ex As Exception
@@ -307,7 +307,7 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
         End Try
     End Sub
 
-    Private Sub BarButtonItem6_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
+    Private Sub btnYazdir_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYazdir.ItemClick
         Try
             If gridViewFisListesi.FocusedRowHandle >= 0 Then
                 ' The trimmed REFNO identifies the voucher whose print designs are listed; nothing
@@ -321,7 +321,7 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
         End Try
     End Sub
 
-    Private Sub BarButtonItem1_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+    Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Try
             Dim a As New ObredexForms.FrmExport(Me.GridViewKalemListesi, "Banka Fiş Kalem Listesi")
             a.ShowDialog()

@@ -22,7 +22,7 @@ Public Class FrmListBankaHar
         InitializeComponent()
         FormDialog = _FormDialog
     End Sub
-    Private Sub FrmListBankaFisKalem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmListBankaHar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim SR As New Obredex.Editors.SaveRestore(Islemler.LayoutPath, Islemler.KulKod)
             SR.EventObject(GridViewBankaFisKalemListesi, MyBase.Name)

@@ -26,7 +26,7 @@ Public Class FrmTanimBanka
         txtBankaKodu.Enabled = True
     End Sub
 
-    Private Sub frm_bankasube_detay_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmTanimBanka_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             txtBankaKodu.Focus()
         Catch ex As Exception
@@ -78,7 +78,7 @@ Public Class FrmTanimBanka
     ''' <summary>
     ''' Every editable field marks the form as changed, including text filled in by Eski and Yeni.
     ''' </summary>
-    Private Sub txtyetkili_TextChanged(sender As Object, e As EventArgs) Handles txtaciklama3.TextChanged, txtaciklama2.TextChanged, txtaciklama1.TextChanged, txtBankaKodu.TextChanged, txtBankaAdi.TextChanged
+    Private Sub txtBankaKodu_TextChanged(sender As Object, e As EventArgs) Handles txtaciklama3.TextChanged, txtaciklama2.TextChanged, txtaciklama1.TextChanged, txtBankaKodu.TextChanged, txtBankaAdi.TextChanged
         Try
             bekle = True
         Catch ex As Exception
@@ -101,7 +101,7 @@ Public Class FrmTanimBanka
     ''' <summary>
     ''' With unsaved changes, closing goes ahead only if the user confirms.
     ''' </summary>
-    Private Sub FrmTanimBankaSube_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FrmTanimBanka_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             If bekle Then
                 If Msg.Sor(Msg.AskClose, True) = DialogResult.OK Then
@@ -364,7 +364,7 @@ Public Class FrmTanimBanka
     ''' <summary>
     ''' The dirty check comes after a bank is picked, so cancelling the list never prompts.
     ''' </summary>
-    Private Sub txtbanhesbankod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtBankaKodu.ButtonClick
+    Private Sub txtBankaKodu_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtBankaKodu.ButtonClick
         Try
             Dim Tfrm As New FrmListBanka
             If Tfrm.ShowDialog = DialogResult.OK Then

@@ -16,7 +16,7 @@ Public Class FrmTanimBankaHesapTip
         _tip = __Tip
     End Sub
 
-    Private Sub BaslikTanLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTanimBankaHesapTip_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim SaveRestore As New ObredexCommon.Obredex.Editors.SaveRestore(ObredexCommon.Islemler.LayoutPath, ObredexCommon.Islemler.KulKod)
             SaveRestore.EventObject(Me.GridView1, Me.Name)

@@ -50,7 +50,7 @@ Partial Public Class FrmTanimBankaSube
         txtbanhesbankod.Enabled = True
 
     End Sub
-    Private Sub frm_bankasube_detay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTanimBankaSube_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             BankaKoduGetir()
         Catch ex As Exception
