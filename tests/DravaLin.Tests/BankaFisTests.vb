@@ -4,7 +4,7 @@ Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Enums
 Imports DravaLin
 
-''' <summary>J9, J10, J11, J15: the bank voucher FrmBankaFis, from the main menu and from its own buttons.</summary>
+''' <summary>The bank voucher FrmBankaFis, from the main menu and from its own buttons.</summary>
 Public Class BankaFisTests
     Implements IDisposable
 
@@ -117,7 +117,7 @@ Public Class BankaFisTests
     '---- jobs ----
 
     <Fact>
-    Public Sub J9_YeniYatanFisi_MenudenIkiSatirlaKaydedilir()
+    Public Sub YeniYatanFisi_MenudenIkiSatirlaKaydedilir()
         Dim f = YeniFis(2)
         Assert.Equal("Banka Fiş (YATAN)", f.Text)
         Banka(f, "A")
@@ -147,7 +147,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J9_YeniVeKapat_KaydedilmemisDegisiklikteSorar()
+    Public Sub YeniVeKapat_KaydedilmemisDegisiklikteSorar()
         Dim f = YeniFis(2)
         Banka(f, "A")
         TipSecilince(3)
@@ -167,7 +167,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J10_KaydetYeni_ListedenAc_Degistir_Sil()
+    Public Sub KaydetYeni_ListedenAc_Degistir_Sil()
         Dim f = YeniFis(3)
         Banka(f, "A")
         Kalem(f, 0, 5, 2, "K001", Nothing, 400D)
@@ -207,7 +207,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J10_Gezinme_Yazdirma_KayitBilgisi()
+    Public Sub Gezinme_Yazdirma_KayitBilgisi()
         Dim f = KayitliFis(2, 2, 2, "K001", 10D)
         Dim ilk = f.txtbanfisrefno.Text
         Kalem(f, 0, Nothing, Nothing, Nothing, 20D)
@@ -252,7 +252,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J11_Virman_KarsiFisiOlusur_KarsiTaraftanDegistirilemez()
+    Public Sub Virman_KarsiFisiOlusur_KarsiTaraftanDegistirilemez()
         Dim f = YeniFis(4)
         Banka(f, "A")
         ' The counter account through its picker.
@@ -282,7 +282,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J11_BagliKartlarEkstreVeFislerAcilir()
+    Public Sub BagliKartlarEkstreVeFislerAcilir()
         Dim f = KayitliFis(5, 3, 1, "C001", 300D)
         Dim acilan As New List(Of String)
         Dim kaydet = Sub(x As Form)
@@ -321,7 +321,7 @@ Public Class BankaFisTests
     End Sub
 
     <Fact>
-    Public Sub J15_EskiEntegre_CariVeMuhasebeFisindenBankaFisiniAcar()
+    Public Sub EskiEntegre_CariVeMuhasebeFisindenBankaFisiniAcar()
         Dim kayitli = KayitliFis(5, 3, 1, "C002", 75D)
         Dim refNo = kayitli.txtbanfisrefno.Text
         For Each modul In {Moduller.Carici, Moduller.Muhasebe}

@@ -3,7 +3,7 @@ Imports ObredexCommon.Obredex.Editors
 Imports DevExpress.XtraGrid
 Imports DravaLin
 
-''' <summary>J5, J6 (account types), J7 (accounts and the account card) and J8 (account picker).</summary>
+''' <summary>Account types, accounts and the account card, and the account picker.</summary>
 Public Class BankaHesapTests
     Implements IDisposable
 
@@ -78,7 +78,7 @@ Public Class BankaHesapTests
     End Function
 
     <Fact>
-    Public Sub J5_HesapTipleri_GriddeEklenipKaydedilirVeDisaVerilir()
+    Public Sub HesapTipleri_GriddeEklenipKaydedilirVeDisaVerilir()
         Dim f = MenudenAc(Of FrmTanimBankaHesapTip)("Banka Hesap Tipleri")
         Dim g = f.GridView1
         Assert.True(g.OptionsBehavior.Editable)
@@ -119,7 +119,7 @@ Public Class BankaHesapTests
     End Sub
 
     <Fact>
-    Public Sub J6_TipListesi_SuzulurVeEnterSecer()
+    Public Sub TipListesi_SuzulurVeEnterSecer()
         TipEkle(Onek & "1", "Vadesiz")
         TipEkle(Onek & "2", "Vadeli")
         Using f As New FrmTanimBankaHesapTip(FrmTanimBankaHesapTip.Tip.Liste)
@@ -137,7 +137,7 @@ Public Class BankaHesapTests
     End Sub
 
     <Fact>
-    Public Sub J6_KarttanHesapTipiSecilir_BosAramaHepsiniListeler()
+    Public Sub KarttanHesapTipiSecilir_BosAramaHepsiniListeler()
         TipEkle(Onek & "1", "Vadesiz")
         TipEkle(Onek & "2", "Vadeli")
         Dim l = MenudenAc(Of FrmListBankHesap)("Banka Hesapları")
@@ -158,7 +158,7 @@ Public Class BankaHesapTests
     End Sub
 
     <Fact>
-    Public Sub J7_YeniHesapKaydedilir_ListedeBankaVeSubeAdiylaGorunur()
+    Public Sub YeniHesapKaydedilir_ListedeBankaVeSubeAdiylaGorunur()
         TipEkle(Onek & "1", "Vadesiz")
         Dim l = MenudenAc(Of FrmListBankHesap)("Banka Hesapları")
         l.btnYeni.PerformClick()
@@ -183,7 +183,7 @@ Public Class BankaHesapTests
     End Sub
 
     <Fact>
-    Public Sub J7_ListedenKartDuzenlenir_BakiyelerVeDisaVer()
+    Public Sub ListedenKartDuzenlenir_BakiyelerVeDisaVer()
         HesapEkle(Onek & "1", "Jatest Eski Ad")
         Ortam.Calistir("INSERT INTO " & S & "..BANKHESMIZDEGER (BANHESKOD, BANHESRAKTIP, BANHESDOVKOD, BANHESBORC, BANHESALACAK) VALUES (@K, 2, 'USD', 100, 30), (@K, 2, 'USD', 5, 0), (@K, 1, '', 999, 0)", "@K", Onek & "1")
         Dim l = MenudenAc(Of FrmListBankHesap)("Banka Hesapları")
@@ -229,7 +229,7 @@ Public Class BankaHesapTests
     End Sub
 
     <Fact>
-    Public Sub J8_EkstredenHesapSecilir()
+    Public Sub EkstredenHesapSecilir()
         HesapEkle(Onek & "1", "Jatest Alfa")
         HesapEkle(Onek & "2", "Jatest Beta")
         Dim e = MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")

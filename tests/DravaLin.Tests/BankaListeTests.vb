@@ -5,7 +5,7 @@ Imports ObredexCommon.Obredex.Data.Eta.Models.ModelBankaGrup
 Imports ObredexCommon.Obredex.Editors
 Imports DravaLin
 
-''' <summary>J12 (voucher list), J13 (movement list) and J14 (account statement), from the main menu.</summary>
+''' <summary>The voucher list, the movement list and the account statement, from the main menu.</summary>
 Public Class BankaListeTests
     Implements IDisposable
 
@@ -94,7 +94,7 @@ Public Class BankaListeTests
     End Sub
 
     <Fact>
-    Public Sub J12_FisListesi_YeniFisListedeSatirlariVeEkleyeniyleGorunurVeAcilir()
+    Public Sub FisListesi_YeniFisListedeSatirlariVeEkleyeniyleGorunurVeAcilir()
         Dim kod = Onek & "1"
         Hesap(kod)
         Dim f = MenudenAc(Of FrmListBankaFis)("Banka Fişleri")
@@ -129,7 +129,7 @@ Public Class BankaListeTests
     End Sub
 
     <Fact>
-    Public Sub J13_HareketListesi_YeniFisinSatirlariGorunurVeFisiAcilir()
+    Public Sub HareketListesi_YeniFisinSatirlariGorunurVeFisiAcilir()
         Dim kod = Onek & "2"
         Hesap(kod)
         Dim f = MenudenAc(Of FrmListBankaHar)("Banka Hareketleri")
@@ -150,7 +150,7 @@ Public Class BankaListeTests
     End Sub
 
     <Fact>
-    Public Sub J14_Ekstre_NakliYekunVeYuruyenBakiye()
+    Public Sub Ekstre_NakliYekunVeYuruyenBakiye()
         Dim kod = Onek & "3"
         Hesap(kod)
         Fis(kod, #2025-12-20#, 1, 1500D, #2025-12-28#, 2, 500D)
@@ -187,7 +187,7 @@ Public Class BankaListeTests
     End Sub
 
     <Fact>
-    Public Sub J14_Ekstre_KodVeTarihsizMesajVerir_TemizleKoduSiler()
+    Public Sub Ekstre_KodVeTarihsizMesajVerir_TemizleKoduSiler()
         Dim f = MenudenAc(Of FrmBankaEkstre)("Banka Ekstresi")
         f.btnListele.PerformClick()
         f.txtbankod.Text = Onek & "9"
@@ -206,7 +206,7 @@ Public Class BankaListeTests
     End Sub
 
     <Fact>
-    Public Sub J12_J13_SeciliBankayaYeniFis_OBankaylaAcilir()
+    Public Sub SeciliBankayaYeniFis_OBankaylaAcilir()
         Dim kod = Onek & "4"
         Hesap(kod)
         Fis(kod, #2026-05-05#, 1, 10D)

@@ -3,7 +3,7 @@ Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
 Imports DravaLin
 
-''' <summary>J3 (branch card) and J4 (branch picker).</summary>
+''' <summary>The branch card and the branch picker.</summary>
 Public Class BankaSubeTests
     Implements IDisposable
 
@@ -48,7 +48,7 @@ Public Class BankaSubeTests
     End Function
 
     <Fact>
-    Public Sub J3_YeniSube_MenudenAcilipBankaAltinaKaydedilir()
+    Public Sub YeniSube_MenudenAcilipBankaAltinaKaydedilir()
         Dim f = Kart(Nothing)
         Sec(f.txtbanhesbankod, B1)
         Elle("key Tab type S1")
@@ -68,7 +68,7 @@ Public Class BankaSubeTests
     End Sub
 
     <Fact>
-    Public Sub J4_SubeListesi_TumBankalardanSuzulupEnterIleSecilir()
+    Public Sub SubeListesi_TumBankalardanSuzulupEnterIleSecilir()
         SubeEkle(B1, "S1", "Jbsube Alfa")
         SubeEkle(B2, "S1", "Jbsube Beta")
         Dim f = Kart(Nothing)

@@ -28,7 +28,7 @@ Friend Module BankaAdim
 
 End Module
 
-''' <summary>J1 (bank card) and J2 (bank picker).</summary>
+''' <summary>The bank card and the bank picker.</summary>
 Public Class BankaTests
     Implements IDisposable
 
@@ -47,7 +47,7 @@ Public Class BankaTests
     End Sub
 
     <Fact>
-    Public Sub J1_YeniBanka_MenudenAcilipKaydedilir()
+    Public Sub YeniBanka_MenudenAcilipKaydedilir()
         Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")
         f.txtBankaKodu.Text = Onek & "1"
         f.txtBankaAdi.Text = "Jbtest Bankası"
@@ -64,7 +64,7 @@ Public Class BankaTests
     End Sub
 
     <Fact>
-    Public Sub J2_BankaListesi_YildizliSuzgecVeEnterIleSecilir()
+    Public Sub BankaListesi_YildizliSuzgecVeEnterIleSecilir()
         BankaEkle(Onek & "1", "Jbtest Alfa")
         BankaEkle(Onek & "2", "Jbtest Beta")
         Dim f = MenudenAc(Of FrmTanimBanka)("Bankalar")

@@ -1,10 +1,10 @@
 Imports ObredexCommon
 
-''' <summary>J0: the start reads the settings, sets up the vendor context and shows the main menu.</summary>
+''' <summary>The start reads the settings, sets up the vendor context and shows the main menu.</summary>
 Public Class BaslangicTests
 
     <Fact>
-    Public Sub J0_Baslangic_AyarlardanOrtamiKurarVeMenuyuGosterir()
+    Public Sub Baslangic_AyarlardanOrtamiKurarVeMenuyuGosterir()
         Ortam.Kur()
         Assert.Equal(DravaLin.My.Settings.MasterName, Islemler.MasterName)
         Assert.Equal(DravaLin.My.Settings.SirketName, Islemler.SirketName)
