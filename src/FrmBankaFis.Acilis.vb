@@ -68,16 +68,16 @@ Partial Public Class FrmBankaFis
             GridRestore.EventObject(GridViewBankaAltToplam, Name)
             GridRestore.EventObject(GridViewBankaFisKalemleri, Name & TipFis.BANFTNO)
 
-            Dim Banka3 As New Views.Grid(GridViewBankaFisKalemleri)
-            Banka3.VeriListeAyar(50)
-            Banka3.EditSettings()
-            Dim Banka2 As New Views.Grid(GridViewBankaAltToplam)
-            Banka2.ListeAyar(50, False)
-            Dim Banka As New Views.Grid(GridViewBankaBakiye)
-            Banka.ListeAyar(50, False)
-            Dim Banka4 As New Views.Grid(GridViewKarsiBankaBakiye)
+            Dim KalemlerGrid As New Views.Grid(GridViewBankaFisKalemleri)
+            KalemlerGrid.VeriListeAyar(50)
+            KalemlerGrid.EditSettings()
+            Dim AltToplamGrid As New Views.Grid(GridViewBankaAltToplam)
+            AltToplamGrid.ListeAyar(50, False)
+            Dim BakiyeGrid As New Views.Grid(GridViewBankaBakiye)
+            BakiyeGrid.ListeAyar(50, False)
+            Dim KarsiBakiyeGrid As New Views.Grid(GridViewKarsiBankaBakiye)
 
-            Banka4.ListeAyar(50, False)
+            KarsiBakiyeGrid.ListeAyar(50, False)
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
@@ -114,19 +114,19 @@ Partial Public Class FrmBankaFis
             seckartipi.DisplayMember = "name"
 
 
-            Dim SpecsTodayDt2 As New DataTable
-            SpecsTodayDt2.Columns.Add("id", GetType(Integer))
-            SpecsTodayDt2.Columns.Add("name", GetType(String))
+            Dim odendiDt As New DataTable
+            odendiDt.Columns.Add("id", GetType(Integer))
+            odendiDt.Columns.Add("name", GetType(String))
 
             ' The stored payment state is the id (1, 2 or 3), and the name is only shown.
-            SpecsTodayDt2.Rows.Add(1, "1-Evet")
-            SpecsTodayDt2.Rows.Add(2, "2-Hayır")
-            SpecsTodayDt2.Rows.Add(3, "3-Iptal")
+            odendiDt.Rows.Add(1, "1-Evet")
+            odendiDt.Rows.Add(2, "2-Hayır")
+            odendiDt.Rows.Add(3, "3-Iptal")
 
             RepOdendimi.Columns("id").Visible = False
             RepOdendimi.Columns("name").Caption = "Seçim Yapınız ..."
 
-            RepOdendimi.DataSource = SpecsTodayDt2
+            RepOdendimi.DataSource = odendiDt
             RepOdendimi.ValueMember = "id"
             RepOdendimi.DisplayMember = "name"
 
@@ -300,7 +300,7 @@ Partial Public Class FrmBankaFis
                 Next
                 GridViewBankaFisKalemleri.FocusedRowHandle = 0
 
-                txtbanfisrefno.Text = banfisrefno.ToString.Trim
+                txtbanfisrefno.Text = banfisrefno.Trim
 
                 XtraTabControl1.SelectedTabPage = tabFisBilgileri
                 Banka_alttoplam()

@@ -25,11 +25,11 @@ Partial Public Class FrmBankaFis
             GridViewBankaFisKalemleri.ClearFindFilter()
             GridViewBankaFisKalemleri.Focus()
 
-            Dim x As New FrmBankaFisTipList
-            If x.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            Dim frm As New FrmBankaFisTipList
+            If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ' Bekle is set by any edit to either bank code. If it is set, the user must
                 ' confirm before a new voucher replaces the current one.
-                If [Bekle] Then
+                If Bekle Then
                     If Msg.Sor(Msg.AskAdd, True) = System.Windows.Forms.DialogResult.OK Then
                     Else
                         Exit Sub
@@ -37,7 +37,7 @@ Partial Public Class FrmBankaFis
                 End If
 
                 ' Only the first selected voucher type is used.
-                Yeni_banka_fisi(x.Result(0).FisTipNo)
+                Yeni_banka_fisi(frm.Result(0).FisTipNo)
             End If
         Catch ex As Exception
             Msg.Hata(ex)
@@ -64,7 +64,7 @@ Partial Public Class FrmBankaFis
             ' When no voucher matches, ExecuteScalar returns Nothing and ToString throws. Msg.Hata
             ' then reports the error and no voucher opens.
             Dim refno As Integer = cmd.ExecuteScalar.ToString
-            eski_banka_fisi("" + refno.ToString)
+            eski_banka_fisi(refno.ToString)
         Catch ex As Exception
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
@@ -77,12 +77,12 @@ Partial Public Class FrmBankaFis
             Dim kodu As String = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
             If kodu = "" Then Exit Sub
 
-            Dim x As New FrmKasaDefteri(kodu)
-            x.KasaGetir(kodu)
+            Dim frm As New FrmKasaDefteri(kodu)
+            frm.KasaGetir(kodu)
             ' The date is set before Liste so the cash book lists up to now.
-            x.txtTarih.EditValue = Now()
-            x.Liste()
-            x.ShowDialog()
+            frm.txtTarih.EditValue = Now()
+            frm.Liste()
+            frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -132,8 +132,7 @@ Partial Public Class FrmBankaFis
                 ' their old one. DataRowCount does not count the new-item row, so that row is
                 ' never changed.
                 For i = 0 To GridViewBankaFisKalemleri.DataRowCount - 1
-                    Dim str As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARISTIPNO").ToString.Trim
-                    If str <> "" Then
+                    If GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARISTIPNO").ToString.Trim <> "" Then
                         GridViewBankaFisKalemleri.SetRowCellValue(i, alanAd, yeniDeger)
                     End If
                 Next
@@ -146,9 +145,9 @@ Partial Public Class FrmBankaFis
         Try
             ' Button 0 opens the picker. Button 1 applies the editor's value to every line.
             If e.Button.Index = 0 Then
-                Dim x As New FrmListDovizTur
-                If x.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    txtbanfisdovtur.Text = x.Result(0).DovTurKod
+                Dim frm As New FrmListDovizTur
+                If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    txtbanfisdovtur.Text = frm.Result(0).DovTurKod
                 End If
             ElseIf e.Button.Index = 1 Then
                 Degistir(sender)
@@ -161,14 +160,14 @@ Partial Public Class FrmBankaFis
         Try
             If e.Button.Index = 0 Then
                 ' When no rate date is entered, the rate history opens at the current date.
-                Dim x As New FrmListDovKurGecmis(If(txtbanfisdovtar.EditValue Is Nothing Or txtbanfisdovtar.Text = "", Now(), CDate(txtbanfisdovtar.EditValue)))
-                If x.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Dim frm As New FrmListDovKurGecmis(If(txtbanfisdovtar.EditValue Is Nothing Or txtbanfisdovtar.Text = "", Now(), CDate(txtbanfisdovtar.EditValue)))
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' Date, code, rate and type are filled together from one history row. They
                     ' reach the lines only when button 1 is used.
-                    txtbanfisdovtar.EditValue = x.Result(0).DovTar
-                    txtbanfisdovkod.EditValue = x.Result(0).DovKod
-                    txtbanfisdovkur.EditValue = x.Result(0).DovKur
-                    txtbanfisdovtur.EditValue = x.Result(0).DovTur
+                    txtbanfisdovtar.EditValue = frm.Result(0).DovTar
+                    txtbanfisdovkod.EditValue = frm.Result(0).DovKod
+                    txtbanfisdovkur.EditValue = frm.Result(0).DovKur
+                    txtbanfisdovtur.EditValue = frm.Result(0).DovTur
                 End If
             ElseIf e.Button.Index = 1 Then
                 Degistir(sender)
@@ -182,10 +181,9 @@ Partial Public Class FrmBankaFis
             ' Any change to the bank code marks the form as having unsaved changes, even a change
             ' made by loading a voucher.
             Bekle = True
-            Dim txt = txtbanfiskod.Text.Trim
             ' Clearing the code also clears the name and the bank's grid, so no stale details stay
             ' on screen.
-            If txt = "" Then
+            If txtbanfiskod.Text.Trim = "" Then
                 txtbanfiskod.Text = ""
                 txtbanfisad.Text = ""
                 GridControl2.DataSource = ""
@@ -202,14 +200,14 @@ Partial Public Class FrmBankaFis
             ' The selected bank's statement opens. An empty code opens nothing.
             If e.Item.Name = btnSeciliBankaHesapEkstresi.Name Then
                 If txtbanfiskod.Text.Trim = "" Then Exit Sub
-                Dim x As New FrmBankaEkstre
-                x.txtbankod.Text = txtbanfiskod.Text.Trim
-                x.ShowDialog()
+                Dim frm As New FrmBankaEkstre
+                frm.txtbankod.Text = txtbanfiskod.Text.Trim
+                frm.ShowDialog()
             ElseIf e.Item.Name = btnSeciliKarsiBankaHesapEkstresi.Name Then
                 If txtbanfiskarkod.Text.Trim = "" Then Exit Sub
-                Dim x As New FrmBankaEkstre
-                x.txtbankod.Text = txtbanfiskarkod.Text.Trim
-                x.ShowDialog()
+                Dim frm As New FrmBankaEkstre
+                frm.txtbankod.Text = txtbanfiskarkod.Text.Trim
+                frm.ShowDialog()
             End If
         Catch ex As Exception
             Msg.Hata(ex)
@@ -220,8 +218,7 @@ Partial Public Class FrmBankaFis
             ' Any change to the counter bank code marks the form as having unsaved changes, the
             ' same as the main bank code.
             Bekle = True
-            Dim txt = txtbanfiskarkod.Text.Trim
-            If txt = "" Then
+            If txtbanfiskarkod.Text.Trim = "" Then
                 txtbanfiskarkod.Text = ""
                 txtbanfiskarad.Text = ""
                 GridControl4.DataSource = ""
@@ -238,7 +235,7 @@ Partial Public Class FrmBankaFis
                 Dim frm As New FrmBankaFis
                 ' The linked voucher opens in a new instance of this form. The current voucher is
                 ' not replaced.
-                frm.eski_banka_fisi("" & txtfiskarsirefno.Text.Trim)
+                frm.eski_banka_fisi(txtfiskarsirefno.Text.Trim)
                 frm.Show()
             End If
         Catch ex As Exception

@@ -42,7 +42,6 @@ Partial Public Class FrmBankaFis
     Public Sub GizleGoster()
         Try
             Dim ilgiki As New DevExpress.XtraLayout.LayoutControlItem
-            Dim yenikarta As Boolean = False
 
             ' Branch order matters: a type with BANGENFTKARSI = 1 takes this branch even if it
             ' also matches the transfer condition. Here the counter-party is a bank account, so
@@ -227,7 +226,6 @@ Partial Public Class FrmBankaFis
             ' RowHandle is zero-based, so handle 0 shows as 1. Negative handles, such as the
             ' new-item row, are skipped.
             e.Info.DisplayText = (e.RowHandle + 1).ToString()
-            Dim lastcomment As Boolean = False
             e.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
         End If
         '-----------------------------------------------
@@ -275,9 +273,8 @@ Partial Public Class FrmBankaFis
                     GridControl4.DataSource = ""
                 Else
 
-                    ' State 1 is ConnectionState.Open. Closing first lets Open run on the shared
-                    ' connection without throwing.
-                    If Baglan.State = 1 Then Baglan.Close()
+                    ' Closing first lets Open run on the shared connection without throwing.
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
 
                     Dim cmd As New SqlCommand
@@ -293,7 +290,7 @@ Partial Public Class FrmBankaFis
                     ' before the modal picker opens.
                     If sayi = 0 Or sayi > 1 Then
 
-                        If Baglan.State = 1 Then Baglan.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
                         Dim form As New FrmListBankHesap(True)
 
@@ -319,11 +316,11 @@ Partial Public Class FrmBankaFis
                         ' query must keep the count's WHERE clause to return the one row that was
                         ' counted.
                         cmd.CommandText = "select top 1 BANHESKOD from " & Islemler.SirketName & "..BANKHESAP WITH(NOLOCK) WHERE UPPER(BANHESKOD + ' ' + BANHESADI ) LIKE '%'+ @ara +'%'"
-                        Dim Banksaki As String = cmd.ExecuteScalar.ToString
-                        BankaGetirFinans(Banksaki, IsimGonderme)
+                        Dim banHesKod As String = cmd.ExecuteScalar.ToString
+                        BankaGetirFinans(banHesKod, IsimGonderme)
                         ' Baglan is still open while BankaGetirFinans runs and is closed only
                         ' after it returns.
-                        If Baglan.State = 1 Then Baglan.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     End If
                 End If
             End If
@@ -412,12 +409,9 @@ Partial Public Class FrmBankaFis
         ' and the saved layout.
         Try
 
-            Dim dr As SqlDataReader
-            Dim grup As String = ""
-
             Try
 
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
 
                 Dim cmd As New SqlCommand
@@ -444,12 +438,10 @@ Partial Public Class FrmBankaFis
                 Dim da As New SqlDataAdapter(cmd)
                 da.Fill(Dt)
                 GridControl1.DataSource = Dt
-                If Baglan.State = 1 Then Baglan.Close()
-
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Catch ex As Exception
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Throw
             End Try
 

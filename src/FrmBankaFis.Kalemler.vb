@@ -125,23 +125,23 @@ Partial Public Class FrmBankaFis
                 ' Open from throwing.
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
-                Dim frsaybanharht As New SqlCommand
-                frsaybanharht.Connection = Baglan
+                Dim muhKomut As New SqlCommand
+                muhKomut.Connection = Baglan
                 ' "*" is the user's wildcard and becomes SQL "%". The LIKE pattern also wraps it
                 ' in "%" on both sides, so typing 12*BANK searches '%12%BANK%' against code +
                 ' space + name. The converted text is written back under the guard so the write
                 ' does not start another lookup.
-                Dim barkarMu As String = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARMUHKOD").ToString.Trim.Replace("*", "%")
+                Dim muhKod As String = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARMUHKOD").ToString.Trim.Replace("*", "%")
                 KolonBekle = True
-                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARMUHKOD", barkarMu)
+                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARMUHKOD", muhKod)
                 KolonBekle = False
-                frsaybanharht.CommandText = "Select COUNT(*) FROM " & Islemler.SirketName & "..MUHHESAP With(NOLOCK) WHERE UPPER(MUHKOD +' ' + MUHADI1) LIKE  '%' + @ara +'%'"
-                frsaybanharht.Parameters.AddWithValue("@ara", barkarMu.ToUpper)
-                Dim frinbar As Integer = frsaybanharht.ExecuteScalar
+                muhKomut.CommandText = "Select COUNT(*) FROM " & Islemler.SirketName & "..MUHHESAP With(NOLOCK) WHERE UPPER(MUHKOD +' ' + MUHADI1) LIKE  '%' + @ara +'%'"
+                muhKomut.Parameters.AddWithValue("@ara", muhKod.ToUpper)
+                Dim muhSayi As Integer = muhKomut.ExecuteScalar
                 ' Exactly one match fills the row directly. No match, or more than one, opens the
                 ' account list seeded with the typed text, and whatever the user picks there is
                 ' taken.
-                If frinbar = 0 Or frinbar > 1 Then
+                If muhSayi = 0 Or muhSayi > 1 Then
                     ' The connection is closed before the modal list opens, so it is not held open
                     ' while the user chooses.
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -155,18 +155,18 @@ Partial Public Class FrmBankaFis
                     End If
                     GoTo sonra
                 Else
-                    frsaybanharht.CommandText = "select MUHKOD,MUHADI1 FROM " & Islemler.SirketName & "..MUHHESAP WITH(NOLOCK) WHERE UPPER(MUHKOD +' ' + MUHADI1) LIKE  '%' + @ara +'%'"
-                    Dim dtharmu As SqlDataReader = frsaybanharht.ExecuteReader
-                    If dtharmu.Read Then
-                        barkarMu = dtharmu("MUHKOD").ToString.Trim
+                    muhKomut.CommandText = "select MUHKOD,MUHADI1 FROM " & Islemler.SirketName & "..MUHHESAP WITH(NOLOCK) WHERE UPPER(MUHKOD +' ' + MUHADI1) LIKE  '%' + @ara +'%'"
+                    Dim muhOku As SqlDataReader = muhKomut.ExecuteReader
+                    If muhOku.Read Then
+                        muhKod = muhOku("MUHKOD").ToString.Trim
                         KolonBekle = True
-                        GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARMUHADI", dtharmu("MUHADI1").ToString)
-                        GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARMUHKOD", barkarMu)
+                        GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARMUHADI", muhOku("MUHADI1").ToString)
+                        GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARMUHKOD", muhKod)
                         KolonBekle = False
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         GoTo sonra
                     Else
-                        dtharmu.Close()
+                        muhOku.Close()
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         GoTo sonra
                     End If
@@ -177,12 +177,12 @@ Partial Public Class FrmBankaFis
 
             If e.Column.FieldName = "BANHARKARKOD" Then
                 Dim CRT_TIP As String = ""
-                Dim BNK_KART_KODU As String = ""
+                Dim KART_KODU As String = ""
                 CRT_TIP = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARTIP").ToString.Trim
-                BNK_KART_KODU = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
+                KART_KODU = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
                 If CRT_TIP Is Nothing Then GoTo sonra
 
-                If BNK_KART_KODU = "" Then
+                If KART_KODU = "" Then
                     KolonBekle = True
                     GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARUNVAN", "")
                     GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARKOD", "")
@@ -192,16 +192,16 @@ Partial Public Class FrmBankaFis
                 Else
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
-                    Dim frscmdbhcrt As New SqlCommand
-                    frscmdbhcrt.Connection = Baglan
+                    Dim kartKomut As New SqlCommand
+                    kartKomut.Connection = Baglan
                     ' The search text is upper-cased here. The customer query compares against
                     ' UPPER(...), while the cash box query compares raw columns, so cash box
                     ' matching follows the database collation.
-                    frscmdbhcrt.Parameters.AddWithValue("@ara", Replace(BNK_KART_KODU.ToUpper.Trim, "*", "%"))
+                    kartKomut.Parameters.AddWithValue("@ara", Replace(KART_KODU.ToUpper.Trim, "*", "%"))
                     If CRT_TIP = "1" Then
-                        frscmdbhcrt.CommandText = "select count(*) FROM " & Islemler.SirketName & "..CARKART WITH(NOLOCK) WHERE UPPER(CARKOD + ' ' + CARUNVAN) LIKE '%'+@ara+'%'"
-                        Dim frsayicari As Integer = frscmdbhcrt.ExecuteScalar
-                        If frsayicari = 0 Or frsayicari > 1 Then
+                        kartKomut.CommandText = "select count(*) FROM " & Islemler.SirketName & "..CARKART WITH(NOLOCK) WHERE UPPER(CARKOD + ' ' + CARUNVAN) LIKE '%'+@ara+'%'"
+                        Dim kartSayi As Integer = kartKomut.ExecuteScalar
+                        If kartSayi = 0 Or kartSayi > 1 Then
                             If Baglan.State = ConnectionState.Open Then Baglan.Close()
                             Dim frm As New ObredexCariForms.FrmListCarKart(True)
                             frm.txtAra.Text = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
@@ -216,44 +216,44 @@ Partial Public Class FrmBankaFis
                             ' This uses the same filter as the count, which returned exactly 1, so
                             ' TOP 1 is that row. When the customer has no account code, CAREKCHAR1
                             ' is used in its place.
-                            frscmdbhcrt.CommandText = "select TOP 1 CARKOD,CARUNVAN,CARCALFLAG,CARUYARI,CASE WHEN CARMUHKODU='' THEN CAREKCHAR1 ELSE CARMUHKODU END CARMUHKODU FROM " & Islemler.SirketName & "..CARKART WITH(NOLOCK) WHERE UPPER(CARKOD + ' ' + CARUNVAN) LIKE '%'+@ara+'%'"
-                            Dim dtcrt As SqlDataReader = frscmdbhcrt.ExecuteReader
-                            If dtcrt.Read Then
+                            kartKomut.CommandText = "select TOP 1 CARKOD,CARUNVAN,CARCALFLAG,CARUYARI,CASE WHEN CARMUHKODU='' THEN CAREKCHAR1 ELSE CARMUHKODU END CARMUHKODU FROM " & Islemler.SirketName & "..CARKART WITH(NOLOCK) WHERE UPPER(CARKOD + ' ' + CARUNVAN) LIKE '%'+@ara+'%'"
+                            Dim kartOku As SqlDataReader = kartKomut.ExecuteReader
+                            If kartOku.Read Then
                                 ' A customer whose CARCALFLAG is "0" is refused. Exit Sub also
                                 ' skips the totals refresh at the end, and the typed code stays in
                                 ' the cell.
-                                If dtcrt("CARCALFLAG").ToString() = "0" Then
+                                If kartOku("CARCALFLAG").ToString() = "0" Then
                                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                     Msg.Mesaj("Seçmiş Olduğunuz Cari Kart Çalışma Durumu Kapalı Olarak İşaretlenmiş ...", True)
                                     Exit Sub
                                 End If
                                 ' A non-empty warning text on the customer card is only shown; the
                                 ' customer is still accepted.
-                                If dtcrt("CARUYARI").ToString.Trim <> "" Then
-                                    Msg.Mesaj(dtcrt("CARUYARI").ToString.Trim, False)
+                                If kartOku("CARUYARI").ToString.Trim <> "" Then
+                                    Msg.Mesaj(kartOku("CARUYARI").ToString.Trim, False)
                                 End If
 
                                 KolonBekle = True
-                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARUNVAN", dtcrt("CARUNVAN").ToString)
-                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARKOD", dtcrt("CARKOD").ToString)
+                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARUNVAN", kartOku("CARUNVAN").ToString)
+                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARKOD", kartOku("CARKOD").ToString)
                                 KolonBekle = False
-                                Dim dt As String = dtcrt("CARMUHKODU").ToString.Trim
+                                Dim kartMuhKod As String = kartOku("CARMUHKODU").ToString.Trim
                                 ' The account code is copied out before the reader is closed,
                                 ' because the connection is closed right after.
-                                dtcrt.Close()
+                                kartOku.Close()
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                 ' If the card has no account code, the row's existing account is
                                 ' left unchanged.
-                                If dt.Trim = "" Then GoTo sonra
+                                If kartMuhKod.Trim = "" Then GoTo sonra
 
 
                                 ' This is set without raising KolonBekle on purpose. The change
                                 ' event fires again for BANHARKARMUHKOD, so the account lookup
                                 ' below fills BANHARMUHADI from the customer's own account code.
-                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARMUHKOD", dt)
+                                GridViewBankaFisKalemleri.SetRowCellValue(e.RowHandle, "BANHARKARMUHKOD", kartMuhKod)
 
                             Else
-                                dtcrt.Close()
+                                kartOku.Close()
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                 GoTo sonra
 
@@ -263,9 +263,9 @@ Partial Public Class FrmBankaFis
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     ElseIf CRT_TIP = "2" Then
 
-                        frscmdbhcrt.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..KASAKART WITH(NOLOCK) WHERE KASKOD +' ' +KASADI LIKE '%' + @ara + '%'"
-                        Dim frsayicari As Integer = frscmdbhcrt.ExecuteScalar
-                        If frsayicari = 0 Or frsayicari > 1 Then
+                        kartKomut.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..KASAKART WITH(NOLOCK) WHERE KASKOD +' ' +KASADI LIKE '%' + @ara + '%'"
+                        Dim kartSayi As Integer = kartKomut.ExecuteScalar
+                        If kartSayi = 0 Or kartSayi > 1 Then
                             If Baglan.State = ConnectionState.Open Then Baglan.Close()
                             Dim frm As New ObredexKasaForms.FrmListKasaKart(True)
                             frm.txtarama.Text = GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
@@ -277,28 +277,28 @@ Partial Public Class FrmBankaFis
                             End If
                             GoTo sonra
                         Else
-                            frscmdbhcrt.CommandText = "SELECT TOP 1 KASKOD,KASADI,KASMUHKODU FROM " & Islemler.SirketName & "..KASAKART WITH(NOLOCK) WHERE KASKOD +' ' +KASADI LIKE '%' + @ara + '%'"
-                            Dim dtcrt As SqlDataReader = frscmdbhcrt.ExecuteReader
-                            If dtcrt.Read Then
+                            kartKomut.CommandText = "SELECT TOP 1 KASKOD,KASADI,KASMUHKODU FROM " & Islemler.SirketName & "..KASAKART WITH(NOLOCK) WHERE KASKOD +' ' +KASADI LIKE '%' + @ara + '%'"
+                            Dim kartOku As SqlDataReader = kartKomut.ExecuteReader
+                            If kartOku.Read Then
                                 KolonBekle = True
-                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARUNVAN", dtcrt("KASADI").ToString)
-                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARKOD", dtcrt("KASKOD").ToString)
+                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARUNVAN", kartOku("KASADI").ToString)
+                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARKOD", kartOku("KASKOD").ToString)
                                 KolonBekle = False
-                                Dim dt As String = dtcrt("KASMUHKODU").ToString.Trim
+                                Dim kartMuhKod As String = kartOku("KASMUHKODU").ToString.Trim
 
-                                dtcrt.Close()
+                                kartOku.Close()
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                                If dt.Trim = "" Then GoTo sonra
+                                If kartMuhKod.Trim = "" Then GoTo sonra
 
                                 ' Set without the guard for the same reason as the customer
                                 ' branch: the account code lookup runs again and fills the account
                                 ' name.
-                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARMUHKOD", dt)
+                                GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARKARMUHKOD", kartMuhKod)
 
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
                             Else
-                                dtcrt.Close()
+                                kartOku.Close()
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                 GoTo sonra
 
@@ -338,20 +338,20 @@ sonra:
                 If GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARHESKOD").ToString.Trim <> "" Then
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
-                    Dim bnknmrs As New SqlCommand
+                    Dim bankaKomut As New SqlCommand
 
-                    bnknmrs.Connection = Baglan
-                    bnknmrs.Parameters.AddWithValue("@ara", Replace(GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARHESKOD").ToString.Trim, "*", "%"))
+                    bankaKomut.Connection = Baglan
+                    bankaKomut.Parameters.AddWithValue("@ara", Replace(GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARHESKOD").ToString.Trim, "*", "%"))
                     ' This query names no company database, unlike the others, so it runs against
                     ' the connection's current database. Only a single match is passed to
                     ' BankaGetirFinans; otherwise the cell is left as typed.
-                    bnknmrs.CommandText = "SELECT COUNT(*) FROM BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + ' '  + BANHESADI like '%' +@ara+ '%'"
-                    Dim frsy As Integer = bnknmrs.ExecuteScalar
-                    If frsy = 1 Then
-                        bnknmrs.CommandText = "SELECT TOP 1 BANHESKOD FROM BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + ' '  + BANHESADI like '%' +@ara+ '%'"
-                        Dim frbnkkodu As String = bnknmrs.ExecuteScalar.ToString
+                    bankaKomut.CommandText = "SELECT COUNT(*) FROM BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + ' '  + BANHESADI like '%' +@ara+ '%'"
+                    Dim bankaSayi As Integer = bankaKomut.ExecuteScalar
+                    If bankaSayi = 1 Then
+                        bankaKomut.CommandText = "SELECT TOP 1 BANHESKOD FROM BANKHESAP WITH(NOLOCK) WHERE BANHESKOD + ' '  + BANHESADI like '%' +@ara+ '%'"
+                        Dim banHesKod As String = bankaKomut.ExecuteScalar.ToString
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                        BankaGetirFinans(frbnkkodu, "bankahar")
+                        BankaGetirFinans(banHesKod, "bankahar")
                     Else
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         Try

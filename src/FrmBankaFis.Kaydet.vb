@@ -125,7 +125,6 @@ Partial Public Class FrmBankaFis
             Dim TopKasRefNo As Integer = 0
             Dim BanEvrakNo As String = txtbanfisevrakno1.Text.Trim
             Dim BanFisTar As Date = Nothing
-            BanEvrakNo = txtbanfisevrakno1.Text.Trim
             If txtbanfistar.EditValue Is Nothing Then
                 txtbanfistar.EditValue = Now
             End If
@@ -143,7 +142,7 @@ Partial Public Class FrmBankaFis
             ' A reference of "" or "0" is a new voucher, and TopCarRefNo, MuhRefNo and TopKasRefNo
             ' are sent as 0. For an existing voucher they are read from the form, with empty
             ' fields taken as 0.
-            If txtbanfisrefno.Text.ToString.Trim = "" Or txtbanfisrefno.Text.ToString.Trim = "0" Then
+            If txtbanfisrefno.Text.Trim = "" Or txtbanfisrefno.Text.Trim = "0" Then
                 YeniKayit = True
                 RefNo = 0
                 TopCarRefNo = 0
@@ -157,7 +156,7 @@ Partial Public Class FrmBankaFis
                 TopKasRefNo = If(txtfistopkasrefno.Text.Trim = "", 0, CInt(txtfistopkasrefno.Text.Trim))
                 ' A user may edit only a voucher whose level number is at least their own.
                 ' KulSevNo 3 against voucher level 2 is refused, while 2 against 3 is allowed.
-                If Islemler.KulSevNo > CInt(txtfissevno.Text.ToString.Trim) Then
+                If Islemler.KulSevNo > CInt(txtfissevno.Text.Trim) Then
                     Msg.Mesaj(Msg.Seviye, True)
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Exit Sub
@@ -261,8 +260,8 @@ Partial Public Class FrmBankaFis
                 Dim DRow As DataRow = GridViewBankaFisKalemleri.GetDataRow(i)
                 cntrow = 0
                 If Not DRow Is Nothing Then
-                    For Each row In DRow.ItemArray
-                        If row.ToString <> "" Then
+                    For Each deger In DRow.ItemArray
+                        If deger.ToString <> "" Then
                             cntrow = cntrow + 1
                         End If
                     Next
@@ -540,7 +539,7 @@ Partial Public Class FrmBankaFis
                     If Muh.ShowDialog = DialogResult.OK Then
                     End If
                     For i As Integer = 0 To GridViewBankaFisKalemleri.DataRowCount - 1
-                        Dim ModalIsTipNo As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARISTIPNO").ToString.ToString
+                        Dim ModalIsTipNo As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARISTIPNO").ToString
                         Dim ModalKarTip As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Trim
                         Dim ModalKarKod As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARKOD").ToString.Trim
                         Dim ModalKarUnvan As String = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARUNVAN").ToString.Trim
@@ -639,7 +638,7 @@ Partial Public Class FrmBankaFis
                                            .BANHARHESKOD = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARHESKOD").ToString,
                                            .BANHARHESADI = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARHESADI").ToString,
                                            .BANHARACIKLAMA = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARACIKLAMA").ToString,
-                                           .BANHARGCFLAG = If(ModalBorc > 0, 1, 2),
+                                           .BANHARGCFLAG = If(ModalBorc > 0, Enums.Eta.GcflagMuh.Borç, Enums.Eta.GcflagMuh.Alacak),
                                            .BANHARKARTIP = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Length = 0, 0, CInt(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARTIP").ToString.Trim)),
                                            .BANHARKARKOD = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARKOD").ToString,
                                            .BANHARKARUNVAN = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARKARUNVAN").ToString,
@@ -656,7 +655,7 @@ Partial Public Class FrmBankaFis
                                            .BANHARACIKLAMA2 = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARACIKLAMA2").ToString,
                                            .BANHARACIKLAMA3 = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARACIKLAMA3").ToString,
                                            .BANHARMASMER = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARMASMER").ToString.Trim = "", txtbanfismasmer.Text.Trim, GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARMASMER").ToString.Trim),
-                                           .BANHARODENDI = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARODENDI").ToString.Trim.Length = 0, CInt(0), CInt(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARODENDI").ToString.Trim)),
+                                           .BANHARODENDI = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARODENDI").ToString.Trim.Length = 0, 0, CInt(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARODENDI").ToString.Trim)),
                                            .BANHARDOVKOD2 = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARDOVKOD2").ToString,
                                            .BANHARDOVTUR2 = GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARDOVTUR2").ToString,
                                            .BANHARDOVTUTAR2 = If(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARDOVTUTAR2").ToString.Trim.Length = 0, 0, CDec(GridViewBankaFisKalemleri.GetRowCellValue(i, "BANHARDOVTUTAR2").ToString.Trim)),

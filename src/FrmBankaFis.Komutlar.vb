@@ -90,8 +90,7 @@ Partial Public Class FrmBankaFis
     Private Sub Secbanka_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secbanka.ButtonClick
         Try
             Dim banklist As New FrmListBankHesap(True)
-            Dim dre As DialogResult = banklist.ShowDialog
-            If dre = Windows.Forms.DialogResult.OK Then
+            If banklist.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' Only the first selected account is taken from the list.
                 GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARHESKOD", banklist.Result(0).BanKod)
                 GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARHESADI", banklist.Result(0).BanAdi)
@@ -155,8 +154,7 @@ Partial Public Class FrmBankaFis
     Private Sub secKarsiBanka_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secKarsiBanka.ButtonClick
         Try
             Dim banklist As New FrmListBankHesap(True)
-            Dim dre As DialogResult = banklist.ShowDialog
-            If dre = Windows.Forms.DialogResult.OK Then
+            If banklist.ShowDialog = Windows.Forms.DialogResult.OK Then
                 GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARHESKARSIKOD", banklist.Result(0).BanKod)
                 GridViewBankaFisKalemleri.SetFocusedRowCellValue("BANHARHESKARSIADI", banklist.Result(0).BanAdi)
             End If
@@ -169,8 +167,7 @@ Partial Public Class FrmBankaFis
         Try
             Dim BankaList As New FrmListBankHesap(True)
             BankaList.txtAra.Text = txtbanfiskod.Text.Trim
-            Dim dre As DialogResult = BankaList.ShowDialog
-            If dre = Windows.Forms.DialogResult.OK Then
+            If BankaList.ShowDialog = Windows.Forms.DialogResult.OK Then
                 BankaGetirFinans(BankaList.Result(0).BanKod, "bankafis")
             End If
         Catch ex As Exception

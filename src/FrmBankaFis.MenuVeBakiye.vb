@@ -11,14 +11,13 @@ Partial Public Class FrmBankaFis
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
 #Disable Warning BC42105 ' Fonksiyonun tüm yol denetimleri değer döndürmüyor.
-#Disable Warning BC42105 ' Fonksiyonun tüm yol denetimleri değer döndürmüyor.
 
 
     Private Sub btnKayitBilgisi_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKayitBilgisi.ItemClick
         Try
             ' Record info only exists for a saved voucher. The same "" or "0" rule as the
             ' navigation buttons applies before CInt.
-            If txtbanfisrefno.Text.ToString.Trim = "" Or txtbanfisrefno.Text.ToString.Trim = "0" Then Return
+            If txtbanfisrefno.Text.Trim = "" Or txtbanfisrefno.Text.Trim = "0" Then Return
             Dim frm_kayit As New ObredexForms.FrmKayitBilgi(Moduller.BankaFis, CInt(txtbanfisrefno.Text.Trim()), "")
             frm_kayit.ShowDialog()
         Catch ex As Exception
@@ -200,23 +199,23 @@ Partial Public Class FrmBankaFis
     ''' </summary>
     Private Sub btnDetayBilgi_ItemPress(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDetayBilgi.ItemPress
         Try
-            Dim bantip As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARTIP").ToString.Trim
-            Dim bankod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
+            Dim kartip As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARTIP").ToString.Trim
+            Dim karkod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
 
             Dim EtaControls As New Eta.Controls(Islemler.Command)
             ' Card type "1" is a customer and "2" is a cash card. If that card does not exist, the
             ' code is cleared so its buttons stay disabled below.
-            If bantip <> "" Then
-                If bantip = "1" Then
-                    If EtaControls.Cari(bankod) = True Then
+            If kartip <> "" Then
+                If kartip = "1" Then
+                    If EtaControls.Cari(karkod) = True Then
                     Else
-                        bankod = ""
+                        karkod = ""
                     End If
                 Else
-                    If bantip = 2 Then
-                        If EtaControls.Kasa(bankod) = True Then
+                    If kartip = 2 Then
+                        If EtaControls.Kasa(karkod) = True Then
                         Else
-                            bankod = ""
+                            karkod = ""
                         End If
                     End If
                 End If
@@ -230,7 +229,7 @@ Partial Public Class FrmBankaFis
             Me.btnSeciliMusteriEkstresi.Enabled = False
             Me.btnSeciliBankaHesapEkstresi.Enabled = False
             Me.btnSeciliKarsiBankaHesapEkstresi.Enabled = False
-            If bantip Is Nothing Then
+            If kartip Is Nothing Then
                 Me.btnSeciliKasaKartiBilgileri.Enabled = False
                 Me.btnSeciliKasaKartiDefteri.Enabled = False
                 Me.btnSeciliMusteriBilgileri.Enabled = False
@@ -238,10 +237,10 @@ Partial Public Class FrmBankaFis
             Else
                 ' A button is enabled only when the type matches and a code survived the existence
                 ' check above.
-                If bantip = "1" And bankod <> "" Then
+                If kartip = "1" And karkod <> "" Then
                     Me.btnSeciliMusteriBilgileri.Enabled = True
                     Me.btnSeciliMusteriEkstresi.Enabled = True
-                ElseIf bantip = "2" And bankod <> "" Then
+                ElseIf kartip = "2" And karkod <> "" Then
                     Me.btnSeciliKasaKartiBilgileri.Enabled = True
                     Me.btnSeciliKasaKartiDefteri.Enabled = True
                 End If
@@ -335,9 +334,9 @@ Partial Public Class FrmBankaFis
 
     Private Sub btnSeciliMusteriBilgileri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliMusteriBilgileri.ItemClick
         Try
-            Dim bankod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
+            Dim karkod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
             Dim frm As New ObredexCariForms.FrmCariKart(Moduller.Banka, ObredexCariForms.FrmCariKart.PotType.Normal)
-            frm.Eski_carkart(bankod)
+            frm.Eski_carkart(karkod)
             frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
@@ -354,10 +353,10 @@ Partial Public Class FrmBankaFis
             Else
                 Exit Sub
             End If
-            Dim bankod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
+            Dim karkod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
             Dim frm As New ObredexCariForms.FrmRprCarEkstre
             frm.Yeni()
-            frm.TekCariGetir(bankod)
+            frm.TekCariGetir(karkod)
             frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
@@ -375,9 +374,9 @@ Partial Public Class FrmBankaFis
     End Sub
     Private Sub btnSeciliKasaKartiBilgileri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliKasaKartiBilgileri.ItemClick
         Try
-            Dim bankod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
+            Dim karkod As String = Me.GridViewBankaFisKalemleri.GetFocusedRowCellValue("BANHARKARKOD").ToString.Trim
             Dim frm As New ObredexKasaForms.FrmKasaKarti
-            frm.eski_kasakart(bankod)
+            frm.eski_kasakart(karkod)
             frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
@@ -497,7 +496,6 @@ Partial Public Class FrmBankaFis
             Msg.Hata(ex)
         End Try
     End Sub
-#Enable Warning BC42105 ' Fonksiyonun tüm yol denetimleri değer döndürmüyor.
 #Enable Warning BC42105 ' Fonksiyonun tüm yol denetimleri değer döndürmüyor.
 
 End Class
