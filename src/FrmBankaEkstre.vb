@@ -62,14 +62,12 @@ Public Class FrmBankaEkstre
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
-            Dim mp As Point = Me.Location
-            mp.Offset(MousePosition.X, MousePosition.Y)
-            Dim evrak As String = GridViewBankaEkstre.GetFocusedRowCellValue("BANHARREFNO").ToString
+            Dim refno As String = GridViewBankaEkstre.GetFocusedRowCellValue("BANHARREFNO").ToString
             ' A zero or empty ref number means there is no slip to open, which also skips the
             ' carry-forward row.
-            If evrak <> "0" And evrak <> "" Then
+            If refno <> "0" And refno <> "" Then
                 Dim fb As New FrmBankaFis
-                fb.eski_banka_fisi(evrak)
+                fb.eski_banka_fisi(refno)
                 fb.Show()
             End If
         Catch ex As Exception
@@ -134,9 +132,9 @@ order by SIRATAR,BANHARKAYONC,BANHARREFNO"
                     GridViewBankaEkstre.SetRowCellValue(i, "BANHARTAR", "Nakli Yekün")
                     GridViewBankaEkstre.SetRowCellValue(i, "BANHARREFNO", DBNull.Value)
                 End If
-                Dim ekbak As Decimal = If(i > 0, CDec(GridViewBankaEkstre.GetRowCellValue(i - 1, "BAKIYE")), 0)
-                Dim midbak As Decimal = CDec(GridViewBankaEkstre.GetRowCellValue(i, "ALACAK")) - CDec(GridViewBankaEkstre.GetRowCellValue(i, "BORC"))
-                GridViewBankaEkstre.SetRowCellValue(i, "BAKIYE", ekbak - midbak)
+                Dim oncekiBakiye As Decimal = If(i > 0, CDec(GridViewBankaEkstre.GetRowCellValue(i - 1, "BAKIYE")), 0)
+                Dim netAlacak As Decimal = CDec(GridViewBankaEkstre.GetRowCellValue(i, "ALACAK")) - CDec(GridViewBankaEkstre.GetRowCellValue(i, "BORC"))
+                GridViewBankaEkstre.SetRowCellValue(i, "BAKIYE", oncekiBakiye - netAlacak)
             Next
         Catch ex As Exception
             Msg.Hata(ex)

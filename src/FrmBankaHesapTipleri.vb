@@ -53,18 +53,18 @@ Public Class FrmBankaHesapTipleri
             End If
             Baglan.Open()
 
-            Dim daban As New SqlCommand
-            daban.Connection = Baglan
+            Dim komut As New SqlCommand
+            komut.Connection = Baglan
             ' The term is matched against code and description joined by a space, so one search
             ' finds either field.
-            daban.CommandText = "SELECT BANKTIPKOD,BANKTIPADI FROM  " & SirketName & "..BANKHESTIP WITH (NOLOCK) " & _
+            komut.CommandText = "SELECT BANKTIPKOD,BANKTIPADI FROM  " & SirketName & "..BANKHESTIP WITH (NOLOCK) " & _
                                 " where BANKTIPKOD+' ' +BANKTIPADI LIKE '%'+@ara+'%'  ORDER BY BANKTIPKOD"
             ' Spaces at the ends are dropped and a "*" typed by the user becomes a SQL wildcard,
             ' so "AB*CD" searches LIKE '%AB%CD%'. An empty box gives '%%' and lists every row.
-            daban.Parameters.AddWithValue("@ara", txtara.Text.Trim.ToUpper.Replace("*", "%"))
-            Dim dadab As New SqlDataAdapter(daban)
+            komut.Parameters.AddWithValue("@ara", txtara.Text.Trim.ToUpper.Replace("*", "%"))
+            Dim da As New SqlDataAdapter(komut)
             Dim dtab As New DataTable
-            dadab.Fill(dtab)
+            da.Fill(dtab)
             GridControl1.DataSource = dtab
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
@@ -84,9 +84,7 @@ Public Class FrmBankaHesapTipleri
         Try
             ' On an empty grid the focused value is Nothing, ToString throws, the Catch swallows
             ' it and the form stays open.
-            Dim _banhestip As String = GridViewBankaHesapTipleri.GetFocusedRowCellValue("BANKTIPKOD").ToString.Trim
-
-            frm.txtbanheshesaptip.Text = _banhestip
+            frm.txtbanheshesaptip.Text = GridViewBankaHesapTipleri.GetFocusedRowCellValue("BANKTIPKOD").ToString.Trim
 
             Me.Close()
         Catch ex As Exception

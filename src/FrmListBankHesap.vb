@@ -52,8 +52,8 @@ Public Class FrmListBankHesap
                 Bar2.Visible = True
             End If
 
-            Dim data As New SaveRestore(LayoutPath, KulKod)
-            data.EventObject(GridViewBankHesapListesi, Me.Name)
+            Dim layout As New SaveRestore(LayoutPath, KulKod)
+            layout.EventObject(GridViewBankHesapListesi, Me.Name)
 
             Dim _gridView As New Grid(GridViewBankHesapListesi)
             _gridView.ListeAyar(50, True)
@@ -81,20 +81,20 @@ Public Class FrmListBankHesap
     Public Sub BaslikGetir()
         Try
             Dim _titles As New Eta.Titles(Command, Moduller.BankaHesabi)
-            Dim resizedTitles = _titles.Islem(Eta.Titles.Type.OzelKodlar)
-            colBANHESOZKOD1.Caption = resizedTitles.Saha1
-            colBANHESOZKOD2.Caption = resizedTitles.Saha2
-            colBANHESOZKOD3.Caption = resizedTitles.Saha3
-            colBANHESOZKOD4.Caption = resizedTitles.Saha4
-            colBANHESOZKOD5.Caption = resizedTitles.Saha5
+            Dim captions = _titles.Islem(Eta.Titles.Type.OzelKodlar)
+            colBANHESOZKOD1.Caption = captions.Saha1
+            colBANHESOZKOD2.Caption = captions.Saha2
+            colBANHESOZKOD3.Caption = captions.Saha3
+            colBANHESOZKOD4.Caption = captions.Saha4
+            colBANHESOZKOD5.Caption = captions.Saha5
 
 
-            resizedTitles = _titles.Islem(Eta.Titles.Type.Aciklamalar)
-            colBANHESACIK1.Caption = resizedTitles.Saha1
-            colBANHESACIK2.Caption = resizedTitles.Saha2
-            colBANHESACIK3.Caption = resizedTitles.Saha3
-            colBANHESACIK4.Caption = resizedTitles.Saha4
-            colBANHESACIK5.Caption = resizedTitles.Saha5
+            captions = _titles.Islem(Eta.Titles.Type.Aciklamalar)
+            colBANHESACIK1.Caption = captions.Saha1
+            colBANHESACIK2.Caption = captions.Saha2
+            colBANHESACIK3.Caption = captions.Saha3
+            colBANHESACIK4.Caption = captions.Saha4
+            colBANHESACIK5.Caption = captions.Saha5
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

@@ -10,7 +10,7 @@ Public Class FrmListBankaFis
     Private Yetki As New Obredex.Yetki.Controls(KulInfo.KULYETKIKOD, Command)
     Dim Baglan As New SqlConnection(Command.Connection.ConnectionString)
     Private Kisit As New Obredex.Kisit.Controls(KulInfo.KULKISITKOD, Command)
-    Dim con As New Obredex.Convert
+    Dim Cevir As New Obredex.Convert
     Sub New(ByVal _FormDialog As Boolean)
         InitializeComponent()
         Me.FormDialog = _FormDialog
@@ -39,11 +39,11 @@ Public Class FrmListBankaFis
 
             ' BANFISKAYNAK numbers are shown as module names, and BANHARGCFLAG values as
             ' debit/credit names, both via ID/NAME tables built from the enums.
-            seckaynak.DataSource = con.EnumToDatatable(GetType(Enums.Moduller))
+            seckaynak.DataSource = Cevir.EnumToDatatable(GetType(Enums.Moduller))
             seckaynak.ValueMember = "ID"
             seckaynak.DisplayMember = "NAME"
 
-            secGCFLAGMuh.DataSource = con.EnumToDatatable(GetType(Enums.Eta.GcflagMuh))
+            secGCFLAGMuh.DataSource = Cevir.EnumToDatatable(GetType(Enums.Eta.GcflagMuh))
             secGCFLAGMuh.ValueMember = "ID"
             secGCFLAGMuh.DisplayMember = "NAME"
 
@@ -107,24 +107,24 @@ Public Class FrmListBankaFis
                 ' In dialog mode the row is copied into Result and DialogResult OK closes the
                 ' modal form. Otherwise the voucher opens for editing.
                 If FormDialog Then
-                    Dim S As New IResult
-                    S.Tarih = SatirCurrent("BANFISTAR")
-                    S.FisTip = SatirCurrent("FISTIPI").ToString
+                    Dim Secilen As New IResult
+                    Secilen.Tarih = SatirCurrent("BANFISTAR")
+                    Secilen.FisTip = SatirCurrent("FISTIPI").ToString
                     ' These typed properties need non-null columns. FISTIPI and BANFTNO come from
                     ' a LEFT JOIN, so a voucher whose type has no row gets an empty type and 0.
-                    S.FisTipKod = If(IsDBNull(SatirCurrent("BANFTNO")), 0, SatirCurrent("BANFTNO"))
-                    S.BankKod = SatirCurrent("BANFISHESKOD")
-                    S.BankAd = SatirCurrent("BANFISHESADI")
-                    S.EvrakNo1 = SatirCurrent("BANFISEVRAKNO1")
-                    S.RefNo = RefNo
-                    S.BorcTop = SatirCurrent("BANFISBORCTOP")
-                    S.AlacakTop = SatirCurrent("BANFISALACAKTOP")
-                    S.DovizBorc = SatirCurrent("BANFISDOVBORCTOP")
-                    S.DovizAlacak = SatirCurrent("BANFISDOVALACAKTOP")
-                    S.Kaynak = SatirCurrent("BANFISKAYNAK")
-                    S.KarsiFisRef = SatirCurrent("BANFISKARREFNO")
-                    S.IsyeriKod = SatirCurrent("BANFISISYKOD")
-                    Result.Add(S)
+                    Secilen.FisTipKod = If(IsDBNull(SatirCurrent("BANFTNO")), 0, SatirCurrent("BANFTNO"))
+                    Secilen.BankKod = SatirCurrent("BANFISHESKOD")
+                    Secilen.BankAd = SatirCurrent("BANFISHESADI")
+                    Secilen.EvrakNo1 = SatirCurrent("BANFISEVRAKNO1")
+                    Secilen.RefNo = RefNo
+                    Secilen.BorcTop = SatirCurrent("BANFISBORCTOP")
+                    Secilen.AlacakTop = SatirCurrent("BANFISALACAKTOP")
+                    Secilen.DovizBorc = SatirCurrent("BANFISDOVBORCTOP")
+                    Secilen.DovizAlacak = SatirCurrent("BANFISDOVALACAKTOP")
+                    Secilen.Kaynak = SatirCurrent("BANFISKAYNAK")
+                    Secilen.KarsiFisRef = SatirCurrent("BANFISKARREFNO")
+                    Secilen.IsyeriKod = SatirCurrent("BANFISISYKOD")
+                    Result.Add(Secilen)
                     Me.DialogResult = DialogResult.OK
                 Else
                     Dim Frm As New FrmBankaFis
@@ -285,8 +285,8 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
 
     Private Sub btnFisListesiDisaVer_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFisListesiDisaVer.ItemClick
         Try
-            Dim a As New ObredexForms.FrmExport(Me.gridViewFisListesi, "Banka Fiş Listesi")
-            a.ShowDialog()
+            Dim frm As New ObredexForms.FrmExport(Me.gridViewFisListesi, "Banka Fiş Listesi")
+            frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -323,8 +323,8 @@ FROM " & SirketName & "..BANKAHAR WITH(NOLOCK) WHERE  BANHARREFNO='" & CInt(grid
 
     Private Sub BarButtonItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
         Try
-            Dim a As New ObredexForms.FrmExport(Me.GridViewKalemListesi, "Banka Fiş Kalem Listesi")
-            a.ShowDialog()
+            Dim frm As New ObredexForms.FrmExport(Me.GridViewKalemListesi, "Banka Fiş Kalem Listesi")
+            frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

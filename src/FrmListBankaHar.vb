@@ -12,7 +12,7 @@ Public Class FrmListBankaHar
     End Class
     Public Result As New List(Of IResult)
     Dim FormDialog As Boolean = False
-    Dim con As New Obredex.Convert
+    Dim Cevir As New Obredex.Convert
     Dim Msg As New Obredex.Editors.Messages
     Dim Yetki As New Obredex.Yetki.Controls(Islemler.KulInfo.KULYETKIKOD, Islemler.Command)
     ''' <summary>
@@ -33,10 +33,10 @@ Public Class FrmListBankaHar
             Liste()
 
             ' These columns hold enum IDs, and the lookups show the matching names.
-            secKaynak.DataSource = con.EnumToDatatable(GetType(Obredex.Enums.Moduller))
+            secKaynak.DataSource = Cevir.EnumToDatatable(GetType(Obredex.Enums.Moduller))
             secKaynak.ValueMember = "ID"
             secKaynak.DisplayMember = "NAME"
-            secGCFLAGMuh.DataSource = con.EnumToDatatable(GetType(Obredex.Enums.Eta.GcflagMuh))
+            secGCFLAGMuh.DataSource = Cevir.EnumToDatatable(GetType(Obredex.Enums.Eta.GcflagMuh))
             secGCFLAGMuh.ValueMember = "ID"
             secGCFLAGMuh.DisplayMember = "NAME"
         Catch ex As Exception
@@ -141,13 +141,13 @@ Public Class FrmListBankaHar
             If GridViewBankaFisKalemListesi.FocusedRowHandle < 0 Then Exit Sub
             ' Read from the SELECT * row, not from a grid column; a DBNull code becomes an empty
             ' string, so the next line stops there.
-            Dim Bcod As String = GridViewBankaFisKalemListesi.GetFocusedRowCellValue("BANHARHESKOD").ToString
-            If Bcod = "" Then Exit Sub
+            Dim SeciliBankaKod As String = GridViewBankaFisKalemListesi.GetFocusedRowCellValue("BANHARHESKOD").ToString
+            If SeciliBankaKod = "" Then Exit Sub
             Dim FrmTip As New FrmBankaFisTipList
             If FrmTip.ShowDialog() = DialogResult.OK Then
                 Dim FR As New FrmBankaFis
                 FR.Yeni_banka_fisi(FrmTip.Result(0).FisTipNo)
-                FR.BankaGetirFinans(Bcod, "bankafis")
+                FR.BankaGetirFinans(SeciliBankaKod, "bankafis")
                 FR.Show()
             End If
         Catch ex As Exception

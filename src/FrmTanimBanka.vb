@@ -144,13 +144,13 @@ Public Class FrmTanimBanka
             Try
 
                 Dim Isle As New ManageBanka(Cmd, Islemler.MasterName, Islemler.KulKod)
-                Dim SubeModel As New ModelBankaGrup.BANKA
-                SubeModel.BANKNO = txtBankaKodu.Text.Trim
-                SubeModel.BANKADI = txtBankaAdi.Text.Trim
-                SubeModel.BANKACIKLAMA1 = txtaciklama1.Text.Trim
-                SubeModel.BANKACIKLAMA2 = txtaciklama2.Text.Trim
-                SubeModel.BANKACIKLAMA3 = txtaciklama3.Text.Trim
-                Isle.InsertBanka(SubeModel)
+                Dim BankaModel As New ModelBankaGrup.BANKA
+                BankaModel.BANKNO = txtBankaKodu.Text.Trim
+                BankaModel.BANKADI = txtBankaAdi.Text.Trim
+                BankaModel.BANKACIKLAMA1 = txtaciklama1.Text.Trim
+                BankaModel.BANKACIKLAMA2 = txtaciklama2.Text.Trim
+                BankaModel.BANKACIKLAMA3 = txtaciklama3.Text.Trim
+                Isle.InsertBanka(BankaModel)
 
             Catch ex As Exception
                 Transact.Rollback()
@@ -299,7 +299,7 @@ Public Class FrmTanimBanka
         Try
             Dim Frm As New FrmListBanka
             If Frm.ShowDialog = DialogResult.OK Then
-                Eski(Frm.Result.Item(0).BankaNo.ToString.Trim)
+                Eski(Frm.Result.Item(0).BankaNo.Trim)
             End If
         Catch ex As Exception
 
@@ -327,9 +327,8 @@ Public Class FrmTanimBanka
             Cmd.Connection = Baglan
 
             Dim BankaNo As String = ""
-            Cmd.Connection = Baglan
             Dim Okr As SqlDataReader
-            Select Case e.Item.Name.ToString.Trim
+            Select Case e.Item.Name.Trim
                 Case btnIlk.Name
                     Cmd.CommandText = "select TOP 1 BANKNO from " & Islemler.MasterName & "..BANKTAN ORDER BY BANKNO ASC"
                 Case btnSon.Name
@@ -415,8 +414,7 @@ Public Class FrmTanimBanka
                     ' Reuses the same command and its @ARA parameter, so this picks the one row
                     ' the count found.
                     Cmd.CommandText = "select top 1 BANKNO from " & Islemler.MasterName & "..BANKTAN WITH(NOLOCK) WHERE (BANKNO + ' ' + BANKADI ) LIKE '%'+ @ARA +'%'"
-                    Dim St As String = Cmd.ExecuteScalar.ToString
-                    Eski(St)
+                    Eski(Cmd.ExecuteScalar.ToString)
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 End If
             End If

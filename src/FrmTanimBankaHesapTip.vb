@@ -83,18 +83,18 @@ Public Class FrmTanimBankaHesapTip
                     ' Opening a connection that is already open throws, so close it first.
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
-                    Dim KListeSil As New SqlClient.SqlCommand
-                    KListeSil.Connection = Baglan
+                    Dim Komut As New SqlClient.SqlCommand
+                    Komut.Connection = Baglan
                     Dim Trans As SqlClient.SqlTransaction = Baglan.BeginTransaction
-                    KListeSil.Transaction = Trans
+                    Komut.Transaction = Trans
                     ' Zero means no time limit for the delete and the inserts.
-                    KListeSil.CommandTimeout = 0
+                    Komut.CommandTimeout = 0
                     Try
                         ' The whole table is cleared and rebuilt from the grid inside one
                         ' transaction, so a failed insert rolls back to the old rows instead of
                         ' leaving the table empty.
-                        KListeSil.CommandText = "DELETE FROM  " & SirketName & "..BANKHESTIP"
-                        KListeSil.ExecuteNonQuery()
+                        Komut.CommandText = "DELETE FROM  " & SirketName & "..BANKHESTIP"
+                        Komut.ExecuteNonQuery()
                         For i As Integer = 0 To GridView1.DataRowCount - 1
                             Dim BANKTIPKOD As String = GridView1.GetRowCellValue(i, "BANKTIPKOD").ToString.Trim
                             Dim BANKTIPADI As String = GridView1.GetRowCellValue(i, "BANKTIPADI").ToString.Trim
@@ -102,14 +102,14 @@ Public Class FrmTanimBankaHesapTip
                             ' Rows with a blank code are not inserted, so clearing a code removes
                             ' that type on save.
                             If BANKTIPKOD <> "" Then
-                                KListeSil.CommandText = "INSERT INTO  " & SirketName & "..BANKHESTIP(BANKTIPKOD,BANKTIPADI,BANKTIPOZKOD) " & vbNewLine & "VALUES(@BANKTIPKOD,@BANKTIPADI,@BANKTIPOZKOD)"
+                                Komut.CommandText = "INSERT INTO  " & SirketName & "..BANKHESTIP(BANKTIPKOD,BANKTIPADI,BANKTIPOZKOD) " & vbNewLine & "VALUES(@BANKTIPKOD,@BANKTIPADI,@BANKTIPOZKOD)"
                                 ' The same command is reused for every row, so the previous row's
                                 ' parameters must be dropped first or the names would repeat.
-                                KListeSil.Parameters.Clear()
-                                KListeSil.Parameters.AddWithValue("@BANKTIPKOD", BANKTIPKOD)
-                                KListeSil.Parameters.AddWithValue("@BANKTIPADI", BANKTIPADI)
-                                KListeSil.Parameters.AddWithValue("@BANKTIPOZKOD", BANKTIPOZKOD)
-                                KListeSil.ExecuteNonQuery()
+                                Komut.Parameters.Clear()
+                                Komut.Parameters.AddWithValue("@BANKTIPKOD", BANKTIPKOD)
+                                Komut.Parameters.AddWithValue("@BANKTIPADI", BANKTIPADI)
+                                Komut.Parameters.AddWithValue("@BANKTIPOZKOD", BANKTIPOZKOD)
+                                Komut.ExecuteNonQuery()
                             End If
                         Next
                         Trans.Commit()

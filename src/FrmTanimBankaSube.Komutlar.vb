@@ -513,10 +513,9 @@ Partial Public Class FrmTanimBankaSube
             cmd.Connection = Baglan
             Dim bulunan As String = ""
             Dim bankano As String = ""
-            cmd.Connection = Baglan
             Dim sdr As System.Data.SqlClient.SqlDataReader
 
-            Select Case e.Item.Name.ToString.Trim
+            Select Case e.Item.Name.Trim
                 Case btnIlk.Name
                     cmd.CommandText = "select TOP 1 BANSUBNO,BANSUBBANKANO from " & Islemler.MasterName & "..BANKSUBETAN WITH(NOLOCK) WHERE BANSUBBANKANO=@BANKANO ORDER BY BANSUBNO ASC"
                     cmd.Parameters.AddWithValue("@BANKANO", txtbanhesbankod.GetSelectedDataRow("BANKNO").ToString)

@@ -9,8 +9,8 @@ Partial Public Class FrmTanimBankaSube
         Try
             ' Only new records are checked; existing cards skip the lookup.
             If durum.Text.Trim = "Eski Kart" Then Exit Sub
-            Dim veribul As String = ""
-            Dim veribul1 As String = ""
+            Dim bulunanSubeNo As String = ""
+            Dim bulunanBankaNo As String = ""
 
             If txtsubekod.Text.Trim <> "" Then
 
@@ -24,19 +24,19 @@ Partial Public Class FrmTanimBankaSube
                 sorgu.CommandText = "select TOP 1 BANSUBNO,BANSUBBANKANO from " & Islemler.MasterName & "..BANKSUBETAN WITH(NOLOCK) WHERE BANSUBNO=@subno AND BANSUBBANKANO=@bankno"
                 sorgu.Parameters.AddWithValue("@subno", txtsubekod.Text.Trim)
                 sorgu.Parameters.AddWithValue("@bankno", txtbanhesbankod.GetSelectedDataRow()("BANKNO").ToString)
-                Dim oku3 As SqlDataReader = sorgu.ExecuteReader()
-                If oku3.Read = True Then
-                    veribul = oku3("BANSUBNO").ToString.Trim
-                    veribul1 = oku3("BANSUBBANKANO").ToString.Trim
+                Dim oku As SqlDataReader = sorgu.ExecuteReader()
+                If oku.Read = True Then
+                    bulunanSubeNo = oku("BANSUBNO").ToString.Trim
+                    bulunanBankaNo = oku("BANSUBBANKANO").ToString.Trim
                 End If
-                oku3.Close()
+                oku.Close()
 
                 ' Closed before the prompt so the connection isn't held while the dialog waits.
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                If veribul <> "" And veribul1 <> "" Then
+                If bulunanSubeNo <> "" And bulunanBankaNo <> "" Then
                     If Msg.Sor("Ürün Kartı Bulundu Açmak İster Misiniz ...", False) = DialogResult.OK Then
                         ' Bank number first, branch number second.
-                        Eski(veribul1, veribul)
+                        Eski(bulunanBankaNo, bulunanSubeNo)
                     End If
                 End If
 
