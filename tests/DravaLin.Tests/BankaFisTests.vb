@@ -114,7 +114,7 @@ Public Class BankaFisTests
         Return CDec(o).ToString("0.##", Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    '---- jobs ----
+    '---- tests ----
 
     <Fact>
     Public Sub YeniYatanFisi_MenudenIkiSatirlaKaydedilir()

@@ -45,8 +45,8 @@ Public Class BankaListeTests
         Dim f As New BANKAFIS With {.BANFISTIPI = 2, .BANFISTAR = CDate(satirlar(0)), .BANFISHESKOD = kod, .BANFISHESADI = kod & " Hesabı", .BANFISKAYNAK = CInt(Obredex.Enums.Moduller.Banka),
                                     .BANFISDOVTAR = bos, .BANFISHAZTAR = bos, .BANFISKONTTAR = bos, .BANFISONAYTAR = bos}
         For i = 0 To satirlar.Length - 1 Step 3
-            f.BANKAHAREKET.Add(New BANKAHAR With {.BANHARTAR = CDate(satirlar(i)), .BANHARVALORTAR = bos, .BANHARVADETAR = bos, .BANHARGCFLAG = CInt(satirlar(i + 1)), .BANHARBORC = If(CInt(satirlar(i + 1)) = 1, CDec(satirlar(i + 2)), 0D),
-                               .BANHARALACAK = If(CInt(satirlar(i + 1)) = 2, CDec(satirlar(i + 2)), 0D), .BANHARHESKOD = kod, .BANHARACIKLAMA = "satır " & (i \ 3 + 1)})
+            f.BANKAHAREKET.Add(New BANKAHAR With {.BANHARTAR = CDate(satirlar(i)), .BANHARVALORTAR = bos, .BANHARVADETAR = bos, .BANHARGCFLAG = CInt(satirlar(i + 1)), .BANHARBORC = If(CInt(satirlar(i + 1)) = Obredex.Enums.Eta.GcflagMuh.Borç, CDec(satirlar(i + 2)), 0D),
+                               .BANHARALACAK = If(CInt(satirlar(i + 1)) = Obredex.Enums.Eta.GcflagMuh.Alacak, CDec(satirlar(i + 2)), 0D), .BANHARHESKOD = kod, .BANHARACIKLAMA = "satır " & (i \ 3 + 1)})
         Next
         f.BANFISBORCTOP = f.BANKAHAREKET.Sum(Function(h) h.BANHARBORC) : f.BANFISALACAKTOP = f.BANKAHAREKET.Sum(Function(h) h.BANHARALACAK)
         Using cn As New SqlConnection(Islemler.Command.Connection.ConnectionString)

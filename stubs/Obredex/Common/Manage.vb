@@ -8,6 +8,7 @@ Imports ObredexCommon.Obredex.Data.Eta.Models
 Imports ObredexCommon.Obredex.Data.Eta.Models.ModelBankaGrup
 Imports Moduller = ObredexCommon.Obredex.Enums.Moduller
 Imports LogTip = ObredexCommon.Obredex.Enums.Log.Tip
+Imports GcflagMuh = ObredexCommon.Obredex.Enums.Eta.GcflagMuh
 
 Namespace ObredexCommon.Obredex.Data.Eta.Manage
     Friend Module ManageSql
@@ -155,7 +156,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
 
         ' A line's amount: its debit for flag 1, else its credit (whichever is filled if that one is 0).
         Private Shared Function Tutar(h As BANKAHAR) As Decimal
-            Dim t = If(h.BANHARGCFLAG = 1, h.BANHARBORC, h.BANHARALACAK)
+            Dim t = If(h.BANHARGCFLAG = GcflagMuh.Borç, h.BANHARBORC, h.BANHARALACAK)
             Return Math.Abs(If(t = 0, h.BANHARBORC + h.BANHARALACAK, t))
         End Function
         Private Shared Function Ters(flag As Integer) As Integer
@@ -256,7 +257,7 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 For Each taraf In {0, 1}
                     sira += 1
                     Dim flag = If(taraf = 0, CInt(s(2)), Ters(CInt(s(2))))
-                    If flag = 1 Then borc += CDec(s(3))
+                    If flag = GcflagMuh.Borç Then borc += CDec(s(3))
                     Yaz(Cmd, T("MUHHAR"), New Dictionary(Of String, Object) From {{"MUHHARREFNO", no}, {"MUHHARSIRANO", sira}, {"MUHHARMUHKOD", s(taraf)},
                         {"MUHHARGCFLAG", flag}, {"MUHHARTUTAR", CDec(s(3))}, {"MUHHARACIKLAMA", s(4)}, {"MUHHARTAR", f.BANFISTAR}}, True, "")
                 Next

@@ -114,7 +114,7 @@ Namespace ObredexForms
             Text = {"Ülkeler", "İller", "İlçeler"}(tip)
             Sorgu = "SELECT BOLADI AS " & ad & If(tip = Bolge.Ulke, "", ", BOLUST AS " & {"", "BOLGEULKE", "BOLGEIL"}(tip)) &
                 " FROM " & Veri.M & "BOLGE WHERE BOLTIP=@p1" & If(tip = Bolge.Ulke, "", " AND BOLUST=@p2") & " AND UPPER(BOLADI) LIKE @p0 ORDER BY BOLADI"
-            Ek = If(tip = Bolge.Ulke, New Object() {0}, New Object() {CInt(tip), ust})
+            Ek = If(tip = Bolge.Ulke, New Object() {CInt(Bolge.Ulke)}, New Object() {CInt(tip), ust})
         End Sub
     End Class
 End Namespace
